@@ -50,6 +50,19 @@ Namespace VelmeRel.License
                 Return False
             End Get
         End Property
+        ''' <summary>The equipment the licence names: one entry, which licenses no equipment.</summary>
+        Public Shared ReadOnly Property licensed_equipment() As String()
+            Get
+                Return New String() {"UNKNOWN"}
+            End Get
+        End Property
+
+        ''' <summary>The Convective Module add-on licence.</summary>
+        Public Shared ReadOnly Property CM_License() As Boolean
+            Get
+                Return False
+            End Get
+        End Property
     End Class
 
 End Namespace
