@@ -7,7 +7,7 @@ namespace vtk
   /// Each member re-casts m_instance and throws ApplicationException on a zero result, before any
   /// native call.
   /// </summary>
-  public class vtkBorderRepresentation : vtkWidgetRepresentation
+  public unsafe class vtkBorderRepresentation : vtkWidgetRepresentation
   {
     public  new string GetClassName()
     {
@@ -15,7 +15,7 @@ namespace vtk
       if (vtkobjectvtkcast == IntPtr.Zero)
         throw new ApplicationException("Could not downcast pointer to native class.");
       // PtrToStringAnsi copies the native text into a managed string; a zero pointer yields null.
-      IntPtr ret =  new IntPtr(Module1.GetClassName(vtkobjectvtkcast));
+      IntPtr ret =  Module1.GetClassName(vtkobjectvtkcast);
       return Marshal.PtrToStringAnsi(ret);
     }
 

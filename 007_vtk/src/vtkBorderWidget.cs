@@ -7,14 +7,14 @@ namespace vtk
   /// Drives a native border widget; methods throw ApplicationException when a pointer fails its
   /// native cast.
   /// </summary>
-  public class vtkBorderWidget : vtkAbstractWidget
+  public unsafe class vtkBorderWidget : vtkAbstractWidget
   {
     public new string GetClassName()
     {
       IntPtr vtkobjectvtkcast =   Module1.vtkBorderWidgetvtkcast(m_instance)  ;
       if (vtkobjectvtkcast == IntPtr.Zero)
         throw new ApplicationException("Could not downcast pointer to native class.");
-      IntPtr ret =  new IntPtr(Module1.GetClassName(vtkobjectvtkcast));
+      IntPtr ret =  Module1.GetClassName(vtkobjectvtkcast);
       return Marshal.PtrToStringAnsi(ret);
     }
 

@@ -7,14 +7,14 @@ namespace vtk
   /// Wraps the native bounded plane placer; it holds no managed fields, so every setting below
   /// exists only on the native side.
   /// </summary>
-  public class vtkBoundedPlanePointPlacer : vtkPointPlacer
+  public unsafe class vtkBoundedPlanePointPlacer : vtkPointPlacer
   {
     public new string GetClassName()
     {
       IntPtr vtkobjectvtkcast =   Module1.vtkBoundedPlanePointPlacervtkcast(m_instance)  ;
       if (vtkobjectvtkcast == IntPtr.Zero)
         throw new ApplicationException("Could not downcast pointer to native class.");
-      IntPtr ret =  new IntPtr(Module1.GetClassName(vtkobjectvtkcast));
+      IntPtr ret =  Module1.GetClassName(vtkobjectvtkcast);
       return Marshal.PtrToStringAnsi(ret);
     }
 

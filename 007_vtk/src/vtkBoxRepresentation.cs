@@ -7,14 +7,14 @@ namespace vtk
   /// Wraps a native box representation; the plane and poly data queries take caller-supplied
   /// objects and return nothing.
   /// </summary>
-  public class vtkBoxRepresentation : vtkWidgetRepresentation
+  public unsafe class vtkBoxRepresentation : vtkWidgetRepresentation
   {
     public  new string GetClassName()
     {
       IntPtr vtkobjectvtkcast =   Module1.vtkBoxRepresentationvtkcast(base.m_instance)  ;
       if (vtkobjectvtkcast == IntPtr.Zero)
         throw new ApplicationException("Could not downcast pointer to native class.");
-      IntPtr ret =  new IntPtr(Module1.GetClassName(vtkobjectvtkcast));
+      IntPtr ret =  Module1.GetClassName(vtkobjectvtkcast);
       return Marshal.PtrToStringAnsi(ret);
     }
 

@@ -2,7 +2,7 @@ using System;
 using System.Runtime.InteropServices;
 
 namespace vtk {
-public partial class vtkPlaneWidget : vtkPolyDataSourceWidget  {
+public unsafe partial class vtkPlaneWidget : vtkPolyDataSourceWidget  {
   new public string GetClassName() {
     // PtrToStringAnsi copies the native class name into a managed string.
     IntPtr ip = vtkPlaneWidget_GetClassName_18(GetCppThis());

@@ -2,7 +2,7 @@ using System;
 using System.Runtime.InteropServices;
 
 namespace vtk {
-public partial class vtkPlaybackRepresentation : vtkBorderRepresentation  {
+public unsafe partial class vtkPlaybackRepresentation : vtkBorderRepresentation  {
   new public string GetClassName() {
     IntPtr ip = vtkPlaybackRepresentation_GetClassName_18(GetCppThis());
     return (Marshal.PtrToStringAnsi(ip));

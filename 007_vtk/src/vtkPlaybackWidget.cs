@@ -2,7 +2,7 @@ using System;
 using System.Runtime.InteropServices;
 
 namespace vtk {
-public partial class vtkPlaybackWidget : vtkBorderWidget  {
+public unsafe partial class vtkPlaybackWidget : vtkBorderWidget  {
   new public string GetClassName() {
     IntPtr ip = vtkPlaybackWidget_GetClassName_18(GetCppThis());
     return (Marshal.PtrToStringAnsi(ip));

@@ -2,7 +2,7 @@ using System;
 using System.Runtime.InteropServices;
 
 namespace vtk {
-public partial class vtkPointHandleRepresentation2D : vtkHandleRepresentation  {
+public unsafe partial class vtkPointHandleRepresentation2D : vtkHandleRepresentation  {
   new public string GetClassName() {
     IntPtr ip = vtkPointHandleRepresentation2D_GetClassName_18(GetCppThis());
     return (Marshal.PtrToStringAnsi(ip));

@@ -7,14 +7,14 @@ namespace vtk
   /// Base wrapper for the native point placer; vtkBoundedPlanePointPlacer derives from it and hides
   /// NewInstance with new.
   /// </summary>
-  public class vtkPointPlacer : vtkObject
+  public unsafe class vtkPointPlacer : vtkObject
   {
     public  new string GetClassName()
     {
       IntPtr vtkobjectvtkcast =   Module1.vtkPointPlacervtkcast(base.m_instance)  ;
       if (vtkobjectvtkcast == IntPtr.Zero)
         throw new ApplicationException("Could not downcast pointer to native class.");
-      IntPtr ret =  new IntPtr(Module1.GetClassName(vtkobjectvtkcast));
+      IntPtr ret =  Module1.GetClassName(vtkobjectvtkcast);
       return Marshal.PtrToStringAnsi(ret);
     }
 

@@ -87,6 +87,7 @@ public partial class vtkObjectBase : IDisposable
 		}
 		m_instance = native;
 		m_const = false;
+		RegisterWrapper();
 	}
 
 	/// <summary>
@@ -108,7 +109,7 @@ public partial class vtkObjectBase : IDisposable
 		GC.SuppressFinalize(this);
 	}
 }
-public class vtkObject : vtkObjectBase
+public partial class vtkObject : vtkObjectBase
 {
 	public unsafe new string GetClassName()
 	{

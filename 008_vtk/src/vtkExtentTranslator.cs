@@ -11,7 +11,7 @@ namespace vtk
     ///  Provides methods for splitting structured
     ///          extents.
     /// </remarks>
-    public class vtkExtentTranslator : vtkObject
+    public partial class vtkExtentTranslator : vtkObject
     {
         #region Methods
         /// <summary>

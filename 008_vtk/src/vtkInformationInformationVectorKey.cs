@@ -56,7 +56,7 @@ namespace vtk
         IntPtr __ret;
         // This constructor shares the aoz factory with vtkInformationKey and
         // vtkInformationDoubleVectorKey.
-        ret = Module1.aoz();
+        ret = (global::vtkInformationInformationVectorKey*)Module1.aoz();
         q0 = new IntPtr(ret);
         __ret = q0;
         SetNativePointer(__ret);

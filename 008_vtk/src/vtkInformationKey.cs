@@ -91,7 +91,7 @@ namespace vtk
         global::vtkInformationKey* ret;
         IntPtr q0;
         IntPtr __ret;
-        ret = Module1.aoz();
+        ret = (global::vtkInformationKey*)Module1.aoz();
         q0 = new IntPtr(ret);
         __ret = q0;
         SetNativePointer(__ret);

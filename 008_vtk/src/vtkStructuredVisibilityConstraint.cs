@@ -18,7 +18,7 @@ public class vtkStructuredVisibilityConstraint : vtkObject {
       if ((IntPtr) __result0 == IntPtr.Zero)
           throw new ApplicationException("Could not downcast pointer to native class.");
       sbyte* __ret = 
-      vtk.Module1.wg((global::vtkObjectBase*)__result0);
+      global::Module1.wg((global::vtkObjectBase*)__result0);
       __intPtr0 = new IntPtr(__ret);
       // The native name is read as an ANSI string, so a non-ASCII name may not round-trip.
       return Marshal.PtrToStringAnsi(__intPtr0);
@@ -58,7 +58,7 @@ public class vtkStructuredVisibilityConstraint : vtkObject {
       // The object is first checked as a vtkObject and then as this type; either check failing
       // throws.
       IntPtr __1 = o.GetNativePointer();
-      __result0 = vtk.Module1.
+      __result0 = global::Module1.
       xc((global::vtkObjectBase*)__1.ToPointer());
       if ((IntPtr) __result0 == IntPtr.Zero)
           throw new ApplicationException("Could not downcast pointer to native class.");
@@ -81,7 +81,7 @@ public class vtkStructuredVisibilityConstraint : vtkObject {
       blq((global::vtkObjectBase*)__1.ToPointer());
       if ((IntPtr) __result0 == IntPtr.Zero)
           throw new ApplicationException("Could not downcast pointer to native class.");
-      byte __ret = vtk.Module1.
+      byte __ret = global::Module1.
       blt(__result0, id);
       return __ret;
     } while (false);
@@ -118,7 +118,7 @@ public class vtkStructuredVisibilityConstraint : vtkObject {
     global::vtkStructuredVisibilityConstraint* __result0;
     do {
       IntPtr __1 = vis.GetNativePointer();
-      global::vtkUnsignedCharArray* __result1 = vtk.Module1.auj((global::vtkObjectBase*)__1.ToPointer());
+      global::vtkUnsignedCharArray* __result1 = global::Module1.auj((global::vtkObjectBase*)__1.ToPointer());
       if ((IntPtr) __result1 == IntPtr.Zero)
           throw new ApplicationException("Could not downcast pointer to native class.");
       IntPtr __2 = m_instance;
@@ -181,7 +181,7 @@ public class vtkStructuredVisibilityConstraint : vtkObject {
       blq((global::vtkObjectBase*)__1.ToPointer());
       if ((IntPtr) __result0 == IntPtr.Zero)
           throw new ApplicationException("Could not downcast pointer to native class.");
-      byte __ret = vtk.Module1.
+      byte __ret = global::Module1.
       bls(__result0);
       return __ret;
     } while (false);

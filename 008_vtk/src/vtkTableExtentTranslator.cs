@@ -16,7 +16,7 @@ public class vtkTableExtentTranslator : vtkExtentTranslator {
       if ((IntPtr) __result0 == IntPtr.Zero)
           throw new ApplicationException("Could not downcast pointer to native class.");
       sbyte* __ret = 
-      vtk.Module1.wg((global::vtkObjectBase*)__result0);
+      global::Module1.wg((global::vtkObjectBase*)__result0);
       __intPtr0 = new IntPtr(__ret);
       return Marshal.PtrToStringAnsi(__intPtr0);
     } while (false);
@@ -52,7 +52,7 @@ public class vtkTableExtentTranslator : vtkExtentTranslator {
     vtkTableExtentTranslator __result1;
     do {
       IntPtr __1 = o.GetNativePointer();
-      __result0 = vtk.Module1.
+      __result0 = global::Module1.
       xc((global::vtkObjectBase*)__1.ToPointer());
       if ((IntPtr) __result0 == IntPtr.Zero)
           throw new ApplicationException("Could not downcast pointer to native class.");

@@ -16,7 +16,7 @@ public class vtkTensor : vtkObject {
       if ((IntPtr) __result0 == IntPtr.Zero)
           throw new ApplicationException("Could not downcast pointer to native class.");
       sbyte* __ret = 
-      vtk.Module1.wg((global::vtkObjectBase*)__result0);
+      global::Module1.wg((global::vtkObjectBase*)__result0);
       __intPtr0 = new IntPtr(__ret);
       return Marshal.PtrToStringAnsi(__intPtr0);
     } while (false);
@@ -51,7 +51,7 @@ public class vtkTensor : vtkObject {
     vtkTensor __result1;
     do {
       IntPtr __1 = o.GetNativePointer();
-      __result0 = vtk.Module1.
+      __result0 = global::Module1.
       xc((global::vtkObjectBase*)__1.ToPointer());
       if ((IntPtr) __result0 == IntPtr.Zero)
           throw new ApplicationException("Could not downcast pointer to native class.");
@@ -86,7 +86,7 @@ public class vtkTensor : vtkObject {
       bmf((global::vtkObjectBase*)__1.ToPointer());
       if ((IntPtr) __result0 == IntPtr.Zero)
           throw new ApplicationException("Could not downcast pointer to native class.");
-      double __ret = vtk.Module1.
+      double __ret = global::Module1.
       bmh(__result0, i, j);
       return __ret;
     } while (false);

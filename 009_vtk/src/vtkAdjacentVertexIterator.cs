@@ -7,7 +7,7 @@ namespace vtk {
     /// native pointer again and throws ApplicationException if that fails.
     /// </summary>
     public class vtkAdjacentVertexIterator : vtkObject {
-        public override unsafe string GetClassName() {
+        public new unsafe string GetClassName() {
             global::vtkAdjacentVertexIterator* mappingInstance;
             IntPtr tmpStringPtr;
             global::System.SByte * tString;

@@ -53,7 +53,7 @@ namespace vtk {
         /// <summary>
         /// Class name of the native port object, copied into a managed string.
         /// </summary>
-        public override unsafe string GetClassName() {
+        public new unsafe string GetClassName() {
             global::vtkAlgorithmOutput* mappingInstance;
             IntPtr tmpStringPtr;
             global::System.SByte * tString;

@@ -28,7 +28,7 @@ namespace vtk {
         /// <summary>
         /// Class name of the concrete native executive, copied into a managed string.
         /// </summary>
-        public override unsafe string GetClassName() {
+        public new unsafe string GetClassName() {
             global::vtkExecutive* mappingInstance;
             IntPtr tmpStringPtr;
             global::System.SByte * tString;

@@ -36,7 +36,7 @@ namespace vtk {
         /// Returns the native class name, which can name a subclass of the graph type.
         /// PtrToStringAnsi makes a managed copy of it.
         /// </summary>
-        public override unsafe string GetClassName() {
+        public new unsafe string GetClassName() {
             global::vtkGraph* mappingInstance;
             IntPtr tmpStringPtr;
             global::System.SByte * tString;

@@ -18,11 +18,11 @@ namespace vtk {
             IntPtr nameHandle;
             sbyte* className;
             IntPtr instance = this.m_instance;
-            native = vtkInterpolatedVelocityField.vtkInterpolatedVelocityField__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkInterpolatedVelocityField__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
-            className = vtkObject.vtkObjectBase__GetClassName(((global::vtkObjectBase*)(native)));
+            className = vtkObjectBase__GetClassName(((global::vtkObjectBase*)(native)));
             nameHandle = ((IntPtr)(className));
             // PtrToStringAnsi copies the characters into a managed string; the native buffer is
             // not freed here.
@@ -39,7 +39,7 @@ namespace vtk {
             IntPtr resultHandle;
             global::vtkInterpolatedVelocityField* result;
             IntPtr instance = this.m_instance;
-            native = vtkInterpolatedVelocityField.vtkInterpolatedVelocityField__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkInterpolatedVelocityField__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -56,11 +56,11 @@ namespace vtk {
             global::vtkInterpolatedVelocityField* result;
             // A null o throws NullReferenceException here, before any cast is tried.
             IntPtr handle = o.GetNativePointer();
-            obj = vtkObject.vtkObject__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(handle.ToPointer())));
+            obj = vtkObject__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(handle.ToPointer())));
             if ((obj == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
-            result = vtkInterpolatedVelocityField.vtkInterpolatedVelocityField__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(obj)));
+            result = vtkInterpolatedVelocityField__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(obj)));
             resultHandle = ((IntPtr)(result));
             return new vtkInterpolatedVelocityField(resultHandle, false);
          }
@@ -74,7 +74,7 @@ namespace vtk {
          unsafe {
             global::vtkInterpolatedVelocityField* native;
             IntPtr instance = this.m_instance;
-            native = vtkInterpolatedVelocityField.vtkInterpolatedVelocityField__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkInterpolatedVelocityField__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -86,7 +86,7 @@ namespace vtk {
          unsafe {
             global::vtkInterpolatedVelocityField* native;
             IntPtr instance = this.m_instance;
-            native = vtkInterpolatedVelocityField.vtkInterpolatedVelocityField__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkInterpolatedVelocityField__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -98,7 +98,7 @@ namespace vtk {
          unsafe {
             global::vtkInterpolatedVelocityField* native;
             IntPtr instance = this.m_instance;
-            native = vtkInterpolatedVelocityField.vtkInterpolatedVelocityField__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkInterpolatedVelocityField__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -118,7 +118,7 @@ namespace vtk {
             IntPtr fieldNameHandle = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(fieldName);
             fieldNameChars = ((sbyte*)(fieldNameHandle.ToPointer()));
             instance = this.m_instance;
-            native = vtkInterpolatedVelocityField.vtkInterpolatedVelocityField__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkInterpolatedVelocityField__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }

@@ -18,11 +18,11 @@ namespace vtk {
             IntPtr nameHandle;
             sbyte* className;
             IntPtr instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
-            className = vtkObject.vtkObjectBase__GetClassName(((global::vtkObjectBase*)(native)));
+            className = vtkObjectBase__GetClassName(((global::vtkObjectBase*)(native)));
             nameHandle = ((IntPtr)(className));
             // PtrToStringAnsi copies into a managed string; the native characters are not freed
             // here.
@@ -39,7 +39,7 @@ namespace vtk {
             IntPtr resultHandle;
             global::vtkKdTree* result;
             IntPtr instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -56,11 +56,11 @@ namespace vtk {
             global::vtkKdTree* result;
             // A null o throws NullReferenceException here, before any cast.
             IntPtr handle = o.GetNativePointer();
-            obj = vtkObject.vtkObject__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(handle.ToPointer())));
+            obj = vtkObject__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(handle.ToPointer())));
             if ((obj == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
-            result = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(obj)));
+            result = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(obj)));
             resultHandle = ((IntPtr)(result));
             return new vtkKdTree(resultHandle, false);
          }
@@ -77,12 +77,12 @@ namespace vtk {
             global::vtkBSPCuts* cutsNative;
             IntPtr instance;
             IntPtr cutsHandle = cuts.GetNativePointer();
-            cutsNative = vtkBSPCuts.vtkBSPCuts__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(cutsHandle.ToPointer())));
+            cutsNative = vtkBSPCuts__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(cutsHandle.ToPointer())));
             if ((cutsNative == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -99,7 +99,7 @@ namespace vtk {
          unsafe {
             global::vtkKdTree* native;
             IntPtr instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -111,7 +111,7 @@ namespace vtk {
          unsafe {
             global::vtkKdTree* native;
             IntPtr instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -123,7 +123,7 @@ namespace vtk {
          unsafe {
             global::vtkKdTree* native;
             IntPtr instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -135,7 +135,7 @@ namespace vtk {
          unsafe {
             global::vtkKdTree* native;
             IntPtr instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -147,7 +147,7 @@ namespace vtk {
          unsafe {
             global::vtkKdTree* native;
             IntPtr instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -159,7 +159,7 @@ namespace vtk {
          unsafe {
             global::vtkKdTree* native;
             IntPtr instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -175,7 +175,7 @@ namespace vtk {
          unsafe {
             global::vtkKdTree* native;
             IntPtr instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -190,7 +190,7 @@ namespace vtk {
          unsafe {
             global::vtkKdTree* native;
             IntPtr instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -208,7 +208,7 @@ namespace vtk {
             IntPtr resultHandle;
             global::vtkDataSet* result;
             IntPtr instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -230,12 +230,12 @@ namespace vtk {
             global::vtkDataSet* setNative;
             IntPtr instance;
             IntPtr setHandle = set.GetNativePointer();
-            setNative = vtkDataSet.vtkDataSet__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(setHandle.ToPointer())));
+            setNative = vtkDataSet__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(setHandle.ToPointer())));
             if ((setNative == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -251,7 +251,7 @@ namespace vtk {
          unsafe {
             global::vtkKdTree* native;
             IntPtr instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -263,7 +263,7 @@ namespace vtk {
          unsafe {
             global::vtkKdTree* native;
             IntPtr instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -278,7 +278,7 @@ namespace vtk {
          unsafe {
             global::vtkKdTree* native;
             IntPtr instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -294,7 +294,7 @@ namespace vtk {
          unsafe {
             global::vtkKdTree* native;
             IntPtr instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -310,7 +310,7 @@ namespace vtk {
          unsafe {
             global::vtkKdTree* native;
             IntPtr instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -328,7 +328,7 @@ namespace vtk {
             IntPtr resultHandle;
             global::vtkIdList* result;
             IntPtr instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -348,7 +348,7 @@ namespace vtk {
             IntPtr resultHandle;
             global::vtkIdList* result;
             IntPtr instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -375,22 +375,22 @@ namespace vtk {
             // The order is regions, then both output lists, then this instance. Every check runs
             // before the native call, so a failed conversion leaves both output lists unmodified.
             IntPtr regionsHandle = regions.GetNativePointer();
-            regionsNative = vtkIntArray.vtkIntArray__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(regionsHandle.ToPointer())));
+            regionsNative = vtkIntArray__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(regionsHandle.ToPointer())));
             if ((regionsNative == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             inRegionHandle = inRegionCells.GetNativePointer();
-            inRegionNative = vtkIdList.vtkIdList__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(inRegionHandle.ToPointer())));
+            inRegionNative = vtkIdList__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(inRegionHandle.ToPointer())));
             if ((inRegionNative == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             boundaryHandle = onBoundaryCells.GetNativePointer();
-            boundaryNative = vtkIdList.vtkIdList__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(boundaryHandle.ToPointer())));
+            boundaryNative = vtkIdList__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(boundaryHandle.ToPointer())));
             if ((boundaryNative == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -414,29 +414,29 @@ namespace vtk {
             IntPtr inRegionHandle;
             IntPtr setHandle;
             IntPtr regionsHandle = regions.GetNativePointer();
-            regionsNative = vtkIntArray.vtkIntArray__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(regionsHandle.ToPointer())));
+            regionsNative = vtkIntArray__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(regionsHandle.ToPointer())));
             if ((regionsNative == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             // A null set throws NullReferenceException here, after regions has already been
             // converted but before any list is touched.
             setHandle = set.GetNativePointer();
-            setNative = vtkDataSet.vtkDataSet__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(setHandle.ToPointer())));
+            setNative = vtkDataSet__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(setHandle.ToPointer())));
             if ((setNative == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             inRegionHandle = inRegionCells.GetNativePointer();
-            inRegionNative = vtkIdList.vtkIdList__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(inRegionHandle.ToPointer())));
+            inRegionNative = vtkIdList__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(inRegionHandle.ToPointer())));
             if ((inRegionNative == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             boundaryHandle = onBoundaryCells.GetNativePointer();
-            boundaryNative = vtkIdList.vtkIdList__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(boundaryHandle.ToPointer())));
+            boundaryNative = vtkIdList__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(boundaryHandle.ToPointer())));
             if ((boundaryNative == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -458,22 +458,22 @@ namespace vtk {
             IntPtr boundaryHandle;
             IntPtr inRegionHandle;
             IntPtr regionsHandle = regions.GetNativePointer();
-            regionsNative = vtkIntArray.vtkIntArray__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(regionsHandle.ToPointer())));
+            regionsNative = vtkIntArray__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(regionsHandle.ToPointer())));
             if ((regionsNative == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             inRegionHandle = inRegionCells.GetNativePointer();
-            inRegionNative = vtkIdList.vtkIdList__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(inRegionHandle.ToPointer())));
+            inRegionNative = vtkIdList__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(inRegionHandle.ToPointer())));
             if ((inRegionNative == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             boundaryHandle = onBoundaryCells.GetNativePointer();
-            boundaryNative = vtkIdList.vtkIdList__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(boundaryHandle.ToPointer())));
+            boundaryNative = vtkIdList__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(boundaryHandle.ToPointer())));
             if ((boundaryNative == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -489,7 +489,7 @@ namespace vtk {
          unsafe {
             global::vtkKdTree* native;
             IntPtr instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -504,7 +504,7 @@ namespace vtk {
          unsafe {
             global::vtkKdTree* native;
             IntPtr instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -519,12 +519,12 @@ namespace vtk {
             IntPtr instance;
             // The set is converted before the instance; a null set throws NullReferenceException.
             IntPtr setHandle = set.GetNativePointer();
-            setNative = vtkDataSet.vtkDataSet__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(setHandle.ToPointer())));
+            setNative = vtkDataSet__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(setHandle.ToPointer())));
             if ((setNative == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -539,7 +539,7 @@ namespace vtk {
          unsafe {
             global::vtkKdTree* native;
             IntPtr instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -558,12 +558,12 @@ namespace vtk {
             IntPtr instance;
             // A null ptArray throws NullReferenceException here; the native build is not started.
             IntPtr pointsHandle = ptArray.GetNativePointer();
-            pointsNative = vtkPoints.vtkPoints__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(pointsHandle.ToPointer())));
+            pointsNative = vtkPoints__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(pointsHandle.ToPointer())));
             if ((pointsNative == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -578,12 +578,12 @@ namespace vtk {
             IntPtr instance;
             // A null pointset throws NullReferenceException here; the native build is not started.
             IntPtr pointSetHandle = pointset.GetNativePointer();
-            pointSetNative = vtkPointSet.vtkPointSet__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(pointSetHandle.ToPointer())));
+            pointSetNative = vtkPointSet__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(pointSetHandle.ToPointer())));
             if ((pointSetNative == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -601,7 +601,7 @@ namespace vtk {
             IntPtr resultHandle;
             global::vtkIdTypeArray* result;
             IntPtr instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -618,7 +618,7 @@ namespace vtk {
          unsafe {
             global::vtkKdTree* native;
             IntPtr instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -635,7 +635,7 @@ namespace vtk {
             IntPtr resultHandle;
             global::vtkIdTypeArray* result;
             IntPtr instance = this.m_instance;
-            native = vtkKdTree.vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkKdTree__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -655,7 +655,7 @@ namespace vtk {
             IntPtr resultHandle;
             global::vtkKdNode* result;
             IntPtr nodeHandle = kd.GetNativePointer();
-            nodeNative = vtkKdNode.vtkKdNode__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(nodeHandle.ToPointer())));
+            nodeNative = vtkKdNode__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(nodeHandle.ToPointer())));
             if ((nodeNative == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }

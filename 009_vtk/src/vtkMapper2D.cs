@@ -11,7 +11,7 @@ namespace vtk {
         /// a handle that does not resolve throws ApplicationException instead of reaching native
         /// code.
         /// </summary>
-        public override unsafe string GetClassName() {
+        public new unsafe string GetClassName() {
             global::vtkMapper2D* mappingInstance;
             IntPtr tmpStringPtr;
             global::System.SByte * tString;

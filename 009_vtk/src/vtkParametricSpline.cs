@@ -3,7 +3,7 @@ namespace vtk {
   using System;
   using System.Runtime.InteropServices;
 
-  public partial class vtkParametricSpline : vtkParametricFunction {
+  public unsafe partial class vtkParametricSpline : vtkParametricFunction {
     public string GetClassName() {
       IntPtr cPtr = vtkParametricSpline_GetClassName_18(vtkParametricSpline_SWIG_0(swigCPtr));
       return Marshal.PtrToStringAnsi(cPtr);

@@ -3,7 +3,7 @@ namespace vtk {
   using System;
   using System.Runtime.InteropServices;
 
-  public partial class vtkPassInputTypeAlgorithm : vtkAlgorithm {
+  public unsafe partial class vtkPassInputTypeAlgorithm : vtkAlgorithm {
     public string GetClassName() {
       IntPtr cPtr = vtkPassInputTypeAlgorithm_GetClassName_28(vtkPassInputTypeAlgorithm_SWIG_0(swigCPtr));
       return Marshal.PtrToStringAnsi(cPtr);

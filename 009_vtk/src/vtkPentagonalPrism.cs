@@ -3,7 +3,7 @@ namespace vtk {
   using System;
   using System.Runtime.InteropServices;
 
-  public partial class vtkPentagonalPrism : vtkCell3D {
+  public unsafe partial class vtkPentagonalPrism : vtkCell3D {
     public string GetClassName() {
       IntPtr cPtr = vtkPentagonalPrism_GetClassName_12(vtkPentagonalPrism_SWIG_0(swigCPtr));
       return Marshal.PtrToStringAnsi(cPtr);

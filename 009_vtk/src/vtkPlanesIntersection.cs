@@ -18,11 +18,11 @@ namespace vtk {
             IntPtr nameHandle;
             sbyte* className;
             IntPtr instance = this.m_instance;
-            native = vtkPlanesIntersection.vtkPlanesIntersection__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkPlanesIntersection__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
-            className = vtkObject.vtkObjectBase__GetClassName(((global::vtkObjectBase*)(native)));
+            className = vtkObjectBase__GetClassName(((global::vtkObjectBase*)(native)));
             nameHandle = ((IntPtr)(className));
             // The managed string is a copy; the native characters are not freed here.
             return System.Runtime.InteropServices.Marshal.PtrToStringAnsi(nameHandle);
@@ -38,7 +38,7 @@ namespace vtk {
             IntPtr resultHandle;
             global::vtkPlanesIntersection* result;
             IntPtr instance = this.m_instance;
-            native = vtkPlanesIntersection.vtkPlanesIntersection__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkPlanesIntersection__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -55,11 +55,11 @@ namespace vtk {
             global::vtkPlanesIntersection* result;
             // A null o throws NullReferenceException at GetNativePointer, before any cast.
             IntPtr handle = o.GetNativePointer();
-            obj = vtkObject.vtkObject__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(handle.ToPointer())));
+            obj = vtkObject__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(handle.ToPointer())));
             if ((obj == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
-            result = vtkPlanesIntersection.vtkPlanesIntersection__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(obj)));
+            result = vtkPlanesIntersection__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(obj)));
             resultHandle = ((IntPtr)(result));
             return new vtkPlanesIntersection(resultHandle, false);
          }
@@ -77,12 +77,12 @@ namespace vtk {
             // A null pts throws NullReferenceException here, and native SetRegionVertices is not
             // reached.
             IntPtr ptsHandle = pts.GetNativePointer();
-            ptsNative = vtkPoints.vtkPoints__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(ptsHandle.ToPointer())));
+            ptsNative = vtkPoints__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(ptsHandle.ToPointer())));
             if ((ptsNative == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             instance = this.m_instance;
-            native = vtkPlanesIntersection.vtkPlanesIntersection__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkPlanesIntersection__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -94,7 +94,7 @@ namespace vtk {
          unsafe {
             global::vtkPlanesIntersection* native;
             IntPtr instance = this.m_instance;
-            native = vtkPlanesIntersection.vtkPlanesIntersection__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkPlanesIntersection__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -112,12 +112,12 @@ namespace vtk {
             global::vtkPoints* regionNative;
             IntPtr instance;
             IntPtr regionHandle = R.GetNativePointer();
-            regionNative = vtkPoints.vtkPoints__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(regionHandle.ToPointer())));
+            regionNative = vtkPoints__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(regionHandle.ToPointer())));
             if ((regionNative == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             instance = this.m_instance;
-            native = vtkPlanesIntersection.vtkPlanesIntersection__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
+            native = vtkPlanesIntersection__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(instance.ToPointer())));
             if ((native == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
@@ -135,7 +135,7 @@ namespace vtk {
             IntPtr resultHandle;
             global::vtkPlanesIntersection* result;
             IntPtr cellHandle = cell.GetNativePointer();
-            cellNative = vtkCell.vtkCell__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(cellHandle.ToPointer())));
+            cellNative = vtkCell__readonlyinstanceptr__to__ptr(((global::vtkObjectBase*)(cellHandle.ToPointer())));
             if ((cellNative == null)) {
                throw new System.ApplicationException("Could not downcast pointer to native class.");
             }

@@ -3,7 +3,7 @@ namespace vtk {
   using System;
   using System.Runtime.InteropServices;
 
-  public partial class vtkTable : vtkDataObject {
+  public unsafe partial class vtkTable : vtkDataObject {
     public string GetClassName() {
       IntPtr cPtr = vtkTable_GetClassName_313(vtkTable_SWIG_0(swigCPtr));
       return Marshal.PtrToStringAnsi(cPtr);

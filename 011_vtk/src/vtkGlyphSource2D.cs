@@ -9,7 +9,7 @@ namespace vtk{
 /// after a failed downcast.
 /// </summary>
 public class vtkGlyphSource2D : vtkPolyDataAlgorithm {
-  public override string GetClassName() {
+  public new string GetClassName() {
    unsafe {
    global::vtkGlyphSource2D* cppReturn = Module1.aop(((global::vtkObjectBase*)(m_instance.ToPointer())));
   if (null == cppReturn) {

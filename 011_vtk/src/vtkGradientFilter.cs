@@ -8,7 +8,7 @@ namespace vtk{
 /// Module1.apf and throws before any native call when that gives null.
 /// </summary>
 public class vtkGradientFilter : vtkDataSetAlgorithm {
-  public override string GetClassName() {
+  public new string GetClassName() {
    unsafe {
    global::vtkGradientFilter* cppReturn = Module1.apf(((global::vtkObjectBase*)(m_instance.ToPointer())));
   if (null == cppReturn) {

@@ -8,7 +8,7 @@ namespace vtk{
 /// and a null result throws ApplicationException before any native work.
 /// </summary>
 public class vtkGraphLayoutFilter : vtkPolyDataAlgorithm {
-  public override string GetClassName() {
+  public new string GetClassName() {
    unsafe {
    global::vtkGraphLayoutFilter* cppReturn = Module1.apk(((global::vtkObjectBase*)(m_instance.ToPointer())));
   if (null == cppReturn) {

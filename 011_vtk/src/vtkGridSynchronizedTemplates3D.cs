@@ -8,7 +8,7 @@ namespace vtk{
 /// pointer through Module1.apn and throws ApplicationException on null, before any native call.
 /// </summary>
 public class vtkGridSynchronizedTemplates3D : vtkPolyDataAlgorithm {
-  public override string GetClassName() {
+  public new string GetClassName() {
    unsafe {
    global::vtkGridSynchronizedTemplates3D* cppReturn = Module1.apn(((global::vtkObjectBase*)(m_instance.ToPointer())));
   if (null == cppReturn) {

@@ -8,7 +8,7 @@ namespace vtk{
 /// ApplicationException when that yields null, so no native call follows a failed downcast.
 /// </summary>
 public class vtkHedgeHog : vtkPolyDataAlgorithm {
-  public override string GetClassName() {
+  public new string GetClassName() {
    unsafe {
    global::vtkHedgeHog* cppReturn = Module1.apy(((global::vtkObjectBase*)(m_instance.ToPointer())));
   if (null == cppReturn) {

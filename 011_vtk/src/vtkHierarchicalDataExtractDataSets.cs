@@ -9,7 +9,7 @@ namespace vtk{
 /// before native work when that gives null.
 /// </summary>
 public class vtkHierarchicalDataExtractDataSets : vtkExtractDataSets {
-  public override string GetClassName() {
+  public new string GetClassName() {
    unsafe {
    global::vtkHierarchicalDataExtractDataSets* cppReturn = Module1.aqe(((global::vtkObjectBase*)(m_instance.ToPointer())));
   if (null == cppReturn) {

@@ -8,7 +8,7 @@ namespace vtk{
 /// Each member downcasts through Module1.aqh and throws ApplicationException on a null result.
 /// </summary>
 public class vtkHierarchicalDataExtractLevel : vtkExtractLevel {
-  public override string GetClassName() {
+  public new string GetClassName() {
    unsafe {
    global::vtkHierarchicalDataExtractLevel* cppReturn = Module1.aqh(((global::vtkObjectBase*)(m_instance.ToPointer())));
   if (null == cppReturn) {

@@ -9,7 +9,7 @@ namespace vtk{
 /// ApplicationException on null, before any native call.
 /// </summary>
 public class vtkLevelIdScalars : vtkHierarchicalBoxDataSetAlgorithm {
-  public override string GetClassName() {
+  public new string GetClassName() {
    unsafe {
    global::vtkLevelIdScalars* cppReturn = Module1.axc(((global::vtkObjectBase*)(m_instance.ToPointer())));
   if (null == cppReturn) {

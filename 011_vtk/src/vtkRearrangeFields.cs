@@ -8,7 +8,7 @@ using System.Runtime.InteropServices;
 /// pointer through GetNativeInstance. A wrapper bound to an object of another type therefore fails
 /// with ApplicationException at call time instead of passing a mistyped pointer to the native side.
 /// </summary>
-public class vtkRearrangeFields : vtkDataSetAlgorithm {
+public partial class vtkRearrangeFields : vtkDataSetAlgorithm {
   /// <summary>
   /// Runs the native downcast on every call rather than caching it. A zero result means m_instance
   /// is not of this native type.

@@ -7,7 +7,7 @@ using System.Runtime.InteropServices;
 /// Wrapper over a native rectangular button source. It adds nothing beyond the type check, creation
 /// and disposal shown here.
 /// </summary>
-public class vtkRectangularButtonSource : vtkButtonSource {
+public partial class vtkRectangularButtonSource : vtkButtonSource {
   /// <summary>
   /// Re-checked on every call. Throws ApplicationException when the native object is not of this
   /// type.

@@ -7,7 +7,7 @@ using System.Runtime.InteropServices;
 /// Wrapper over a native clip filter for rectilinear grids. The extent setters forward their
 /// arguments unchecked, and any range checking happens natively.
 /// </summary>
-public class vtkRectilinearGridClip : vtkRectilinearGridAlgorithm {
+public partial class vtkRectilinearGridClip : vtkRectilinearGridAlgorithm {
   /// <summary>
   /// Downcast is repeated on every call. A zero result raises ApplicationException instead of
   /// reaching the native setters.

@@ -7,7 +7,7 @@ using System.Runtime.InteropServices;
 /// Wrapper over a native filter that turns a rectilinear grid into polygonal data. Its only setting
 /// here is the index extent.
 /// </summary>
-public class vtkRectilinearGridGeometryFilter : vtkPolyDataAlgorithm {
+public partial class vtkRectilinearGridGeometryFilter : vtkPolyDataAlgorithm {
   private IntPtr GetNativeInstance() {
     IntPtr native = vtkRectilinearGridGeometryFilter_SafeDownCast_84(m_instance);
     if (native == IntPtr.Zero) {

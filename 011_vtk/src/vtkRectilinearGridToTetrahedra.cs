@@ -7,7 +7,7 @@ using System.Runtime.InteropServices;
 /// Wrapper over a native filter that splits rectilinear grid cells into tetrahedra and yields an
 /// unstructured grid.
 /// </summary>
-public class vtkRectilinearGridToTetrahedra : vtkUnstructuredGridAlgorithm {
+public partial class vtkRectilinearGridToTetrahedra : vtkUnstructuredGridAlgorithm {
   /// <summary>
   /// Downcast is repeated on every call. A wrong native type throws ApplicationException instead of
   /// reaching the native setters.

@@ -7,7 +7,7 @@ using System.Runtime.InteropServices;
 /// Wrapper over a native contour filter for rectilinear grids. Contour values are stored and
 /// validated natively, not in this class.
 /// </summary>
-public class vtkRectilinearSynchronizedTemplates : vtkPolyDataAlgorithm {
+public partial class vtkRectilinearSynchronizedTemplates : vtkPolyDataAlgorithm {
   /// <summary>
   /// Downcast is repeated on every call. A wrong native type throws ApplicationException instead of
   /// reaching the contour setters.

@@ -5,7 +5,7 @@ namespace vtk{
 /// Every setting lives on the native object, because this wrapper holds no managed state beyond
 /// what the base class keeps.
 /// </summary>
-public class vtkRecursiveDividingCubes : vtkPolyDataAlgorithm
+public unsafe class vtkRecursiveDividingCubes : vtkPolyDataAlgorithm
 {
   public new string GetClassName()
   {

@@ -5,7 +5,7 @@ namespace vtk{
 /// This class derives from vtkDataObjectAlgorithm, unlike the poly-data filters beside it, so its
 /// output type is not fixed by this class.
 /// </summary>
-public class vtkReflectionFilter : vtkDataObjectAlgorithm
+public unsafe class vtkReflectionFilter : vtkDataObjectAlgorithm
 {
   public new string GetClassName()
   {

@@ -5,7 +5,7 @@ namespace vtk{
 /// This is a source that generates the polygon itself, so no input connection is needed before it
 /// updates.
 /// </summary>
-public class vtkRegularPolygonSource : vtkPolyDataAlgorithm
+public unsafe class vtkRegularPolygonSource : vtkPolyDataAlgorithm
 {
   public new string GetClassName()
   {

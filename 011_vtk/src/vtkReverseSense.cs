@@ -1,7 +1,7 @@
 using System;
 using System.Runtime.InteropServices;
 namespace vtk{
-public class vtkReverseSense : vtkPolyDataAlgorithm
+public unsafe class vtkReverseSense : vtkPolyDataAlgorithm
 {
   public new string GetClassName()
   {

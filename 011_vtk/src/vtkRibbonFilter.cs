@@ -1,7 +1,7 @@
 using System;
 using System.Runtime.InteropServices;
 namespace vtk{
-public class vtkRibbonFilter : vtkPolyDataAlgorithm
+public unsafe class vtkRibbonFilter : vtkPolyDataAlgorithm
 {
   public new string GetClassName()
   {

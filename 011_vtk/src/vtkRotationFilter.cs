@@ -4,7 +4,7 @@ namespace vtk{
 /// <summary>
 /// This class derives from vtkUnstructuredGridAlgorithm, so its output is an unstructured grid.
 /// </summary>
-public class vtkRotationFilter : vtkUnstructuredGridAlgorithm
+public unsafe class vtkRotationFilter : vtkUnstructuredGridAlgorithm
 {
   public new string GetClassName()
   {

@@ -5,7 +5,7 @@ namespace vtk{
 /// All sweep settings are held by the native object, because this wrapper adds no members of its
 /// own.
 /// </summary>
-public class vtkRotationalExtrusionFilter : vtkPolyDataAlgorithm
+public unsafe class vtkRotationalExtrusionFilter : vtkPolyDataAlgorithm
 {
   public new string GetClassName()
   {

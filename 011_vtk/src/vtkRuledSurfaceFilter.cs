@@ -1,7 +1,7 @@
 using System;
 using System.Runtime.InteropServices;
 namespace vtk{
-public class vtkRuledSurfaceFilter : vtkPolyDataAlgorithm
+public unsafe class vtkRuledSurfaceFilter : vtkPolyDataAlgorithm
 {
   public new string GetClassName()
   {

@@ -600,7 +600,7 @@ namespace vtk
 			{
 				if (!flag)
 				{
-					base.Dispose(disposing: true);
+					base.Dispose(true);
 				}
 			}
 		}
@@ -629,11 +629,11 @@ namespace vtk
 		{
 			if (disposing)
 			{
-				base.Dispose(disposing: true);
+				base.Dispose(true);
 			}
 			else
 			{
-				base.Dispose(disposing: false);
+				base.Dispose(false);
 			}
 		}
 	}

@@ -61,7 +61,7 @@ namespace vtk
 			{
 				if (!flag)
 				{
-					base.Dispose(disposing: true);
+					base.Dispose(true);
 				}
 			}
 		}
@@ -83,11 +83,11 @@ namespace vtk
 		{
 			if (disposing)
 			{
-				base.Dispose(disposing: true);
+				base.Dispose(true);
 			}
 			else
 			{
-				base.Dispose(disposing: false);
+				base.Dispose(false);
 			}
 		}
 	}

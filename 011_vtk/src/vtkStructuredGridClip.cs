@@ -100,7 +100,7 @@ namespace vtk
 			{
 				if (!flag)
 				{
-					base.Dispose(disposing: true);
+					base.Dispose(true);
 				}
 			}
 		}
@@ -122,11 +122,11 @@ namespace vtk
 		{
 			if (disposing)
 			{
-				base.Dispose(disposing: true);
+				base.Dispose(true);
 			}
 			else
 			{
-				base.Dispose(disposing: false);
+				base.Dispose(false);
 			}
 		}
 	}

@@ -74,7 +74,7 @@ namespace vtk
 			{
 				if (!flag)
 				{
-					base.Dispose(disposing: true);
+					base.Dispose(true);
 				}
 			}
 		}
@@ -96,11 +96,11 @@ namespace vtk
 		{
 			if (disposing)
 			{
-				base.Dispose(disposing: true);
+				base.Dispose(true);
 			}
 			else
 			{
-				base.Dispose(disposing: false);
+				base.Dispose(false);
 			}
 		}
 	}

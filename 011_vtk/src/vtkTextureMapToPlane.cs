@@ -23,7 +23,7 @@ namespace vtk
 			// the wrapper holds no object of this type, so the call throws ApplicationException
 			// rather than passing null on.
 			global::vtkTextureMapToPlane* __this__=Module1.vtkTextureMapToPlane_SafeDownCast_111_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -39,7 +39,7 @@ namespace vtk
 		 public unsafe  vtkTextureMapToPlane NewInstance()
 		 {
 			global::vtkTextureMapToPlane* __this__=Module1.vtkTextureMapToPlane_SafeDownCast_111_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -54,7 +54,7 @@ namespace vtk
 			// A null o throws NullReferenceException here, before any native call is made.
 			global::vtkObjectBase* __arg0__=(global::vtkObjectBase*)o.GetNativePointer().ToPointer();
 			global::vtkObject* __pRetVal__ = Module1.vtkObject_SafeDownCast_111_1(__arg0__);
-			if(0 == (IntPtr)__pRetVal__)
+			if(IntPtr.Zero == (IntPtr)__pRetVal__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}

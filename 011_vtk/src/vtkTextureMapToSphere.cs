@@ -22,7 +22,7 @@ namespace vtk
 			// The native object is looked up on every call. If the downcast fails,
 			// ApplicationException is thrown before any other native call.
 			global::vtkTextureMapToSphere* __this__=Module1.vtkTextureMapToSphere_SafeDownCast_112_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -37,7 +37,7 @@ namespace vtk
 		 public unsafe  vtkTextureMapToSphere NewInstance()
 		 {
 			global::vtkTextureMapToSphere* __this__=Module1.vtkTextureMapToSphere_SafeDownCast_112_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -52,7 +52,7 @@ namespace vtk
 			// Calling with a null o fails with NullReferenceException at GetNativePointer.
 			global::vtkObjectBase* __arg0__=(global::vtkObjectBase*)o.GetNativePointer().ToPointer();
 			global::vtkObject* __pRetVal__ = Module1.vtkObject_SafeDownCast_112_1(__arg0__);
-			if(0 == (IntPtr)__pRetVal__)
+			if(IntPtr.Zero == (IntPtr)__pRetVal__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}

@@ -20,7 +20,7 @@ namespace vtk
 			// Every member repeats this downcast. A wrapper whose pointer is not a vtkThreshold
 			// throws ApplicationException instead of calling native code with null.
 			global::vtkThreshold* __this__=Module1.vtkThreshold_SafeDownCast_124_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -36,7 +36,7 @@ namespace vtk
 		 public unsafe  vtkThreshold NewInstance()
 		 {
 			global::vtkThreshold* __this__=Module1.vtkThreshold_SafeDownCast_124_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -55,7 +55,7 @@ namespace vtk
 			// This is a two-step cast. The vtkObject cast throws on failure, and its result is
 			// then narrowed to vtkThreshold.
 			global::vtkObject* __pRetVal__ = Module1.vtkObject_SafeDownCast_124_1(__arg0__);
-			if(0 == (IntPtr)__pRetVal__)
+			if(IntPtr.Zero == (IntPtr)__pRetVal__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -71,7 +71,7 @@ namespace vtk
 		 public unsafe void  ThresholdByLower(double lower)
 		 {
 			global::vtkThreshold* __this__=Module1.vtkThreshold_SafeDownCast_124_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -82,7 +82,7 @@ namespace vtk
 		 public unsafe void  ThresholdByUpper(double upper)
 		 {
 			global::vtkThreshold* __this__=Module1.vtkThreshold_SafeDownCast_124_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -97,7 +97,7 @@ namespace vtk
 		 public unsafe void  ThresholdBetween(double lower,double upper)
 		 {
 			global::vtkThreshold* __this__=Module1.vtkThreshold_SafeDownCast_124_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -112,7 +112,7 @@ namespace vtk
 		 public unsafe void  SetAttributeModeToDefault()
 		 {
 			global::vtkThreshold* __this__=Module1.vtkThreshold_SafeDownCast_124_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -123,7 +123,7 @@ namespace vtk
 		 public unsafe void  SetAttributeModeToUsePointData()
 		 {
 			global::vtkThreshold* __this__=Module1.vtkThreshold_SafeDownCast_124_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -134,7 +134,7 @@ namespace vtk
 		 public unsafe void  SetAttributeModeToUseCellData()
 		 {
 			global::vtkThreshold* __this__=Module1.vtkThreshold_SafeDownCast_124_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -148,7 +148,7 @@ namespace vtk
 		 public unsafe string GetAttributeModeAsString()
 		 {
 			global::vtkThreshold* __this__=Module1.vtkThreshold_SafeDownCast_124_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -166,7 +166,7 @@ namespace vtk
 		 public unsafe void  SetComponentModeToUseSelected()
 		 {
 			global::vtkThreshold* __this__=Module1.vtkThreshold_SafeDownCast_124_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -177,7 +177,7 @@ namespace vtk
 		 public unsafe void  SetComponentModeToUseAll()
 		 {
 			global::vtkThreshold* __this__=Module1.vtkThreshold_SafeDownCast_124_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -188,7 +188,7 @@ namespace vtk
 		 public unsafe void  SetComponentModeToUseAny()
 		 {
 			global::vtkThreshold* __this__=Module1.vtkThreshold_SafeDownCast_124_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -199,7 +199,7 @@ namespace vtk
 		 public unsafe string GetComponentModeAsString()
 		 {
 			global::vtkThreshold* __this__=Module1.vtkThreshold_SafeDownCast_124_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -217,7 +217,7 @@ namespace vtk
 		 public unsafe void  SetPointsDataTypeToDouble()
 		 {
 			global::vtkThreshold* __this__=Module1.vtkThreshold_SafeDownCast_124_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -228,7 +228,7 @@ namespace vtk
 		 public unsafe void  SetPointsDataTypeToFloat()
 		 {
 			global::vtkThreshold* __this__=Module1.vtkThreshold_SafeDownCast_124_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}

@@ -20,7 +20,7 @@ namespace vtk
 			// A failed downcast throws ApplicationException, so no native call is made with a null
 			// object.
 			global::vtkThresholdPoints* __this__=Module1.vtkThresholdPoints_SafeDownCast_125_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -35,7 +35,7 @@ namespace vtk
 		 public unsafe  vtkThresholdPoints NewInstance()
 		 {
 			global::vtkThresholdPoints* __this__=Module1.vtkThresholdPoints_SafeDownCast_125_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -51,7 +51,7 @@ namespace vtk
 			// ApplicationException.
 			global::vtkObjectBase* __arg0__=(global::vtkObjectBase*)o.GetNativePointer().ToPointer();
 			global::vtkObject* __pRetVal__ = Module1.vtkObject_SafeDownCast_125_1(__arg0__);
-			if(0 == (IntPtr)__pRetVal__)
+			if(IntPtr.Zero == (IntPtr)__pRetVal__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -67,7 +67,7 @@ namespace vtk
 		 public unsafe void  ThresholdByLower(double lower)
 		 {
 			global::vtkThresholdPoints* __this__=Module1.vtkThresholdPoints_SafeDownCast_125_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -78,7 +78,7 @@ namespace vtk
 		 public unsafe void  ThresholdByUpper(double upper)
 		 {
 			global::vtkThresholdPoints* __this__=Module1.vtkThresholdPoints_SafeDownCast_125_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -93,7 +93,7 @@ namespace vtk
 		 public unsafe void  ThresholdBetween(double lower,double upper)
 		 {
 			global::vtkThresholdPoints* __this__=Module1.vtkThresholdPoints_SafeDownCast_125_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}

@@ -22,7 +22,7 @@ namespace vtk
 			// Each call resolves the native object again. A failed downcast throws
 			// ApplicationException rather than calling through a null pointer.
 			global::vtkThresholdTextureCoords* __this__=Module1.vtkThresholdTextureCoords_SafeDownCast_126_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -38,7 +38,7 @@ namespace vtk
 		 public unsafe  vtkThresholdTextureCoords NewInstance()
 		 {
 			global::vtkThresholdTextureCoords* __this__=Module1.vtkThresholdTextureCoords_SafeDownCast_126_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -54,7 +54,7 @@ namespace vtk
 			// throws NullReferenceException before that.
 			global::vtkObjectBase* __arg0__=(global::vtkObjectBase*)o.GetNativePointer().ToPointer();
 			global::vtkObject* __pRetVal__ = Module1.vtkObject_SafeDownCast_126_1(__arg0__);
-			if(0 == (IntPtr)__pRetVal__)
+			if(IntPtr.Zero == (IntPtr)__pRetVal__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -70,7 +70,7 @@ namespace vtk
 		 public unsafe void  ThresholdByLower(double lower)
 		 {
 			global::vtkThresholdTextureCoords* __this__=Module1.vtkThresholdTextureCoords_SafeDownCast_126_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -81,7 +81,7 @@ namespace vtk
 		 public unsafe void  ThresholdByUpper(double upper)
 		 {
 			global::vtkThresholdTextureCoords* __this__=Module1.vtkThresholdTextureCoords_SafeDownCast_126_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -96,7 +96,7 @@ namespace vtk
 		 public unsafe void  ThresholdBetween(double lower,double upper)
 		 {
 			global::vtkThresholdTextureCoords* __this__=Module1.vtkThresholdTextureCoords_SafeDownCast_126_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}

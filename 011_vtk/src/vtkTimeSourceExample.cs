@@ -17,7 +17,7 @@ namespace vtk
 			// The downcast is repeated on every call. A null result throws ApplicationException
 			// before the class name is read.
 			global::vtkTimeSourceExample* __this__=Module1.vtkTimeSourceExample_SafeDownCast_127_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -32,7 +32,7 @@ namespace vtk
 		 public unsafe  vtkTimeSourceExample NewInstance()
 		 {
 			global::vtkTimeSourceExample* __this__=Module1.vtkTimeSourceExample_SafeDownCast_127_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -47,7 +47,7 @@ namespace vtk
 			// A null o throws NullReferenceException before the native cast.
 			global::vtkObjectBase* __arg0__=(global::vtkObjectBase*)o.GetNativePointer().ToPointer();
 			global::vtkObject* __pRetVal__ = Module1.vtkObject_SafeDownCast_127_1(__arg0__);
-			if(0 == (IntPtr)__pRetVal__)
+			if(IntPtr.Zero == (IntPtr)__pRetVal__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}

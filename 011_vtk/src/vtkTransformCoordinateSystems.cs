@@ -17,7 +17,7 @@ namespace vtk
 			// A failed downcast throws ApplicationException, so native code never receives a null
 			// filter.
 			global::vtkTransformCoordinateSystems* __this__=Module1.vtkTransformCoordinateSystems_SafeDownCast_128_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -32,7 +32,7 @@ namespace vtk
 		 public unsafe  vtkTransformCoordinateSystems NewInstance()
 		 {
 			global::vtkTransformCoordinateSystems* __this__=Module1.vtkTransformCoordinateSystems_SafeDownCast_128_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -47,7 +47,7 @@ namespace vtk
 			// A null o throws NullReferenceException at GetNativePointer, before any native call.
 			global::vtkObjectBase* __arg0__=(global::vtkObjectBase*)o.GetNativePointer().ToPointer();
 			global::vtkObject* __pRetVal__ = Module1.vtkObject_SafeDownCast_128_1(__arg0__);
-			if(0 == (IntPtr)__pRetVal__)
+			if(IntPtr.Zero == (IntPtr)__pRetVal__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -64,7 +64,7 @@ namespace vtk
 		 public unsafe void  SetInputCoordinateSystemToDisplay()
 		 {
 			global::vtkTransformCoordinateSystems* __this__=Module1.vtkTransformCoordinateSystems_SafeDownCast_128_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -75,7 +75,7 @@ namespace vtk
 		 public unsafe void  SetInputCoordinateSystemToViewport()
 		 {
 			global::vtkTransformCoordinateSystems* __this__=Module1.vtkTransformCoordinateSystems_SafeDownCast_128_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -86,7 +86,7 @@ namespace vtk
 		 public unsafe void  SetInputCoordinateSystemToWorld()
 		 {
 			global::vtkTransformCoordinateSystems* __this__=Module1.vtkTransformCoordinateSystems_SafeDownCast_128_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -100,7 +100,7 @@ namespace vtk
 		 public unsafe void  SetOutputCoordinateSystemToDisplay()
 		 {
 			global::vtkTransformCoordinateSystems* __this__=Module1.vtkTransformCoordinateSystems_SafeDownCast_128_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -111,7 +111,7 @@ namespace vtk
 		 public unsafe void  SetOutputCoordinateSystemToViewport()
 		 {
 			global::vtkTransformCoordinateSystems* __this__=Module1.vtkTransformCoordinateSystems_SafeDownCast_128_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -122,7 +122,7 @@ namespace vtk
 		 public unsafe void  SetOutputCoordinateSystemToWorld()
 		 {
 			global::vtkTransformCoordinateSystems* __this__=Module1.vtkTransformCoordinateSystems_SafeDownCast_128_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
@@ -136,13 +136,13 @@ namespace vtk
 			// touching the filter. A null viewport throws NullReferenceException at
 			// GetNativePointer.
 			global::vtkViewport* __arg0__=Module1.vtkViewport_SafeDownCast_128_1((global::vtkObjectBase*)viewport.GetNativePointer().ToPointer());
-			if (0 == (IntPtr)__arg0__)
+			if (IntPtr.Zero == (IntPtr)__arg0__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}
 			// This downcast runs only after the viewport has passed its own check.
 			global::vtkTransformCoordinateSystems* __this__=Module1.vtkTransformCoordinateSystems_SafeDownCast_128_1((global::vtkObjectBase*)this.m_instance.ToPointer());
-			if (0 == (IntPtr)__this__)
+			if (IntPtr.Zero == (IntPtr)__this__)
 			{
 				throw new System.ApplicationException("Could not downcast pointer to native class.");
 			}

@@ -10,7 +10,7 @@ namespace vtk {
     /// </summary>
     public class vtk3DSImporter : vtkImporter {
 
-		public override unsafe string GetClassName() {
+		public new unsafe string GetClassName() {
 			global::vtk3DSImporter *tmp0_;
 			global::System.IntPtr tmp1_;
 			tmp1_ = this.m_instance;

@@ -12,7 +12,7 @@ namespace vtk {
     public class vtkAnnotatedCubeActor : vtkProp3D {
 
 
-		public override unsafe string GetClassName() {
+		public new unsafe string GetClassName() {
 			global::vtkAnnotatedCubeActor *tmp0_;
 			global::System.IntPtr tmp1_;
 			tmp1_ = this.m_instance;

@@ -12,7 +12,7 @@ namespace vtk {
     public class vtkArcPlotter : vtkPolyDataAlgorithm {
 
 
-		public override unsafe string GetClassName() {
+		public new unsafe string GetClassName() {
 			global::vtkArcPlotter *tmp0_;
 			global::System.IntPtr tmp1_;
 			tmp1_ = this.m_instance;

@@ -15,7 +15,7 @@ public partial class vtkDepthSortPolyData : vtkPolyDataAlgorithm {
       {
       throw new System.ApplicationException( "Could not downcast pointer to native class." );
       }
-    return Marshal.PtrToStringAnsi(vtkObjectBase.vtkObjectBase_GetClassName(mfPtr));
+    return Marshal.PtrToStringAnsi(vtkObjectBase_GetClassName(mfPtr));
   }
 
   public new vtkDepthSortPolyData NewInstance()
@@ -37,7 +37,7 @@ public partial class vtkDepthSortPolyData : vtkPolyDataAlgorithm {
   public static new vtkDepthSortPolyData SafeDownCast(vtkObject o)
   {
     IntPtr da;
-    da = vtkObject.vtkObject_SafeDownCast(o.GetNativePointer());
+    da = vtkObject_SafeDownCast(o.GetNativePointer());
     if ( da == IntPtr.Zero )
     {
       throw new System.ApplicationException( "Could not downcast pointer to native class." );
@@ -113,7 +113,7 @@ public partial class vtkDepthSortPolyData : vtkPolyDataAlgorithm {
     // The argument is checked before this object, so a wrong argument type throws even when
     // m_instance is valid. A null arg0 throws NullReferenceException here.
     IntPtr mfarg0;
-    mfarg0 = vtkProp3D.vtkProp3D_SafeDownCast(arg0.GetNativePointer());
+    mfarg0 = vtkProp3D_SafeDownCast(arg0.GetNativePointer());
     if ( mfarg0 == IntPtr.Zero )
     {
       throw new System.ApplicationException( "Could not downcast pointer to native class." );

@@ -11,7 +11,7 @@ public partial class vtkEarthSource : vtkPolyDataAlgorithm {
       {
       throw new System.ApplicationException( "Could not downcast pointer to native class." );
       }
-    return Marshal.PtrToStringAnsi(vtkObjectBase.vtkObjectBase_GetClassName(mfPtr));
+    return Marshal.PtrToStringAnsi(vtkObjectBase_GetClassName(mfPtr));
   }
 
   public new vtkEarthSource NewInstance()
@@ -32,7 +32,7 @@ public partial class vtkEarthSource : vtkPolyDataAlgorithm {
   public static new vtkEarthSource SafeDownCast(vtkObject o)
   {
     IntPtr da;
-    da = vtkObject.vtkObject_SafeDownCast(o.GetNativePointer());
+    da = vtkObject_SafeDownCast(o.GetNativePointer());
     if ( da == IntPtr.Zero )
     {
       throw new System.ApplicationException( "Could not downcast pointer to native class." );

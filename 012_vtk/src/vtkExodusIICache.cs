@@ -8,7 +8,7 @@ namespace vtk {
   /// </summary>
   public class vtkExodusIICache : vtkObject
   {
-    public override unsafe string GetClassName() {
+    public new unsafe string GetClassName() {
       vtkExodusIICache* ptr_0;
       IntPtr ptr_1;
       sbyte* ptr_2;

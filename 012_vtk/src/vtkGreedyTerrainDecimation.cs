@@ -15,7 +15,7 @@ public partial class vtkGreedyTerrainDecimation : vtkPolyDataAlgorithm {
       {
       throw new System.ApplicationException( "Could not downcast pointer to native class." );
       }
-    return Marshal.PtrToStringAnsi(vtkObjectBase.vtkObjectBase_GetClassName(mfPtr));
+    return Marshal.PtrToStringAnsi(vtkObjectBase_GetClassName(mfPtr));
   }
 
   public new vtkGreedyTerrainDecimation NewInstance()
@@ -36,7 +36,7 @@ public partial class vtkGreedyTerrainDecimation : vtkPolyDataAlgorithm {
   public static new vtkGreedyTerrainDecimation SafeDownCast(vtkObject o)
   {
     IntPtr da;
-    da = vtkObject.vtkObject_SafeDownCast(o.GetNativePointer());
+    da = vtkObject_SafeDownCast(o.GetNativePointer());
     if ( da == IntPtr.Zero )
     {
       throw new System.ApplicationException( "Could not downcast pointer to native class." );

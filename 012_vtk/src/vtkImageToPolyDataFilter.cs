@@ -15,7 +15,7 @@ public partial class vtkImageToPolyDataFilter : vtkPolyDataAlgorithm {
       {
       throw new System.ApplicationException( "Could not downcast pointer to native class." );
       }
-    return Marshal.PtrToStringAnsi(vtkObjectBase.vtkObjectBase_GetClassName(mfPtr));
+    return Marshal.PtrToStringAnsi(vtkObjectBase_GetClassName(mfPtr));
   }
 
   /// <summary>
@@ -39,7 +39,7 @@ public partial class vtkImageToPolyDataFilter : vtkPolyDataAlgorithm {
   public static new vtkImageToPolyDataFilter SafeDownCast(vtkObject o)
   {
     IntPtr da;
-    da = vtkObject.vtkObject_SafeDownCast(o.GetNativePointer());
+    da = vtkObject_SafeDownCast(o.GetNativePointer());
     if ( da == IntPtr.Zero )
     {
       throw new System.ApplicationException( "Could not downcast pointer to native class." );

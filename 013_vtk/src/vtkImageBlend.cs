@@ -8,7 +8,7 @@ namespace vtk{
 /// SafeDownCast before calling into Module1, so a wrapper whose native object is not this type
 /// fails with ApplicationException instead of calling native code on the wrong type.
 /// </summary>
-public class vtkImageBlend : vtkThreadedImageAlgorithm
+public unsafe class vtkImageBlend : vtkThreadedImageAlgorithm
 {
   #region Methods
 

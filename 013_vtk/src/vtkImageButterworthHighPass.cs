@@ -7,7 +7,7 @@ namespace vtk{
 /// High-pass Butterworth wrapper; each member re-derives the native pointer with SafeDownCast and
 /// throws ApplicationException on failure.
 /// </summary>
-public class vtkImageButterworthHighPass : vtkThreadedImageAlgorithm
+public unsafe class vtkImageButterworthHighPass : vtkThreadedImageAlgorithm
 {
   #region Methods
 

@@ -7,7 +7,7 @@ namespace vtk{
 /// Low-pass Butterworth wrapper with the same cutoff members as the high-pass one; each call
 /// downcasts the native pointer first.
 /// </summary>
-public class vtkImageButterworthLowPass : vtkThreadedImageAlgorithm
+public unsafe class vtkImageButterworthLowPass : vtkThreadedImageAlgorithm
 {
   #region Methods
 

@@ -7,7 +7,7 @@ namespace vtk{
 /// Derives from vtkImageAlgorithm, not the threaded base the other three use; the members still
 /// downcast before each native call.
 /// </summary>
-public class vtkImageCacheFilter : vtkImageAlgorithm
+public unsafe class vtkImageCacheFilter : vtkImageAlgorithm
 {
   #region Methods
 

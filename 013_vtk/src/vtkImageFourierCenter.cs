@@ -1,7 +1,7 @@
 using System;
 using System.Runtime.InteropServices;
 namespace vtk{
-public partial class vtkImageFourierCenter : vtkImageDecomposeFilter {
+public unsafe partial class vtkImageFourierCenter : vtkImageDecomposeFilter {
 	/// <summary>
 	/// Returns the native class name; throws when the native side yields no name pointer.
 	/// </summary>

@@ -1,7 +1,7 @@
 using System;
 using System.Runtime.InteropServices;
 namespace vtk{
-public partial class vtkImageGaussianSmooth : vtkThreadedImageAlgorithm {
+public unsafe partial class vtkImageGaussianSmooth : vtkThreadedImageAlgorithm {
 	/// <summary>
 	/// Throws instead of returning null when no class name pointer comes back.
 	/// </summary>

@@ -1,7 +1,7 @@
 using System;
 using System.Runtime.InteropServices;
 namespace vtk{
-public partial class vtkImageGaussianSource : vtkImageAlgorithm {
+public unsafe partial class vtkImageGaussianSource : vtkImageAlgorithm {
 	/// <summary>
 	/// Reads the class name from native memory as an ANSI string.
 	/// </summary>

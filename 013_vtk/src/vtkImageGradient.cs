@@ -1,7 +1,7 @@
 using System;
 using System.Runtime.InteropServices;
 namespace vtk{
-public partial class vtkImageGradient : vtkThreadedImageAlgorithm {
+public unsafe partial class vtkImageGradient : vtkThreadedImageAlgorithm {
 	/// <summary>
 	/// Throws ApplicationException when the native side returns no class name.
 	/// </summary>

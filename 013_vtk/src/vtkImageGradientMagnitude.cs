@@ -1,7 +1,7 @@
 using System;
 using System.Runtime.InteropServices;
 namespace vtk{
-public partial class vtkImageGradientMagnitude : vtkThreadedImageAlgorithm {
+public unsafe partial class vtkImageGradientMagnitude : vtkThreadedImageAlgorithm {
 	/// <summary>
 	/// Returns the native class name, or throws when no name pointer comes back.
 	/// </summary>

@@ -1,7 +1,7 @@
 using System;
 using System.Runtime.InteropServices;
 namespace vtk{
-public partial class vtkImageGridSource : vtkImageAlgorithm {
+public unsafe partial class vtkImageGridSource : vtkImageAlgorithm {
 	/// <summary>
 	/// Throws rather than return null when the native name pointer is zero.
 	/// </summary>

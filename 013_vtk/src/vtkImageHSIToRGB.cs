@@ -1,7 +1,7 @@
 using System;
 using System.Runtime.InteropServices;
 namespace vtk{
-public partial class vtkImageHSIToRGB : vtkThreadedImageAlgorithm {
+public unsafe partial class vtkImageHSIToRGB : vtkThreadedImageAlgorithm {
 	/// <summary>
 	/// Throws when the native side returns no class name.
 	/// </summary>

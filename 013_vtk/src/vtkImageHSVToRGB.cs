@@ -1,7 +1,7 @@
 using System;
 using System.Runtime.InteropServices;
 namespace vtk{
-public partial class vtkImageHSVToRGB : vtkThreadedImageAlgorithm {
+public unsafe partial class vtkImageHSVToRGB : vtkThreadedImageAlgorithm {
 	/// <summary>
 	/// Throws when no class name pointer comes back from the native side.
 	/// </summary>

@@ -1,7 +1,7 @@
 using System;
 using System.Runtime.InteropServices;
 namespace vtk{
-public partial class vtkImageHybridMedian2D : vtkImageSpatialAlgorithm {
+public unsafe partial class vtkImageHybridMedian2D : vtkImageSpatialAlgorithm {
 	/// <summary>
 	/// Returns the native class name; a zero name pointer throws ApplicationException.
 	/// </summary>

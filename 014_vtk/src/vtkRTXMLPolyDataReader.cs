@@ -5,7 +5,7 @@ namespace vtk
 {
   
 
-  public partial class vtkRTXMLPolyDataReader : vtkXMLPolyDataReader
+  public unsafe partial class vtkRTXMLPolyDataReader : vtkXMLPolyDataReader
   {
   
 

@@ -4,12 +4,12 @@ using System.Runtime.InteropServices;
 namespace vtk
 {
 
-  public partial class vtkRowQuery : vtkObject
+  public unsafe partial class vtkRowQuery : vtkObject
   {
   
 
 
-    public override string GetClassName()
+    public new string GetClassName()
     {
       IntPtr ptr = this.GetVTKClassNamePtr();
       return Marshal.PtrToStringAnsi( ptr );

@@ -4,12 +4,12 @@ using System.Runtime.InteropServices;
 namespace vtk
 {
 
-  public partial class vtkSESAMEReader : vtkRectilinearGridSource
+  public unsafe partial class vtkSESAMEReader : vtkRectilinearGridSource
   {
   
 
 
-    public override string GetClassName()
+    public new string GetClassName()
     {
       IntPtr ptr = this.GetVTKClassNamePtr();
       return Marshal.PtrToStringAnsi( ptr );

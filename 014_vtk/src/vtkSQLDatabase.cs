@@ -4,12 +4,12 @@ using System.Runtime.InteropServices;
 namespace vtk
 {
 
-  public partial class vtkSQLDatabase : vtkObject
+  public unsafe partial class vtkSQLDatabase : vtkObject
   {
   
 
 
-    public override string GetClassName()
+    public new string GetClassName()
     {
       IntPtr ptr = this.GetVTKClassNamePtr();
       return Marshal.PtrToStringAnsi( ptr );

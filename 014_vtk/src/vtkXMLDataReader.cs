@@ -4,7 +4,7 @@ using System.Runtime.InteropServices;
 namespace vtk
 {
 
-  public partial class vtkXMLDataReader : vtkXMLReader
+  public unsafe partial class vtkXMLDataReader : vtkXMLReader
   {
   
 
@@ -13,7 +13,7 @@ namespace vtk
     /// Reports the native object's class name, read from its ANSI form, rather than the managed
     /// type name.
     /// </summary>
-    public override string GetClassName()
+    public new virtual string GetClassName()
     {
       IntPtr ptr = this.GetVTKClassNamePtr();
       return Marshal.PtrToStringAnsi( ptr );

@@ -4,7 +4,7 @@ using System.Runtime.InteropServices;
 namespace vtk
 {
 
-  public partial class vtkXMLPolyDataReader : vtkXMLUnstructuredDataReader
+  public unsafe partial class vtkXMLPolyDataReader : vtkXMLUnstructuredDataReader
   {
   
 

@@ -4,7 +4,7 @@ using System.Runtime.InteropServices;
 namespace vtk
 {
 
-  public partial class vtkXMLUnstructuredDataReader : vtkXMLDataReader
+  public unsafe partial class vtkXMLUnstructuredDataReader : vtkXMLDataReader
   {
   
 

@@ -8,7 +8,7 @@ namespace vtk
     /// Managed wrapper over a native actor that can switch between level-of-detail mappers.
     /// AddLODMapper adds further mappers to choose from.
     /// </summary>
-    public  class vtkLODActor : vtk.vtkActor
+    public partial class vtkLODActor : vtk.vtkActor
     {
         /// <summary>
         ///  
@@ -22,7 +22,7 @@ namespace vtk
     {
     unsafe
     {
-        void *tempReturnValue__ = vtkActor.vtkLODActor_GetClassName_135(new HandleRef(this, this.m_instance).Handle);
+        void *tempReturnValue__ = vtkLODActor_GetClassName_135(new HandleRef(this, this.m_instance).Handle);
         IntPtr __ret = new IntPtr(tempReturnValue__);
         return Marshal.PtrToStringAnsi(__ret);
     } // end fixed
@@ -41,7 +41,7 @@ namespace vtk
     {
     unsafe
     {
-        void *tempReturnValue__ = vtkActor.vtkLODActor_NewInstance_136(new HandleRef(this, this.m_instance).Handle);
+        void *tempReturnValue__ = vtkLODActor_NewInstance_136(new HandleRef(this, this.m_instance).Handle);
         IntPtr __ret = new IntPtr(tempReturnValue__);
         return new vtk.vtkLODActor(__ret, false);
     } // end fixed
@@ -61,7 +61,7 @@ namespace vtk
     unsafe
     {
         // The native result is wrapped as returned, with no type or null test on the managed side.
-        void *tempReturnValue = vtkActor.vtkLODActor_SafeDownCast_137(new HandleRef(null, vtkObjectBase.getCPtr(o).Handle));
+        void *tempReturnValue = vtkLODActor_SafeDownCast_137(new HandleRef(null, vtkObjectBase.getCPtr(o).Handle));
         IntPtr __ret = new IntPtr(tempReturnValue);
         return new vtk.vtkLODActor(__ret, false);
     } // end fixed
@@ -102,7 +102,7 @@ namespace vtk
         {
             // If this step fails, the finally disposes the partly built wrapper before the
             // exception leaves the constructor.
-            void *tempReturnValue = vtkActor.vtkLODActor_New_140();
+            void *tempReturnValue = vtkLODActor_New_140();
             IntPtr __ret = new IntPtr(tempReturnValue);
             this.SetNativePointer(__ret);
             created = true;

@@ -19,7 +19,7 @@ namespace vtk
     ///  </para>
     ///  
     /// </summary>
-    public  class vtkLODProp3D : vtk.vtkProp3D
+    public partial class vtkLODProp3D : vtk.vtkProp3D
     {
         /// <summary>
         ///  
@@ -33,7 +33,7 @@ namespace vtk
     {
     unsafe
     {
-        void *tempReturnValue__ = vtkProp3D.vtkLODProp3D_GetClassName_110(new HandleRef(this, this.m_instance).Handle);
+        void *tempReturnValue__ = vtkLODProp3D_GetClassName_110(new HandleRef(this, this.m_instance).Handle);
         IntPtr __ret = new IntPtr(tempReturnValue__);
         return Marshal.PtrToStringAnsi(__ret);
     } // end fixed
@@ -52,7 +52,7 @@ namespace vtk
     {
     unsafe
     {
-        void *tempReturnValue__ = vtkProp3D.vtkLODProp3D_NewInstance_111(new HandleRef(this, this.m_instance).Handle);
+        void *tempReturnValue__ = vtkLODProp3D_NewInstance_111(new HandleRef(this, this.m_instance).Handle);
         IntPtr __ret = new IntPtr(tempReturnValue__);
         return new vtk.vtkLODProp3D(__ret, false);
     } // end fixed
@@ -73,7 +73,7 @@ namespace vtk
     {
         // The result is wrapped without a managed check. When VTK's SafeDownCast rejects the type
         // it returns null, and that null is still wrapped.
-        void *tempReturnValue = vtkProp3D.vtkLODProp3D_SafeDownCast_112(new HandleRef(null, vtkObjectBase.getCPtr(o).Handle));
+        void *tempReturnValue = vtkLODProp3D_SafeDownCast_112(new HandleRef(null, vtkObjectBase.getCPtr(o).Handle));
         IntPtr __ret = new IntPtr(tempReturnValue);
         return new vtk.vtkLODProp3D(__ret, false);
     } // end fixed
@@ -98,7 +98,7 @@ namespace vtk
     {
         // Keep the returned id for RemoveLOD, the SetLOD methods, EnableLOD and DisableLOD. Ids
         // are not contiguous, so they cannot be rebuilt from the order of AddLOD calls.
-        int tempReturnValue = vtkProp3D.vtkLODProp3D_AddLOD_114(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero), time);
+        int tempReturnValue = vtkLODProp3D_AddLOD_114(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero), time);
         return tempReturnValue;
     } // end fixed
     } // end AddLOD
@@ -117,7 +117,7 @@ namespace vtk
     {
         // The volume property is attached together with the mapper. A null m or p throws
         // NullReferenceException before the native call.
-        int tempReturnValue = vtkProp3D.vtkLODProp3D_AddLOD_115(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero), new HandleRef(p, p.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(p).Handle : IntPtr.Zero), time);
+        int tempReturnValue = vtkLODProp3D_AddLOD_115(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero), new HandleRef(p, p.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(p).Handle : IntPtr.Zero), time);
         return tempReturnValue;
     } // end fixed
     } // end AddLOD
@@ -143,7 +143,7 @@ namespace vtk
     {
         // time is only compared with the other records of this prop, and the highest is used
         // first. For example, with records added at 2.0 and 0.5, the 2.0 record is used first.
-        int tempReturnValue = vtkProp3D.vtkLODProp3D_AddLOD_116(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero), time);
+        int tempReturnValue = vtkLODProp3D_AddLOD_116(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero), time);
         return tempReturnValue;
     } // end fixed
     } // end AddLOD
@@ -160,7 +160,7 @@ namespace vtk
     {
     unsafe
     {
-        int tempReturnValue = vtkProp3D.vtkLODProp3D_AddLOD_117(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero), new HandleRef(t, t.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(t).Handle : IntPtr.Zero), time);
+        int tempReturnValue = vtkLODProp3D_AddLOD_117(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero), new HandleRef(t, t.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(t).Handle : IntPtr.Zero), time);
         return tempReturnValue;
     } // end fixed
     } // end AddLOD
@@ -177,7 +177,7 @@ namespace vtk
     {
     unsafe
     {
-        int tempReturnValue = vtkProp3D.vtkLODProp3D_AddLOD_118(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero), new HandleRef(p, p.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(p).Handle : IntPtr.Zero), time);
+        int tempReturnValue = vtkLODProp3D_AddLOD_118(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero), new HandleRef(p, p.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(p).Handle : IntPtr.Zero), time);
         return tempReturnValue;
     } // end fixed
     } // end AddLOD
@@ -196,7 +196,7 @@ namespace vtk
     {
         // p and back share a type, so swapping them still compiles and exchanges the front and
         // back face properties.
-        int tempReturnValue = vtkProp3D.vtkLODProp3D_AddLOD_119(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero), new HandleRef(p, p.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(p).Handle : IntPtr.Zero), new HandleRef(back, back.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(back).Handle : IntPtr.Zero), time);
+        int tempReturnValue = vtkLODProp3D_AddLOD_119(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero), new HandleRef(p, p.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(p).Handle : IntPtr.Zero), new HandleRef(back, back.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(back).Handle : IntPtr.Zero), time);
         return tempReturnValue;
     } // end fixed
     } // end AddLOD
@@ -213,7 +213,7 @@ namespace vtk
     {
     unsafe
     {
-        int tempReturnValue = vtkProp3D.vtkLODProp3D_AddLOD_120(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero), new HandleRef(p, p.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(p).Handle : IntPtr.Zero), new HandleRef(t, t.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(t).Handle : IntPtr.Zero), time);
+        int tempReturnValue = vtkLODProp3D_AddLOD_120(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero), new HandleRef(p, p.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(p).Handle : IntPtr.Zero), new HandleRef(t, t.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(t).Handle : IntPtr.Zero), time);
         return tempReturnValue;
     } // end fixed
     } // end AddLOD
@@ -234,7 +234,7 @@ namespace vtk
     {
         // Argument order is mapper, front property, back property, texture, then time. Every
         // wrapper argument must be non-null, or reading its flag throws.
-        int tempReturnValue = vtkProp3D.vtkLODProp3D_AddLOD_121(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero), new HandleRef(p, p.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(p).Handle : IntPtr.Zero), new HandleRef(back, back.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(back).Handle : IntPtr.Zero), new HandleRef(t, t.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(t).Handle : IntPtr.Zero), time);
+        int tempReturnValue = vtkLODProp3D_AddLOD_121(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero), new HandleRef(p, p.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(p).Handle : IntPtr.Zero), new HandleRef(back, back.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(back).Handle : IntPtr.Zero), new HandleRef(t, t.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(t).Handle : IntPtr.Zero), time);
         return tempReturnValue;
     } // end fixed
     } // end AddLOD
@@ -286,7 +286,7 @@ namespace vtk
     {
     unsafe
     {
-        void *tempReturnValue = vtkProp3D.vtkLODProp3D_GetLODMapper_128(new HandleRef(this, this.m_instance).Handle, id);
+        void *tempReturnValue = vtkLODProp3D_GetLODMapper_128(new HandleRef(this, this.m_instance).Handle, id);
         IntPtr __ret = new IntPtr(tempReturnValue);
         // The result is always wrapped as vtkAbstractMapper3D, whatever the native mapper's
         // concrete type, and each call makes a new wrapper.
@@ -331,7 +331,7 @@ namespace vtk
     unsafe
     {
         // Returns an int rather than a bool, so test it against zero.
-        int tempReturnValue = vtkProp3D.vtkLODProp3D_IsLODEnabled_134(new HandleRef(this, this.m_instance).Handle, id);
+        int tempReturnValue = vtkLODProp3D_IsLODEnabled_134(new HandleRef(this, this.m_instance).Handle, id);
         return tempReturnValue;
     } // end fixed
     } // end IsLODEnabled
@@ -348,7 +348,7 @@ namespace vtk
     {
     unsafe
     {
-        double tempReturnValue = vtkProp3D.vtkLODProp3D_GetLODLevel_136(new HandleRef(this, this.m_instance).Handle, id);
+        double tempReturnValue = vtkLODProp3D_GetLODLevel_136(new HandleRef(this, this.m_instance).Handle, id);
         return tempReturnValue;
     } // end fixed
     } // end GetLODLevel
@@ -359,7 +359,7 @@ namespace vtk
     {
         // Takes an index, not an id from AddLOD. Since ids are not contiguous, an id passed here
         // does not name the same record.
-        double tempReturnValue = vtkProp3D.vtkLODProp3D_GetLODIndexLevel_137(new HandleRef(this, this.m_instance).Handle, index);
+        double tempReturnValue = vtkLODProp3D_GetLODIndexLevel_137(new HandleRef(this, this.m_instance).Handle, index);
         return tempReturnValue;
     } // end fixed
     } // end GetLODIndexLevel
@@ -368,7 +368,7 @@ namespace vtk
     {
     unsafe
     {
-        double tempReturnValue = vtkProp3D.vtkLODProp3D_GetLODEstimatedRenderTime_138(new HandleRef(this, this.m_instance).Handle, id);
+        double tempReturnValue = vtkLODProp3D_GetLODEstimatedRenderTime_138(new HandleRef(this, this.m_instance).Handle, id);
         return tempReturnValue;
     } // end fixed
     } // end GetLODEstimatedRenderTime
@@ -378,7 +378,7 @@ namespace vtk
     unsafe
     {
         // Like GetLODIndexLevel, this takes an index rather than an id from AddLOD.
-        double tempReturnValue = vtkProp3D.vtkLODProp3D_GetLODIndexEstimatedRenderTime_139(new HandleRef(this, this.m_instance).Handle, index);
+        double tempReturnValue = vtkLODProp3D_GetLODIndexEstimatedRenderTime_139(new HandleRef(this, this.m_instance).Handle, index);
         return tempReturnValue;
     } // end fixed
     } // end GetLODIndexEstimatedRenderTime
@@ -395,7 +395,7 @@ namespace vtk
     {
     unsafe
     {
-        int tempReturnValue = vtkProp3D.vtkLODProp3D_GetLastRenderedLODID_140(new HandleRef(this, this.m_instance).Handle);
+        int tempReturnValue = vtkLODProp3D_GetLastRenderedLODID_140(new HandleRef(this, this.m_instance).Handle);
         return tempReturnValue;
     } // end fixed
     } // end GetLastRenderedLODID
@@ -414,7 +414,7 @@ namespace vtk
     {
         // This can differ from GetLastRenderedLODID when SetSelectedPickLODID has forced a
         // particular id.
-        int tempReturnValue = vtkProp3D.vtkLODProp3D_GetPickLODID_141(new HandleRef(this, this.m_instance).Handle);
+        int tempReturnValue = vtkLODProp3D_GetPickLODID_141(new HandleRef(this, this.m_instance).Handle);
         return tempReturnValue;
     } // end fixed
     } // end GetPickLODID
@@ -452,7 +452,7 @@ namespace vtk
         {
             // If New or SetNativePointer throws, the finally disposes this wrapper and the
             // exception propagates. On success the prop starts with no LOD records.
-            void *tempReturnValue = vtkProp3D.vtkLODProp3D_New_143();
+            void *tempReturnValue = vtkLODProp3D_New_143();
             IntPtr __ret = new IntPtr(tempReturnValue);
             this.SetNativePointer(__ret);
             created = true;

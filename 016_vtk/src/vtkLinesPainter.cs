@@ -8,7 +8,7 @@ namespace vtk
     /// Managed wrapper over a native lines painter. Each instance holds one native pointer, and
     /// Dispose hands that pointer on to the base classes.
     /// </summary>
-    public  class vtkLinesPainter : vtk.vtkPrimitivePainter
+    public partial class vtkLinesPainter : vtk.vtkPrimitivePainter
     {
         /// <summary>
         ///  
@@ -24,7 +24,7 @@ namespace vtk
     {
         // HandleRef keeps this wrapper reachable until the native call returns, so a finalizer
         // cannot release the native object during the call.
-        void *tempReturnValue__ = vtkPrimitivePainter.vtkLinesPainter_GetClassName_27(new HandleRef(this, this.m_instance).Handle);
+        void *tempReturnValue__ = vtkLinesPainter_GetClassName_27(new HandleRef(this, this.m_instance).Handle);
         IntPtr __ret = new IntPtr(tempReturnValue__);
         // The native ANSI string is copied into a managed string, and a zero pointer yields null.
         return Marshal.PtrToStringAnsi(__ret);
@@ -44,7 +44,7 @@ namespace vtk
     {
     unsafe
     {
-        void *tempReturnValue__ = vtkPrimitivePainter.vtkLinesPainter_NewInstance_28(new HandleRef(this, this.m_instance).Handle);
+        void *tempReturnValue__ = vtkLinesPainter_NewInstance_28(new HandleRef(this, this.m_instance).Handle);
         IntPtr __ret = new IntPtr(tempReturnValue__);
         return new vtk.vtkLinesPainter(__ret, false);
     } // end fixed
@@ -63,7 +63,7 @@ namespace vtk
     {
     unsafe
     {
-        void *tempReturnValue = vtkPrimitivePainter.vtkLinesPainter_SafeDownCast_29(new HandleRef(null, vtkObjectBase.getCPtr(o).Handle));
+        void *tempReturnValue = vtkLinesPainter_SafeDownCast_29(new HandleRef(null, vtkObjectBase.getCPtr(o).Handle));
         IntPtr __ret = new IntPtr(tempReturnValue);
         return new vtk.vtkLinesPainter(__ret, false);
     } // end fixed
@@ -86,7 +86,7 @@ namespace vtk
         {
             // If New or SetNativePointer throws, the finally below disposes the partly built
             // wrapper. Nothing catches the exception, so it still leaves the constructor.
-            void *tempReturnValue = vtkPrimitivePainter.vtkLinesPainter_New_30();
+            void *tempReturnValue = vtkLinesPainter_New_30();
             IntPtr __ret = new IntPtr(tempReturnValue);
             this.SetNativePointer(__ret);
             created = true;

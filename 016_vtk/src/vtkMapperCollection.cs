@@ -8,7 +8,7 @@ namespace vtk
     /// Collection wrapper whose AddItem accepts only vtkMapper, so each stored item can be handed
     /// back as a vtkMapper.
     /// </summary>
-    public  class vtkMapperCollection : vtk.vtkCollection
+    public partial class vtkMapperCollection : vtk.vtkCollection
     {
         /// <summary>
         ///  
@@ -22,7 +22,7 @@ namespace vtk
     {
     unsafe
     {
-        void *tempReturnValue__ = vtkCollection.vtkMapperCollection_GetClassName_62(new HandleRef(this, this.m_instance).Handle);
+        void *tempReturnValue__ = vtkMapperCollection_GetClassName_62(new HandleRef(this, this.m_instance).Handle);
         IntPtr __ret = new IntPtr(tempReturnValue__);
         return Marshal.PtrToStringAnsi(__ret);
     } // end fixed
@@ -41,7 +41,7 @@ namespace vtk
     {
     unsafe
     {
-        void *tempReturnValue__ = vtkCollection.vtkMapperCollection_NewInstance_63(new HandleRef(this, this.m_instance).Handle);
+        void *tempReturnValue__ = vtkMapperCollection_NewInstance_63(new HandleRef(this, this.m_instance).Handle);
         IntPtr __ret = new IntPtr(tempReturnValue__);
         return new vtk.vtkMapperCollection(__ret, false);
     } // end fixed
@@ -60,7 +60,7 @@ namespace vtk
     {
     unsafe
     {
-        void *tempReturnValue = vtkCollection.vtkMapperCollection_SafeDownCast_64(new HandleRef(null, vtkObjectBase.getCPtr(o).Handle));
+        void *tempReturnValue = vtkMapperCollection_SafeDownCast_64(new HandleRef(null, vtkObjectBase.getCPtr(o).Handle));
         IntPtr __ret = new IntPtr(tempReturnValue);
         return new vtk.vtkMapperCollection(__ret, false);
     } // end fixed
@@ -135,7 +135,7 @@ namespace vtk
         {
             // On failure the finally disposes this wrapper. On success the new, empty native list
             // stays attached to this instance.
-            void *tempReturnValue = vtkCollection.vtkMapperCollection_New_69();
+            void *tempReturnValue = vtkMapperCollection_New_69();
             IntPtr __ret = new IntPtr(tempReturnValue);
             this.SetNativePointer(__ret);
             created = true;

@@ -52,7 +52,7 @@ namespace vtk
 
             // The object must first be a valid vtkObject, or this throws before the cast to this
             // class is tried.
-            pNative = vtkObject.MarshalAsvtkObject(pThis);
+            pNative = MarshalAsvtkObject(pThis);
 
             if (pNative == IntPtr.Zero)
                 throw new ApplicationException("Could not downcast pointer to native class.");

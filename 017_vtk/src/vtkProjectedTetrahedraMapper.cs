@@ -50,7 +50,7 @@ namespace vtk
 
             // A null o throws NullReferenceException one line earlier. A pointer that is not a
             // vtkObject throws below.
-            pNative = vtkObject.MarshalAsvtkObject(pThis);
+            pNative = MarshalAsvtkObject(pThis);
 
             if (pNative == IntPtr.Zero)
                 throw new ApplicationException("Could not downcast pointer to native class.");
@@ -68,21 +68,21 @@ namespace vtk
         {
             IntPtr pcolors = ((vtkObjectBase)colors).GetNativePointer();
             IntPtr pcolorsNative;
-            pcolorsNative = vtkDataArray.MarshalAsvtkDataArray(pcolors);
+            pcolorsNative = MarshalAsvtkDataArray(pcolors);
             if (pcolorsNative == IntPtr.Zero)
             {
                 throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             IntPtr pproperty = ((vtkObjectBase)property).GetNativePointer();
             IntPtr ppropertyNative;
-            ppropertyNative = vtkVolumeProperty.MarshalAsvtkVolumeProperty(pproperty);
+            ppropertyNative = MarshalAsvtkVolumeProperty(pproperty);
             if (ppropertyNative == IntPtr.Zero)
             {
                 throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             IntPtr pscalars = ((vtkObjectBase)scalars).GetNativePointer();
             IntPtr pscalarsNative;
-            pscalarsNative = vtkDataArray.MarshalAsvtkDataArray(pscalars);
+            pscalarsNative = MarshalAsvtkDataArray(pscalars);
             if (pscalarsNative == IntPtr.Zero)
             {
                 throw new System.ApplicationException("Could not downcast pointer to native class.");

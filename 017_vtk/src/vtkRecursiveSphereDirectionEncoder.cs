@@ -51,7 +51,7 @@ namespace vtk
 
             // Requires a non-null o whose pointer casts to vtkObject. Otherwise this throws before
             // the class cast on the next step.
-            pNative = vtkObject.MarshalAsvtkObject(pThis);
+            pNative = MarshalAsvtkObject(pThis);
 
             if (pNative == IntPtr.Zero)
                 throw new ApplicationException("Could not downcast pointer to native class.");

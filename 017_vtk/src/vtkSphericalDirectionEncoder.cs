@@ -48,7 +48,7 @@ namespace vtk
             IntPtr pNative;
 
             // o must be non-null and must cast to vtkObject, or this throws.
-            pNative = vtkObject.MarshalAsvtkObject(pThis);
+            pNative = MarshalAsvtkObject(pThis);
 
             if (pNative == IntPtr.Zero)
                 throw new ApplicationException("Could not downcast pointer to native class.");

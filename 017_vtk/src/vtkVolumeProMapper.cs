@@ -50,7 +50,7 @@ namespace vtk
 
             // A null o throws NullReferenceException. A pointer that fails the vtkObject cast
             // throws ApplicationException.
-            pNative = vtkObject.MarshalAsvtkObject(pThis);
+            pNative = MarshalAsvtkObject(pThis);
 
             if (pNative == IntPtr.Zero)
                 throw new ApplicationException("Could not downcast pointer to native class.");

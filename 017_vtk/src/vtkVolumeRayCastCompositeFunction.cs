@@ -49,7 +49,7 @@ namespace vtk
 
             // A null o throws NullReferenceException. An object whose pointer does not cast to
             // vtkObject throws before the cast to this class.
-            pNative = vtkObject.MarshalAsvtkObject(pThis);
+            pNative = MarshalAsvtkObject(pThis);
 
             if (pNative == IntPtr.Zero)
                 throw new ApplicationException("Could not downcast pointer to native class.");

@@ -1,0 +1,58 @@
+/* Plain stand-in for the native libraries that the [DllImport] externs of part 011 name
+   (vtkGraphicsDotNet), which are not available. The build compiles it into libvtkGraphicsStandIn.so,
+   and vtkGraphics.dll.config maps those names to it. Each entry point ignores its arguments: a pointer
+   result is a fresh zeroed block, never null, a number is 0 and a void function does nothing.
+   Generated from the extern declarations. */
+#include <stdlib.h>
+
+#define PTR(name) void *name(void) { return calloc(1, 256); }
+#define NUM(name) long name(void) { return 0; }
+#define REAL(name) double name(void) { return 0; }
+#define NONE(name) void name(void) { }
+
+NUM(CSharp_vtk_vtkRearrangeFields_AddOperation_15)
+NUM(CSharp_vtk_vtkRearrangeFields_AddOperation_16)
+NUM(CSharp_vtk_vtkRearrangeFields_AddOperation_17)
+PTR(CSharp_vtk_vtkRearrangeFields_GetClassName_12)
+PTR(CSharp_vtk_vtkRearrangeFields_NewInstance_13)
+NONE(CSharp_vtk_vtkRearrangeFields_RemoveAllOperations_22)
+NUM(CSharp_vtk_vtkRearrangeFields_RemoveOperation_18)
+NUM(CSharp_vtk_vtkRearrangeFields_RemoveOperation_19)
+NUM(CSharp_vtk_vtkRearrangeFields_RemoveOperation_20)
+NUM(CSharp_vtk_vtkRearrangeFields_RemoveOperation_21)
+PTR(CSharp_vtk_vtkRearrangeFields_SafeDownCast_14)
+PTR(CSharp_vtk_vtkRearrangeFields_vtkRearrangeFields_23)
+PTR(CSharp_vtk_vtkRectangularButtonSource_GetClassName_61)
+PTR(CSharp_vtk_vtkRectangularButtonSource_NewInstance_62)
+PTR(CSharp_vtk_vtkRectangularButtonSource_SafeDownCast_63)
+PTR(CSharp_vtk_vtkRectangularButtonSource_vtkRectangularButtonSource_64)
+PTR(CSharp_vtk_vtkRectilinearGridClip_GetClassName_75)
+PTR(CSharp_vtk_vtkRectilinearGridClip_NewInstance_76)
+NONE(CSharp_vtk_vtkRectilinearGridClip_ResetOutputWholeExtent_80)
+PTR(CSharp_vtk_vtkRectilinearGridClip_SafeDownCast_77)
+NONE(CSharp_vtk_vtkRectilinearGridClip_SetOutputWholeExtent_78)
+NONE(CSharp_vtk_vtkRectilinearGridClip_SetOutputWholeExtent_79)
+PTR(CSharp_vtk_vtkRectilinearGridClip_vtkRectilinearGridClip_81)
+PTR(CSharp_vtk_vtkRectilinearGridGeometryFilter_GetClassName_82)
+PTR(CSharp_vtk_vtkRectilinearGridGeometryFilter_NewInstance_83)
+PTR(CSharp_vtk_vtkRectilinearGridGeometryFilter_SafeDownCast_84)
+NONE(CSharp_vtk_vtkRectilinearGridGeometryFilter_SetExtent_85)
+PTR(CSharp_vtk_vtkRectilinearGridGeometryFilter_vtkRectilinearGridGeometryFilter_86)
+PTR(CSharp_vtk_vtkRectilinearGridToTetrahedra_GetClassName_87)
+PTR(CSharp_vtk_vtkRectilinearGridToTetrahedra_NewInstance_88)
+PTR(CSharp_vtk_vtkRectilinearGridToTetrahedra_SafeDownCast_89)
+NONE(CSharp_vtk_vtkRectilinearGridToTetrahedra_SetInput_94)
+NONE(CSharp_vtk_vtkRectilinearGridToTetrahedra_SetTetraPerCellTo12_92)
+NONE(CSharp_vtk_vtkRectilinearGridToTetrahedra_SetTetraPerCellTo5And12_93)
+NONE(CSharp_vtk_vtkRectilinearGridToTetrahedra_SetTetraPerCellTo5_90)
+NONE(CSharp_vtk_vtkRectilinearGridToTetrahedra_SetTetraPerCellTo6_91)
+PTR(CSharp_vtk_vtkRectilinearGridToTetrahedra_vtkRectilinearGridToTetrahedra_95)
+NONE(CSharp_vtk_vtkRectilinearSynchronizedTemplates_GenerateValues_103)
+PTR(CSharp_vtk_vtkRectilinearSynchronizedTemplates_GetClassName_96)
+NUM(CSharp_vtk_vtkRectilinearSynchronizedTemplates_GetNumberOfContours_102)
+REAL(CSharp_vtk_vtkRectilinearSynchronizedTemplates_GetValue_100)
+PTR(CSharp_vtk_vtkRectilinearSynchronizedTemplates_NewInstance_97)
+PTR(CSharp_vtk_vtkRectilinearSynchronizedTemplates_SafeDownCast_98)
+NONE(CSharp_vtk_vtkRectilinearSynchronizedTemplates_SetNumberOfContours_101)
+NONE(CSharp_vtk_vtkRectilinearSynchronizedTemplates_SetValue_99)
+PTR(CSharp_vtk_vtkRectilinearSynchronizedTemplates_vtkRectilinearSynchronizedTemplates_104)
