@@ -437,10 +437,9 @@ Partial Public Class Form1
                     For PointIndex As Integer = 0 To mPointList.Count - 1
                         If CInt(mPointList(PointIndex).X) = ProfileStep Then
                             ' Only one action of any kind may sit on a step, and steps are
-                            ' compared after rounding X to an integer. The tool is taken from the
-                            ' curve's position, which follows the order the tool curves were added
-                            ' in New.
-                            Throw New ActionAlreadyAssignedToStepException(ProfileStep, CType(TypeIndex, ProfileTool), "")
+                            ' compared after rounding X to an integer. The tool is named by the
+                            ' curve's label.
+                            Throw New ActionAlreadyAssignedToStepException(ProfileStep, [Enum].Parse(GetType(ProfileTool), mToolType), "")
                         End If
                     Next
             End Select
@@ -449,6 +448,24 @@ Partial Public Class Form1
 
 
     End Sub
+
+    ''' <summary>
+    ''' The profile temperature at a step, on the straight segment of the Point curve that holds it. A step outside the
+    ''' profile throws InvalidProfileStepException.
+    ''' </summary>
+    Private Function StepTemperature(ByVal stepInt As Integer) As Single_w_temperature
+        Dim Segments As CurveItem = mPane.CurveList(ProfileTool.Point.ToString)
+        For Index As Integer = 0 To Segments.NPts - 1
+            Dim StartPoint As PointPair = Segments.Points(Index)
+            Dim EndPoint As PointPair = Segments.Points(Math.Min(Index + 1, Segments.NPts - 1))
+            If stepInt = StartPoint.X Then
+                Return New Single_w_temperature(CSng(StartPoint.Y), units.temperature.celsius)
+            ElseIf stepInt > StartPoint.X And stepInt < EndPoint.X Then
+                Return New Single_w_temperature(CSng(StartPoint.Y + (EndPoint.Y - StartPoint.Y) * (stepInt - StartPoint.X) / (EndPoint.X - StartPoint.X)), units.temperature.celsius)
+            End If
+        Next
+        Throw New InvalidProfileStepException(stepInt)
+    End Function
 
     Private Sub AlignInstructions(Optional ByVal AlignStepToGrid As Boolean = False)
         Dim mCurve As ZedGraph.CurveItem

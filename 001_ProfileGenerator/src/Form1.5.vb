@@ -169,6 +169,96 @@ Partial Public Class Form1
     End Function
 
     '********************************************************************************************************************
+    'A press on a point of the current tool's curve: the right button opens the point menu for it, the left button
+    'starts dragging it.
+    '********************************************************************************************************************
+    Private Function ZedGraphControl1_MouseDownEvent(ByVal zgControl As ZedGraph.ZedGraphControl, ByVal e As System.Windows.Forms.MouseEventArgs) As Boolean Handles ZedGraphControl1.MouseDownEvent
+
+        ' The click that closed the point menu does nothing more.
+        If UserClickedOffContextMenu Then
+            UserClickedOffContextMenu = False
+            Return True
+        End If
+
+        Dim mousePt As New PointF(e.X, e.Y)
+        Dim curve As CurveItem = mPane.CurveList(myCurrentTool.ToString)
+        Dim nearestCurve As CurveItem = Nothing
+        Dim index As Integer
+        If curve Is Nothing OrElse Not mPane.FindNearestPoint(mousePt, curve, nearestCurve, index) Then Return False
+
+        If e.Button = MouseButtons.Right Then
+            ctxmnuPoint.Tag = index
+            ctxmnuPoint.Show(zgControl, e.Location)
+            Return True
+        ElseIf e.Button = MouseButtons.Left Then
+            dragCurve = curve
+            dragIndex = index
+            startPair = curve.Points(index)
+            startPt = New PointF(CSng(startPair.X), CSng(startPair.Y))
+            mPane.ReverseTransform(mousePt, startX, startY)
+            MouseDownGraphXY = New Point(CInt(startX), CInt(startY))
+            isDragPoint = True
+            Return True
+        End If
+        Return False
+
+    End Function
+
+    '********************************************************************************************************************
+    'The end of a drag: the point lands on whole steps and degrees. A segment point keeps the steps increasing; an
+    'action moves to a free step of the profile and onto the profile line. Each move can be undone.
+    '********************************************************************************************************************
+    Private Function ZedGraphControl1_MouseUpEvent(ByVal zgControl As ZedGraph.ZedGraphControl, ByVal e As System.Windows.Forms.MouseEventArgs) As Boolean Handles ZedGraphControl1.MouseUpEvent
+
+        If Not isDragPoint Then Return False
+        isDragPoint = False
+
+        Dim x, y As Double
+        mPane.ReverseTransform(New PointF(e.X, e.Y), x, y)
+        MouseUpGraphXY = New Point(CInt(x), CInt(y))
+        Dim NewPosition As PointF = MovePoint(New PointF(CSng(startPair.X + x - startX), CSng(startPair.Y + y - startY)), New PointF(1, 1))
+
+        ' The dragged point goes back to where it started, so the snapshot holds the curve before the move.
+        Dim points As PointPairList = dragCurve.Points
+        points(dragIndex) = startPair
+        Dim Snapshot As New LineItem(CType(dragCurve, LineItem))
+
+        If myCurrentTool = ProfileTool.Point Then
+            If NewPosition <> startPt Then
+                myUndoStack.Push(New UndoItem("Move Point " & dragIndex & " to Step " & NewPosition.X & ", " & NewPosition.Y & "°C", Snapshot))
+                ManageUndoMenu()
+                startPair.X = NewPosition.X
+                startPair.Y = NewPosition.Y
+                MonotonicallyIncreasing()
+                AlignInstructions(False)
+                With ProfileEndPoint()
+                    rbtSoakAtTemperature.Text = "Soak at " & .Y & "°C"
+                    nudActionStep.Maximum = .X
+                    nudNextSegmentEndStep.Minimum = nudActionStep.Maximum + 1
+                End With
+            End If
+        ElseIf CInt(NewPosition.X) <> CInt(startPt.X) Then
+            Try
+                CheckForAction(CInt(NewPosition.X))
+            Catch ex As ActionAlreadyAssignedToStepException
+                MessageBox.Show(ex.Message & vbCr & "Select a different step.", "Move Action Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                zgControl.Refresh()
+                Return True
+            End Try
+            startPair.X = NewPosition.X
+            ActionMoved(startPair, startPt, NewPosition)
+            If startPair.X <> startPt.X Then
+                myUndoStack.Push(New UndoItem("Move " & myCurrentTool.ToString & " Action " & dragIndex & " from " & startPt.X & " to " & NewPosition.X, Snapshot))
+                ManageUndoMenu()
+                AlignInstructions(False)
+            End If
+        End If
+        zgControl.Refresh()
+        Return True
+
+    End Function
+
+    '********************************************************************************************************************
     'This Sub is used to emulate the mouse liftoff event on the graph control.
     '********************************************************************************************************************
     Private Sub ActionMoved(ByRef aPointPair As PointPair, ByVal PreviousPosition As PointF, ByVal CurrentPosition As PointF)
@@ -219,13 +309,13 @@ Partial Public Class Form1
                         ' Celsius.
                         profile.InputZoneProfiles(0).Points.Add(New InputProfilePoint(CInt(point.X), New Single_w_temperature(CSng(point.Y), units.temperature.celsius())))
                     Case ProfileTool.BlowerAndExhaustOn.ToString()
-                        ' A combined tool writes two actions at the same step: the switch itself
-                        ' and its active state.
-                        profile.InputZoneProfiles(0).Actions.Add(New InputProfileAction(CInt(point.X), InputProfileAction.ActionValue.BlowerAndExhaustOn))
-                        profile.InputZoneProfiles(0).Actions.Add(New InputProfileAction(CInt(point.X), InputProfileAction.ActionValue.BlowerOnExhaustOnActive))
+                        ' A combined tool writes two actions at the same step: the blower's and
+                        ' the exhaust's.
+                        profile.InputZoneProfiles(0).Actions.Add(New InputProfileAction(CInt(point.X), InputProfileAction.ActionValue.BlowerOn))
+                        profile.InputZoneProfiles(0).Actions.Add(New InputProfileAction(CInt(point.X), InputProfileAction.ActionValue.ExhaustOn))
                     Case ProfileTool.BlowerAndExhaustOff.ToString()
-                        profile.InputZoneProfiles(0).Actions.Add(New InputProfileAction(CInt(point.X), InputProfileAction.ActionValue.BlowerAndExhaustOff))
-                        profile.InputZoneProfiles(0).Actions.Add(New InputProfileAction(CInt(point.X), InputProfileAction.ActionValue.BlowerOffExhaustOffActive))
+                        profile.InputZoneProfiles(0).Actions.Add(New InputProfileAction(CInt(point.X), InputProfileAction.ActionValue.BlowerOff))
+                        profile.InputZoneProfiles(0).Actions.Add(New InputProfileAction(CInt(point.X), InputProfileAction.ActionValue.ExhaustOff))
                     Case Else
                         ' The label is parsed as a ProfileTool name and then converted to
                         ' ActionValue by its numeric value. Both enums must keep matching values.
@@ -394,7 +484,7 @@ Partial Public Class Form1
                     'the action has changed but not the step.
                     'remove the current action and replace it with the existing action
                     Dim newcurve As LineItem
-                    newcurve = CType(mPane.CurveList.Item(editActionDialog.Action().ToString()), LineItem)
+                    newcurve = CType(mPane.CurveList.Item(CType(editActionDialog.Action(), ProfileTool).ToString()), LineItem)
 
                     ' The undo item keeps copies of both the source curve and the target curve,
                     ' because the point moves from one curve to the other.
@@ -440,7 +530,7 @@ Partial Public Class Form1
                     End Try
 
                     Dim newcurve As LineItem
-                    newcurve = CType(mPane.CurveList.Item(editActionDialog.Action().ToString), LineItem)
+                    newcurve = CType(mPane.CurveList.Item(CType(editActionDialog.Action(), ProfileTool).ToString), LineItem)
 
                     Dim undo As New UndoItem("Change " & myCurrentTool.ToString & " Action at Step " & xIndex.ToString & " to " & editActionDialog.Action().ToString & " Action at Step " & CStr(editActionDialog.ActionStep), New LineItem(curve), New LineItem(newcurve))
                     myUndoStack.Push(undo)
@@ -521,7 +611,7 @@ Partial Public Class Form1
             End If
             SaveProfile(filename)
             ' The folder is remembered only after a save, and the next dialog opens there.
-            LastSavePath = Path.GetDirectoryName(filename)
+            LastSavePath = System.IO.Path.GetDirectoryName(filename)
         End If
     End Sub
 

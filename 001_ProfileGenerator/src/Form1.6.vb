@@ -545,7 +545,7 @@ Restart:
                 End If
                 LoadProfile(myDlg.FileName)
                 ' The folder is remembered only after LoadProfile succeeds.
-                LastOpenPath = Path.GetDirectoryName(myDlg.FileName)
+                LastOpenPath = System.IO.Path.GetDirectoryName(myDlg.FileName)
         End Select
     End Sub
 

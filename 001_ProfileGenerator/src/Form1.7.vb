@@ -621,6 +621,39 @@ Partial Public Class Form1
 
     End Function
 
+    ''' <summary>
+    ''' Shows the profile in the Summary grid: its extrema, and each action's steps, one category per action.
+    ''' </summary>
+    Private Sub Summary()
+        mPropertySet = New property_set
+        Dim Segments As CurveItem = mPane.CurveList(ProfileTool.Point.ToString)
+        Dim Minimum As Integer = 0
+        Dim Maximum As Integer = 0
+        For Index As Integer = 1 To Segments.NPts - 1
+            If Segments.Points(Index).Y < Segments.Points(Minimum).Y Then Minimum = Index
+            If Segments.Points(Index).Y > Segments.Points(Maximum).Y Then Maximum = Index
+        Next
+        If Segments.NPts > 0 Then
+            AddSummaryItem("Extrema", "Minimum", Segments.Points(Minimum))
+            AddSummaryItem("Extrema", "Maximum", Segments.Points(Maximum))
+        End If
+        For Each Curve As CurveItem In mPane.CurveList
+            If Curve IsNot Segments Then
+                For Index As Integer = 0 To Curve.NPts - 1
+                    AddSummaryItem(_String.FromCamelCase(Curve.Label.Text) & " (" & Curve.NPts & ")", Curve.Label.Text & " " & (Index + 1).ToString("D3"), Curve.Points(Index))
+                Next
+            End If
+        Next
+        PropertyGrid1.SelectedObject = mPropertySet
+    End Sub
+
+    Private Sub AddSummaryItem(ByVal Category As String, ByVal Name As String, ByVal Point As PointPair)
+        mProperty = New property_item(Name, "Step " & Point.X.ToString("F0") & ", " & Point.Y.ToString("F0") & "°C")
+        mProperty.gui_category = Category
+        mProperty.gui_readonly = True
+        mPropertySet.add(mProperty)
+    End Sub
+
     Private Sub SegmentEndpointsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SegmentEndpointsToolStripMenuItem.Click
 
         ' The first curve in the list is the Point curve, and its symbols mark the segment

@@ -35,6 +35,12 @@ Partial Public Class frmEditPointDialog
     AddHandler OK_Button.Click, AddressOf OK_Button_Click
   End Sub
 
+  Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    mPoint = New Point(CInt(nudPointStep.Value), CInt(nudPointTemperature.Value))
+    DialogResult = Windows.Forms.DialogResult.OK
+    Close()
+  End Sub
+
   Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
     DialogResult = Windows.Forms.DialogResult.Cancel
     Close()

@@ -166,11 +166,7 @@ Public Class frmTable
             End Select
             newitem.SubItems.Add(VelmeRel.Utility._String.FromCamelCase(ProfileToolAtStep.ToString))
             'Set image using array
-            If CInt(ProfileToolAtStep) > 1 Then
-                newitem.ImageIndex = CInt(ProfileToolAtStep) - 2
-            Else
-                newitem.ImageIndex = CInt(ProfileToolAtStep)
-            End If
+            newitem.ImageIndex = CInt(ProfileToolAtStep)
             'Alternate list item background
             If Not bool Then
                 newitem.BackColor = Color.LightBlue
@@ -222,7 +218,7 @@ Public Class frmTable
         lstvwProfile.ContextMenuStrip = ContextMenuStrip1
         If e.SubItemIndex = 2 Then
             Dim item As VelmeRel.Controls.AdvancedCombobox.AdvancedComboBoxItem = DirectCast(myActionEditor.SelectedItem, VelmeRel.Controls.AdvancedCombobox.AdvancedComboBoxItem)
-            lstvwProfile.Items(e.Item.Index).ImageIndex = myActionEditor.SelectedIndex
+            lstvwProfile.Items(e.Item.Index).ImageIndex = System.Enum.Parse(GetType(Form1.ProfileTool), VelmeRel.Utility._String.ToCamelCase(e.Item.SubItems(2).Text))
         End If
         ' Every finished edit raises ProfileChanged with the captured rows.
         RefreshTable()
@@ -504,10 +500,10 @@ Not_found:
                 Select Case PrevProfileTool
                     Case Form1.ProfileTool.BlowerAndExhaustOn
                         'Add commands that combine multiple actions
-                        InputActions.Add(VelmeRel.ThermalProfile.InputProfileAction.ActionValue.HeaterOn)
+                        InputActions.Add(VelmeRel.ThermalProfile.InputProfileAction.ActionValue.BlowerOn)
                         InputActions.Add(VelmeRel.ThermalProfile.InputProfileAction.ActionValue.ExhaustOn)
                     Case Form1.ProfileTool.BlowerAndExhaustOff
-                        InputActions.Add(VelmeRel.ThermalProfile.InputProfileAction.ActionValue.HeaterOff)
+                        InputActions.Add(VelmeRel.ThermalProfile.InputProfileAction.ActionValue.BlowerOff)
                         InputActions.Add(VelmeRel.ThermalProfile.InputProfileAction.ActionValue.ExhaustOff)
                     Case Else
                         ' The tool converts to an ActionValue by its number, so these ProfileTool

@@ -25,7 +25,7 @@ Public Class BatchAnalyze
     Public Property NormalizeChords As Boolean
     Public Property RelativeReference As zenvetra_phase
     Public Property PhysicalSize As SizeF_w_length
-    Public Property ZRotation As Misc.AvailableRotation = Misc.AvailableRotation.best_fit
+    Public Property ZRotation As Misc.AvailableRotation = Misc.AvailableRotation.LSF
     Public Property ZUnits As units.length = units.length.mil()
   End Class
 
@@ -139,7 +139,7 @@ Public Class BatchAnalyze
 
   Private myOverwriteFileDialog As iYesNoToAllDialog = New YesNoToAllDialog()
 
-  Dim myOverwriteDialogResult As YesNoToAllDialog.ResultValue = YesNoToAllDialog.ResultValue.Unassigned
+  Dim myOverwriteDialogResult As YesNoToAllDialog.ResultValue = YesNoToAllDialog.ResultValue.NotAssigned
 
 #Region "Member Variables"
   Private mPhaseCount As Integer
@@ -701,18 +701,18 @@ Public Class BatchAnalyze
         ' surface so its lowest point is zero, and maximum so its highest point is zero; e.g.
         ' with a minimum of -3, every point moves up by 3. Any other rotation value leaves the
         ' surface unrotated.
-        Case Utility.Misc.AvailableRotation.best_fit, Utility.Misc.AvailableRotation.minimum, Utility.Misc.AvailableRotation.maximum
+        Case Misc.AvailableRotation.LSF, Misc.AvailableRotation.LSF_Low0, Misc.AvailableRotation.LSF_High0
           Dim lsf As New LSFRotate
           lsf.apply(displacement)
-          If mAnalysisSetup.ZRotation = Utility.Misc.AvailableRotation.minimum Then
+          If mAnalysisSetup.ZRotation = Misc.AvailableRotation.LSF_Low0 Then
             displacement.subtract(displacement.min)
-          ElseIf mAnalysisSetup.ZRotation = Utility.Misc.AvailableRotation.maximum Then
+          ElseIf mAnalysisSetup.ZRotation = Misc.AvailableRotation.LSF_High0 Then
             displacement.subtract(displacement.max)
           End If
-        Case Utility.Misc.AvailableRotation.three_point
+        Case Misc.AvailableRotation.ThreePoint
           Dim tp As New ThreePointRotate
           tp.apply(displacement)
-        Case Utility.Misc.AvailableRotation.four_point
+        Case Misc.AvailableRotation.FourPoint
           Dim fp As New FourPointRotate
           fp.apply(displacement)
       End Select

@@ -30,6 +30,21 @@ Public Class ChordOutput
         End Select
     End Function
 
+    Public Sub New(ByVal PredefinedName As PredefinedChordValue)
+        mName = PredefinedName.ToString.Remove(0, 1)
+        mEnabled = (PredefinedName = PredefinedChordValue._Diagonals)
+        mConfigurationFile = DefaultConfigurationFile(PredefinedName)
+        mGraphImageFilenameSuffix = FilenameSuffix(PredefinedName)
+        mDataFilenameSuffix = mGraphImageFilenameSuffix
+    End Sub
+
+    ''' <summary>A custom chord output with its own name and suffixes.</summary>
+    Public Sub New(ByVal Name As String, ByVal GraphImageFilenameSuffix As String, ByVal DataFilenameSuffix As String)
+        mName = Name
+        mGraphImageFilenameSuffix = GraphImageFilenameSuffix
+        mDataFilenameSuffix = DataFilenameSuffix
+    End Sub
+
     ''' <summary>
     ''' Copy constructor. The Single_w_unit limits and the footer gauge list are rebuilt as new
     ''' objects, so changing them on the copy leaves rhs unchanged.

@@ -379,14 +379,14 @@ Public Class UserConfiguration
       Private mCompensate As Boolean
       Private mNormalizeChords As Boolean
       Private mDisplacementUnit As length = length.mil
-      Private mRotation As AvailableRotation = AvailableRotation.Property
+      Private mRotation As AvailableRotation = AvailableRotation.LSF
       Private mSurfaceDataFileFormat As DataFileFormatValue = DataFileFormatValue.CSV
       Private mSurfaceData As Boolean = True
 
 
       ''' <summary>
       ''' The defaults are a 3D surface output and a diagonals chord output. The gauges are
-      ''' Coplanarity plus the Min and Max of both diagonals, e.g. "Diagonal1Min".
+      ''' Coplanarity plus the Min and Max of both diagonals, e.g. "DownwardDiagonalMin".
       ''' </summary>
       Public Sub New()
          mOutput = New List(Of Output)
@@ -398,12 +398,10 @@ Public Class UserConfiguration
 
          mGauge = New List(Of String)
          mGauge.Add("Coplanarity")
-         ' The gauge name is the enum member name with "Min" or "Max" appended, so renaming a
-         ' CHORD member changes the stored gauge names.
-         mGauge.Add(CHORD.Diagonal1.ToString & "Min")
-         mGauge.Add(CHORD.Diagonal1.ToString & "Max")
-         mGauge.Add(CHORD.Diagonal2.ToString & "Min")
-         mGauge.Add(CHORD.Diagonal2.ToString & "Max")
+         mGauge.Add("DownwardDiagonalMin")
+         mGauge.Add("DownwardDiagonalMax")
+         mGauge.Add("UpwardDiagonalMin")
+         mGauge.Add("UpwardDiagonalMax")
       End Sub
 
       Public Property PhysicalSize() As SizeF_w_length

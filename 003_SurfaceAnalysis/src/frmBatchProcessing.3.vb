@@ -58,7 +58,7 @@ Partial Public Class frmBatchProcessing
         If oDialog.ShowDialog = DialogResult.OK Then
             Me.Cursor = Cursors.WaitCursor
             ' Only *.zenvetra_phase files are counted, optionally including subfolders.
-            Dim myFiles As List(Of String) = Utility.Directory.GetFiles(oDialog.SelectedPath, "*.zenvetra_phase", SearchSubfolders)
+            Dim myFiles As List(Of String) = VelmeRel.Utility.Directory.GetFiles(oDialog.SelectedPath, "*.zenvetra_phase", SearchSubfolders)
             Me.Cursor = Cursors.Default
 
             Select Case mMode
@@ -145,7 +145,7 @@ Partial Public Class frmBatchProcessing
         ' Files are recounted only after a source has been chosen. The flag is stored either way.
         If myBatch.Source <> "" Then
             Me.Cursor = Cursors.WaitCursor
-            Dim myFiles As List(Of String) = Utility.Directory.GetFiles(myBatch.Source, "*.zenvetra_phase", chkAnalysisIncludeSubfolders.Checked)
+            Dim myFiles As List(Of String) = VelmeRel.Utility.Directory.GetFiles(myBatch.Source, "*.zenvetra_phase", chkAnalysisIncludeSubfolders.Checked)
             Me.Cursor = Cursors.Default
             tsslFileCount.Text = "Files: " & myFiles.Count.ToString
             ResetBatch()
@@ -266,16 +266,16 @@ Partial Public Class frmBatchProcessing
         myOpenFileDialog.Title = "Load Mask"
         myOpenFileDialog.FileName = ""
 
-        Dim myFiletypeList As List(Of Utility.FileType) = AtalasoftSupport.MaskTool.SupportedFileType
+        Dim myFiletypeList As List(Of VelmeRel.Utility.FileType) = AtalasoftSupport.MaskTool.SupportedFileType
         Dim myfiletypes As String = "Supported Mask Files ("
-        For Each myFiletype As Utility.FileType In myFiletypeList
+        For Each myFiletype As VelmeRel.Utility.FileType In myFiletypeList
             myfiletypes &= "*." & myFiletype.Extension & ", "
         Next
         ' These lines strip the trailing ", " and then the trailing ";". The filter reads like
         ' "Supported Mask Files (*.bmp, *.png)|*.bmp;*.png". This assumes SupportedFileType has at
         ' least one entry.
         myfiletypes = myfiletypes.Remove(myfiletypes.Length - 2, 2) & ")|"
-        For Each myFiletype As Utility.FileType In myFiletypeList
+        For Each myFiletype As VelmeRel.Utility.FileType In myFiletypeList
             myfiletypes &= "*." & myFiletype.Extension & ";"
         Next
         myfiletypes = myfiletypes.Remove(myfiletypes.Length - 1, 1)
@@ -287,7 +287,7 @@ Partial Public Class frmBatchProcessing
             Dim myFilename As String = myOpenFileDialog.FileName
             ' The extension is checked again, ignoring case, because the dialog accepts any typed
             ' file name.
-            For Each myFiletype As Utility.FileType In myFiletypeList
+            For Each myFiletype As VelmeRel.Utility.FileType In myFiletypeList
                 If System.IO.Path.GetExtension(myFilename).ToLower = "." & myFiletype.Extension.ToLower Then
                     ' Bitmap.FromFile keeps the file open while the image is alive. Tag holds the
                     ' path used by the tooltip and by OpenMask.
@@ -367,10 +367,10 @@ Partial Public Class frmBatchProcessing
     Private Sub cmbZUnits_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbZUnits.SelectedIndexChanged
         ResetBatch()
         Select Case cmbZUnits.SelectedItem
-            Case CStr(Utility.units.length.mil.ToString)
+            Case CStr(VelmeRel.Utility.units.length.mil.ToString)
                 myNumericalFormat = "F1"
                 myGraphScaleIncrease = 0.1
-            Case CStr(Utility.units.length.micron.ToString)
+            Case CStr(VelmeRel.Utility.units.length.micron.ToString)
                 myNumericalFormat = "F0"
                 myGraphScaleIncrease = 3
         End Select
@@ -382,7 +382,7 @@ Partial Public Class frmBatchProcessing
             ' decimal place. A unit that is neither mil nor micron keeps the previous format and
             ' scale step.
             myOutput.CommonZScaleDecimalPlaces = CInt(Me.myNumericalFormat.Remove(0, 1))
-            myOutput.CommonZScaleUnits = New Utility.units.length(cmbZUnits.SelectedItem.ToString)
+            myOutput.CommonZScaleUnits = New VelmeRel.Utility.units.length(cmbZUnits.SelectedItem.ToString)
         Next
 
     End Sub

@@ -263,7 +263,7 @@ Partial Public Class frmBatchProcessing
                 ' The extension is checked again, case-insensitively, because the dialog
                 ' accepts any typed name.
                 For Each fileType As VelmeRel.Utility.FileType In myFileTypes
-                    If Path.GetExtension(myMaskFile).ToLower = "." & fileType.Extension.ToLower Then
+                    If IO.Path.GetExtension(myMaskFile).ToLower = "." & fileType.Extension.ToLower Then
                         isValidMaskFile = True
                         Exit For
                     End If
@@ -567,10 +567,10 @@ Partial Public Class frmBatchProcessing
         grpCropNamingOptions.Enabled = Not rbtCropOverwriteFiles.Checked
     End Sub
 
-    Private Sub myBatchCrop_Completed(UnprocessedFiles As System.Collections.Generic.List(Of VelmeRel.Partitioning.BatchModify.UnprocessedFile)) Handles myBatchCrop.Completed
+    Private Sub myBatchCrop_Completed(UnprocessedFiles As System.Collections.Generic.List(Of BatchModify.UnprocessedFile)) Handles myBatchCrop.Completed
         tspbProgress.Value = 0
         If UnprocessedFiles.Count > 0 Then
-            For Each erstwhileFile As VelmeRel.Partitioning.BatchModify.UnprocessedFile In UnprocessedFiles
+            For Each erstwhileFile As BatchModify.UnprocessedFile In UnprocessedFiles
                 Console.WriteLine(erstwhileFile)
             Next
         End If
@@ -609,7 +609,7 @@ Partial Public Class frmBatchProcessing
                 ' FilterIndex - 1 indexes myFileTypes directly. The extension must match the
                 ' type picked in the dialog, not just any supported type, and the comparison
                 ' is case-sensitive.
-                If Path.GetExtension(myPartitionFile) <> "." & myFileTypes(FileBrowser.FilterIndex - 1).Extension Then
+                If IO.Path.GetExtension(myPartitionFile) <> "." & myFileTypes(FileBrowser.FilterIndex - 1).Extension Then
                     MessageBox.Show("The selected file is not a valid Partition file.", "Select Partition Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Exit Sub
                 End If

@@ -1381,9 +1381,9 @@ Public Class frmImage
         Select Case myChordType
             Case ChordTool.PredefinedChordValue.Horizontal,
                     ChordTool.PredefinedChordValue.Vertical
-                ' ChordTool names map to ChordOutput members by adding "_", for example Horizontal
-                ' to _Horizontal.
-                PredefinedValue = [Enum].Parse(GetType(ChordOutput.PredefinedChordValue), "_" & myChordType.ToString)
+                ' ChordTool names map to ChordOutput members by adding "_" and "Centerline", for
+                ' example Horizontal to _HorizontalCenterline.
+                PredefinedValue = [Enum].Parse(GetType(ChordOutput.PredefinedChordValue), "_" & myChordType.ToString & "Centerline")
                 myConfigurationFile = Me.GetConfigurationFile(PredefinedValue.ToString)
                 Me.myParent.GenerateChordGraph(mZenvetraDisplacement.disp, Title, PredefinedValue, myConfigurationFile, Me.PixelsToolStripMenuItem.Checked)
             Case Else
@@ -1882,7 +1882,7 @@ Public Class frmImage
         filtered_copy.phase.load(myMaskedBitmap)
 
         filtered_copy.crop(ROI.Bounds)
-        If ROI.Shape <> RegionOfInterest.ShapeValue.Rectangle Then
+        If ROI.Shape <> RegionOfInterest.ShapeValue.Rectangular Then
             ' Outside a non-rectangular region, pixels are filled with the phase mask value so
             ' they count as masked.
             myMaskedBitmap = CropTool.InscribeShape(filtered_copy.phase.make_bitmap, ROI.Shape, Color.FromArgb(CInt(filtered_copy.phase.maskval), CInt(filtered_copy.phase.maskval), CInt(filtered_copy.phase.maskval)))

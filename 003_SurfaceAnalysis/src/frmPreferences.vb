@@ -24,12 +24,12 @@ Public Class frmPreferences
     Public Sub New()
         InitializeComponent()
         myTooltip = New ToolTip
-        cmbRotation.Items.Add(VelmeRel.Utility.Misc.AvailableRotation.Automatic.ToString)
         cmbRotation.Items.Add(VelmeRel.Utility.Misc.AvailableRotation.None.ToString)
-        cmbRotation.Items.Add(VelmeRel.Utility.Misc.AvailableRotation._180_degrees.ToString.Replace("_", " "))
-        cmbRotation.Items.Add(VelmeRel.Utility.Misc.AvailableRotation.Facing_Away_From_Screen.ToString.Replace("_", " "))
-        cmbRotation.Items.Add(VelmeRel.Utility.Misc.AvailableRotation.Facing_Towards_Screen.ToString.Replace("_", " "))
-        cmbRotation.Items.Add(VelmeRel.Utility.Misc.AvailableRotation.Rotation_90_degrees_Clockwise.ToString.Replace("_", " "))
+        cmbRotation.Items.Add(VelmeRel.Utility.Misc.AvailableRotation.LSF.ToString)
+        cmbRotation.Items.Add(VelmeRel.Utility.Misc.AvailableRotation.LSF_Low0.ToString.Replace("_", " "))
+        cmbRotation.Items.Add(VelmeRel.Utility.Misc.AvailableRotation.LSF_High0.ToString.Replace("_", " "))
+        cmbRotation.Items.Add(VelmeRel.Utility.Misc.AvailableRotation.ThreePoint.ToString.Replace("_", " "))
+        cmbRotation.Items.Add(VelmeRel.Utility.Misc.AvailableRotation.FourPoint.ToString.Replace("_", " "))
 
         cmbZUnit.Items.Add(CType(units.length.mil, units.unit).ToString)
         cmbZUnit.Items.Add(CType(units.length.micron, units.unit).ToString)
@@ -260,8 +260,7 @@ Public Class frmPreferences
         '---     Confirm Program Exit Control
         UserConfiguration.Singleton.ConfirmProgramExit = chkConfirmProgramExit.Checked
 
-        ' Saved to the user's roaming application data folder.
-        UserConfiguration.Singleton.Save(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\VelmeRel\Surface Analysis\UserConfiguration.xml")
+        UserConfiguration.Singleton.Save(Globals.Singleton.UserConfigurationFilename)
         DialogResult = Windows.Forms.DialogResult.OK
 
         Me.Close()

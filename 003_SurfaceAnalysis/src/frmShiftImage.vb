@@ -41,6 +41,15 @@ Public Class frmShiftImage
 
 #Region "Event handlers"
     ''' <summary>
+    ''' Takes the shift from the boxes and closes the window with OK.
+    ''' </summary>
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.Shift = New Point(CInt(nudShiftX.Value), CInt(nudShiftY.Value))
+        Me.DialogResult = Windows.Forms.DialogResult.OK
+        Me.Close()
+    End Sub
+
+    ''' <summary>
     ''' Closes the window.
     ''' </summary>
     ''' <param name="sender">An Object that identifies the sender of this event.</param>

@@ -1,4 +1,5 @@
 Imports System.IO
+Imports Directory = System.IO.Directory
 Imports System.Runtime.InteropServices
 Imports Velmerel.StudioControls.AutoLinearity
 Imports VelmeRel.Algorithms
@@ -244,7 +245,7 @@ Partial Public Class frmCamera
         If myGratingCollection.Count > 0 Then
             ' Lookup is by serial number. An unknown serial returns Nothing and falls back to the
             ' first entry, and that serial is written back to the user configuration.
-            Dim SelectedGrating As Grating = myGratingCollection.Item(UserConfiguration.Singleton.Grating)
+            Dim SelectedGrating As Grating = myGratingCollection.ItemWithSerialNumber(UserConfiguration.Singleton.Grating)
             If SelectedGrating IsNot Nothing Then
                 myGrating = New Grating(SelectedGrating)
             Else

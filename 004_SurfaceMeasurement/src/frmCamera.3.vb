@@ -383,6 +383,8 @@ Partial Public Class frmCamera
         AddHandler EventMgr.singleton.FH_CAL_ERROR, AddressOf Engine_FH_CAL_ERROR
         AddHandler EventMgr.singleton.FH_CAL_STATUS, AddressOf Engine_FH_CAL_STATUS
         AddHandler EventMgr.singleton.PROFILER_STATE_CHANGED, AddressOf ThermalProfiler_STATE_CHANGED
+        AddHandler EventMgr.singleton.ESTOP, AddressOf Engine_ESTOP
+        AddHandler EventMgr.singleton.ESTOP_CLEAR, AddressOf Engine_ESTOP_CLEAR
 
     End Sub
 

@@ -218,10 +218,10 @@ Partial Public Class frmCamera
                   ' transform as the part, then subtracted.
                   If (AnalysisEngine.singleton.Equipment = AnalysisEngine.Equipment_t.MP10) Then
 
-                     If (Not (Me.MP10Reference.ReferenceData Is Nothing)) Then
+                     If (Not (MP10Reference.ReferenceData Is Nothing)) Then
                         Dim KMirrorList As New List(Of Displacement)
 
-                        KMirrorList.Add(Me.MP10Reference.ReferenceData)
+                        KMirrorList.Add(MP10Reference.ReferenceData)
 
                         disp_sim.reference = Displacement.extract(KMirrorList, New Rectangle(disp_sim.disp.offset.X, disp_sim.disp.offset.Y, disp_sim.disp.cols, disp_sim.disp.rows), occur.ForwardTransformationCoefficient.A, occur.ForwardTransformationCoefficient.B, occur.ForwardTransformationCoefficient.C, occur.ForwardTransformationCoefficient.D).Item(0)
 
@@ -327,9 +327,9 @@ Partial Public Class frmCamera
 
             If (AnalysisEngine.singleton.Equipment = AnalysisEngine.Equipment_t.MP10) Then
 
-               If (Not (Me.MP10Reference.ReferenceData Is Nothing)) Then
+               If (Not (MP10Reference.ReferenceData Is Nothing)) Then
 
-                  zenvetra_sim.reference = New Displacement(Me.MP10Reference.ReferenceData)
+                  zenvetra_sim.reference = New Displacement(MP10Reference.ReferenceData)
 
                   ' The reference is cropped to the phase's offset and size so it lines up pixel
                   ' for pixel with the measured area.
@@ -365,9 +365,9 @@ Partial Public Class frmCamera
 
             If (AnalysisEngine.singleton.Equipment = AnalysisEngine.Equipment_t.MP10) Then
 
-               If (Not (Me.MP10Reference.ReferenceData Is Nothing)) Then
+               If (Not (MP10Reference.ReferenceData Is Nothing)) Then
 
-                  Dim referenceData As New Displacement(Me.MP10Reference.ReferenceData)
+                  Dim referenceData As New Displacement(MP10Reference.ReferenceData)
 
                   referenceData.crop(zenvetra_sim.phase.offset.X, zenvetra_sim.phase.offset.Y, zenvetra_sim.phase.cols, zenvetra_sim.phase.rows)
 

@@ -399,7 +399,7 @@ Partial Public Class frmCamera
       ' grating.
       myGrating.regen_id()
       myGrating.FringeHeight = New Single_w_length(e.fringe_height, units.length.mil)
-      GratingCollection.Singleton()(GratingCollection.Singleton().IndexWithSerialNumber(myGrating.SerialNumber)) = New Grating(myGrating)
+      GratingCollection.Singleton().Item(GratingCollection.Singleton().IndexWithSerialNumber(myGrating.SerialNumber)) = New Grating(myGrating)
       ConfigMgr.singleton.Grating = myGrating
       GratingCollection.Singleton().Save()
       UserConfiguration.Singleton().CurrentGrating = myGrating

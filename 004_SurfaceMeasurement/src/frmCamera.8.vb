@@ -8,6 +8,7 @@ Imports VelmeRel.Algorithms.Filters
 Imports zenvetra_formats = VelmeRel.Algorithms.zenvetra_formats
 Imports VelmeRel.ThermalProfile
 Imports System.IO
+Imports Directory = System.IO.Directory
 Imports Atalasoft.Imaging
 Imports Atalasoft.Imaging.AtalaDisplay
 
@@ -29,6 +30,7 @@ Partial Public Class frmCamera
         CalibrateMP10FringeValue
         CalibrateDAQFringeHeight
         CalibrateFringeValue
+        Idle = Standard
     End Enum
 
     Enum ROIDisplayModeValue
@@ -41,6 +43,7 @@ Partial Public Class frmCamera
         TrackParts
         AcquireImageModel
         AcquireRectangleModel
+        AllAlgorithms = TrackParts
     End Enum
 #End Region
 
@@ -62,7 +65,7 @@ Partial Public Class frmCamera
         UpdateGratingStatusInfo()
         ' The stored entry is looked up by serial number and replaced before the collection is
         ' saved, so the new fringe value survives a restart.
-        GratingCollection.Singleton(GratingCollection.Singleton.IndexWithSerialNumber(myGrating.SerialNumber)) = New Grating(myGrating)
+        GratingCollection.Singleton.Item(GratingCollection.Singleton.IndexWithSerialNumber(myGrating.SerialNumber)) = New Grating(myGrating)
         GratingCollection.Singleton.Save()
         ' The reference displacement is built from the reference phase and the fringe value just
         ' calibrated, expressed in mils.
@@ -127,7 +130,7 @@ Partial Public Class frmCamera
 #Region "Grating"
     Public Sub SetCurrentGrating(ByVal SerialNumber As String)
         Dim containerGrating As Grating
-        containerGrating = GratingCollection.Singleton(UserConfiguration.Singleton.Grating)
+        containerGrating = GratingCollection.Singleton(SerialNumber)
         ' An unknown grating stops here, before the configuration, the phase or the reference are
         ' touched.
         If containerGrating Is Nothing Then Throw New System.Exception("A grating with serial number " & SerialNumber & " does not exist.")

@@ -11,7 +11,7 @@ Imports System.ComponentModel
 ''' </summary>
 Public Class frmDICcameras
 
-    Private myCameraControl As SurfaceMeasurement.frmCameraControl
+    Private myCameraControl As SurfaceMeasurement.frmSimulationSettings
     Private myLeftImage As IntensityByte
     Private myRightImage As IntensityByte
     Private mSaveImagePath As String

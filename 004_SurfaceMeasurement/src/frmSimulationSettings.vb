@@ -4,6 +4,7 @@ Imports VelmeRel.ThermalProfile
 Imports VelmeRel.PartTracking
 Imports VelmeRel.Utility
 Imports System.IO
+Imports Path = System.IO.Path
 
 ''' <summary>
 ''' Each entry in RecentSimulatedCameraSourceFile is a full path, and the combo box shows the same

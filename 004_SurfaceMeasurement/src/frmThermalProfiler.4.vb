@@ -1,4 +1,6 @@
 Imports System.IO
+Imports Path = System.IO.Path
+Imports Directory = System.IO.Directory
 Imports System.Drawing.Drawing2D
 
 Imports VelmeRel.Drivers.semi
@@ -398,7 +400,7 @@ Partial Public Class frmThermalProfiler
 			TabControl1.TabPages.Add(myNewTab)
 
 			'create a label to put in the tab (it should be replaced once the measurement graph finishes updating)
-			Dim NewLabel As New Label()
+			Dim NewLabel As New System.Windows.Forms.Label()
 			NewLabel.Text = "Acquiring data..."
 			NewLabel.Dock = DockStyle.Fill
 			NewLabel.TextAlign = ContentAlignment.MiddleCenter

@@ -1,4 +1,6 @@
 Imports System.IO
+Imports Path = System.IO.Path
+Imports Directory = System.IO.Directory
 Imports System.Drawing.Imaging
 Imports System.ComponentModel
 Imports System.Threading

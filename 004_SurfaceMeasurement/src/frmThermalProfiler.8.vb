@@ -1,4 +1,5 @@
 Imports System.IO
+Imports Path = System.IO.Path
 Imports System.Text.RegularExpressions
 Imports VelmeRel
 Imports VelmeRel.Utility
@@ -58,9 +59,6 @@ Partial Public Class frmThermalProfiler
             End Get
         End Property
     End Class
-    Private Delegate Sub Delegate_BackgroundFileSave_SaveQueueAdded(ByVal ID As Integer, ByVal QueueItemCount As Integer)
-    Private Delegate Sub Delegate_BackgroundFileSave_SaveQueueStartedOrFinished()
-    Private Delegate Sub Delegate_BackgroundFileSave_WorkingSaveQueueFileSaved(ByVal QueueItemIndex As Integer)
     Private Delegate Sub Delegate4()
     Private Delegate Sub Delegate3(ByVal TotalElapsedTime As Single)
     Private Delegate Sub SaveQueueAddedEventHandler(ByVal ID As Integer, ByVal QueueItemCount As Integer)

@@ -170,7 +170,6 @@ Partial Public Class frmThermalProfiler
     Private MeasurementStep As VelmeRel.ThermalProfile.OutputProfileStep
     Private annvwrDummy As AnnotateViewer
     Private tlpDICcameras As TableLayoutPanel
-    Private ColdColor As Color
     Private myContextMenuStrip As ContextMenuStrip
     ''' <summary>
     ''' Single precision, so very long step times lose their fractional part.

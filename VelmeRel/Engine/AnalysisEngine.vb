@@ -331,7 +331,7 @@ Namespace VelmeRel.Engine
                 ' A parabola opening upwards has its minimum at -b / 2a.
                 If curve.coeff(2) <= 0 Then Throw New InvalidOperationException("The deviation has no minimum in the tested range.")
                 Dim done As New EventFHCal
-                done.curve = curve
+                done.curve = New EventFHCal.FittedCurve(curve)
                 done.fringe_height = CSng(-curve.coeff(1) / (2 * curve.coeff(2)))
                 done.img_total = testCount
                 set_state(State_t.IDLE)

@@ -162,7 +162,18 @@ Namespace VelmeRel.Engine
         Public img_total As Integer
         Public image As IntensityByte
         Public fringe_height As Single
-        Public curve As polynomial
+        Public curve As FittedCurve
+
+        ''' <summary>The deviation fitted against the test height.</summary>
+        Public Class FittedCurve
+            Public ReadOnly Fit As polynomial
+            Public Sub New(ByVal fit As polynomial)
+                Me.Fit = fit
+            End Sub
+            Public Function eval(ByVal x As Single) As Single
+                Return CSng(Fit.eval(x))
+            End Function
+        End Class
     End Class
 
     Public Class EventProfilerStateChanged

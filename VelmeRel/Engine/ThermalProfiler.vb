@@ -146,6 +146,14 @@ Namespace VelmeRel.Engine
                     Dim measure As Boolean = Not repeated AndAlso s.Actions.Contains(InputProfileAction.ActionValue.StartMeasurement)
                     If measure Then set_state(State_t.paused_by_measurement)
                     EventMgr.singleton.raise_PROFILE_STEP(New EventProfileStep(result))
+                    If measure Then
+                        ' The measurement set up before the run is taken now; the run waits for it.
+                        AnalysisEngine.singleton.cmdAcquire()
+                        While AnalysisEngine.singleton.state <> AnalysisEngine.State_t.IDLE
+                            Thread.Sleep(20)
+                        End While
+                        If mState = State_t.paused_by_measurement Then set_state(State_t.ACTIVE)
+                    End If
                     If in_band(result) Then
                         i += 1
                         repeated = False

@@ -5,9 +5,10 @@ Imports VelmeRel.Utility
 Namespace VelmeRel.Graphing
 
     ''' <summary>
-    ''' A window showing displacement surfaces: header, the surface drawn in the colours of its legend, lateral axes,
-    ''' legend and footer. Its context menu saves the image, the data and the configuration, switches wire frame and
-    ''' changes the height unit.
+    ''' A window showing displacement surfaces: the 3-D scene is built in the vtk wrappers (VTK.MainWindow), whose
+    ''' native layer is a stand-in that draws nothing; the window shows and saves the header, a top view of the
+    ''' surface in the colours of its legend, lateral axes, legend and footer. Its context menu saves the image, the
+    ''' data and the configuration, switches wire frame and changes the height unit.
     ''' </summary>
     Public Class frmVTK3DDisplay
         Inherits Form
@@ -35,6 +36,7 @@ Namespace VelmeRel.Graphing
         Private mzUnit As units.length = units.length.mil
         Private mContextMenuFilter As Integer = 31
         Private mImage As Bitmap
+        Private ReadOnly mScene As New VTK.MainWindow
 
         ''' <summary>Border is the width in pixels of the frame drawn round the graph.</summary>
         Public Sub New(ByVal BorderStyle As FormBorderStyle, ByVal StartPosition As FormStartPosition, ByVal Border As Integer)
@@ -254,6 +256,8 @@ Namespace VelmeRel.Graphing
             mImage = RenderGraph(Math.Max(mGraphSize.Width, 1), Math.Max(mGraphSize.Height, 1), low, high)
             picGraph.Image = mImage
             If mData IsNot Nothing AndAlso mData.Count > 0 Then
+                Dim style As SurfaceAppearance.StyleValue = mDataAppearance(0).Style
+                mScene.Display(mData(0).disp, style = SurfaceAppearance.StyleValue.WireFrame OrElse style = SurfaceAppearance.StyleValue.Mesh, mView, If(ReduceData, Math.Max(1, Math.Max(mData(0).disp.cols, mData(0).disp.rows) \ 200), 1))
                 lblSize.Text = mData(0).disp.cols & " x " & mData(0).disp.rows
                 lblRange.Text = low.ToString("F" & zDecimalPlaces) & " to " & high.ToString("F" & zDecimalPlaces) & " " & mzUnit.plural_name
             End If

@@ -1,0 +1,113 @@
+Imports System.Reflection
+Imports System.Runtime.Serialization
+Imports VelmeRel.Controls
+Imports VelmeRel.Utility
+
+' The program's own start refuses at the licence check and ends; these tests begin behind it.
+Public Class StudioManagerTests
+
+    <Fact>
+    Public Sub DockPlacesTheBarAtTheFreeEdgeAndUndockHidesItAndFreesTheEdge()
+        Dim area As Rectangle = Screen.PrimaryScreen.WorkingArea
+        Using first As New Form(), second As New Form()
+            first.Width = 120
+            second.Width = 80
+            Dim firstBar As New ApplicationBar(first)
+            Dim secondBar As New ApplicationBar(second)
+
+            firstBar.Dock(Win32API.APPBAREDGE.ABE_LEFT, True)
+            Assert.True(first.Visible)
+            Assert.Equal(New Rectangle(area.Left, area.Top, 120, area.Height), first.Bounds)
+
+            secondBar.Dock(Win32API.APPBAREDGE.ABE_LEFT, True)
+            Assert.Equal(area.Left + 120, second.Left)
+
+            firstBar.Undock()
+            Assert.False(first.Visible)
+            secondBar.Dock(Win32API.APPBAREDGE.ABE_LEFT, True)
+            Assert.Equal(area.Left, second.Left)
+            secondBar.Undock()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ConfigurationRoundTripsVisibilityAndMissingFileThrows()
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".xml")
+        Dim config As StudioManager.UserConfiguration = StudioManager.UserConfiguration.Singleton()
+        Assert.Throws(Of IO.FileNotFoundException)(Sub() config.Load(file))
+        Try
+            config.StudioManagerVisible = False
+            config.Save(file)
+            config.StudioManagerVisible = True
+            config.Load(file)
+            Assert.False(config.StudioManagerVisible)
+        Finally
+            IO.File.Delete(file)
+            config.StudioManagerVisible = True
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A shell script named like the program records the arguments it was started with.
+    ''' </summary>
+    Private Shared Function LaunchProfileGenerator(ByVal nextToBar As String) As String
+        Dim folder As String = IO.Path.GetDirectoryName(Application.ExecutablePath)
+        Dim script As String = IO.Path.Combine(folder, nextToBar)
+        Dim record As String = IO.Path.Combine(folder, "launched.txt")
+        IO.File.Delete(record)
+        IO.File.WriteAllText(script, "#!/bin/sh" & vbLf & "echo ""$0|$*"" > """ & record & """" & vbLf)
+        Process.Start("chmod", "+x """ & script & """").WaitForExit()
+        Try
+            Dim bar As Object = FormatterServices.GetUninitializedObject(GetType(StudioManager.Form1))
+            GC.SuppressFinalize(bar)
+            GetType(StudioManager.Form1).GetMethod("btnProfileGenerator_Click", BindingFlags.NonPublic Or BindingFlags.Instance) _
+                .Invoke(bar, New Object() {Nothing, EventArgs.Empty})
+            Dim waited As Integer = 0
+            While Not IO.File.Exists(record) AndAlso waited < 100
+                Threading.Thread.Sleep(100)
+                waited += 1
+            End While
+            Threading.Thread.Sleep(100)
+            Return IO.File.ReadAllText(record).Trim()
+        Finally
+            IO.File.Delete(script)
+            IO.File.Delete(record)
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub LaunchGoesThroughKeycheckNextToTheBarElseStartsTheProgramThere()
+        Dim folder As String = IO.Path.GetDirectoryName(Application.ExecutablePath)
+
+        Dim launched As String = LaunchProfileGenerator("keycheck.exe")
+        Assert.Equal(IO.Path.Combine(folder, "keycheck.exe") & "|" & folder & "\ProfileGenerator.exe", launched)
+
+        launched = LaunchProfileGenerator("ProfileGenerator.exe")
+        Assert.Equal(IO.Path.Combine(folder, "ProfileGenerator.exe") & "|", launched)
+    End Sub
+
+    <Fact>
+    Public Sub RefusedLicenceShowsTheRefusalInTheDialog()
+        Try
+            VelmeRel.License.LicenseCheck.check_license()
+            Assert.True(False, "the licence check passed")
+        Catch x As VelmeRel.License.ExLicenseViolation
+            Using dialog As New LicenseRequiredDialog()
+                Dim shown As ILicenseRequiredDialog = dialog
+                shown.ApplicationName = "Studio Manager"
+                shown.ApplicationVersion = New Version(1, 2, 3, 4)
+                shown.ErrorCode = x.error_code
+                shown.ErrorMessage = x.error_message
+                shown.ExpirationDate = VelmeRel.License.LicenseCheck.expiration_date
+                shown.Expired = x.expired
+                shown.Stage = x.stage
+                dialog.Show()
+                Dim text As String = dialog.Controls(0).Text
+                Assert.Contains("Studio Manager 1.2.3.4", text)
+                Assert.Contains(x.error_message, text)
+                Assert.Contains("Error " & x.error_code, text)
+            End Using
+        End Try
+    End Sub
+
+End Class

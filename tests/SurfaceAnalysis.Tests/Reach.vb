@@ -1,0 +1,64 @@
+Imports System.Reflection
+
+''' <summary>
+''' Reaches the forms' private members and handlers, answers the modal dialogs a handler opens,
+''' and keeps the program's settings in a folder of the test run.
+''' </summary>
+Friend Module Reach
+
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+
+    ''' <summary>The program's settings folder (ApplicationData) is redirected before any test runs.</summary>
+    Public ReadOnly SettingsFolder As String = Redirect()
+
+    Private Function Redirect() As String
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath, "SurfaceAnalysis.Tests." & Process.GetCurrentProcess.Id)
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", folder)
+        Return folder
+    End Function
+
+    Public Function Member(Of T)(ByVal o As Object, ByVal name As String) As T
+        Dim p As PropertyInfo = o.GetType().GetProperty(name, Flags)
+        If p IsNot Nothing Then Return CType(p.GetValue(o, Nothing), T)
+        Return CType(o.GetType().GetField(name, Flags).GetValue(o), T)
+    End Function
+
+    Public Function Run(ByVal o As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Try
+            Return o.GetType().GetMethods(Flags).First(Function(m) m.Name = name AndAlso m.GetParameters().Length = args.Length).Invoke(o, args)
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Function
+
+    Public Sub Click(ByVal o As Object, ByVal name As String)
+        Run(o, name, o, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Runs action; each modal dialog it opens goes to answer (or is closed). Returns the captions seen.</summary>
+    Public Function WithDialogs(ByVal action As Action, Optional ByVal answer As Action(Of Form) = Nothing) As List(Of String)
+        Dim captions As New List(Of String)
+        Dim failure As Exception = Nothing
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                                   If dialog Is Nothing Then Return
+                                   captions.Add(dialog.Text)
+                                   Try
+                                       If answer IsNot Nothing Then answer(dialog)
+                                   Catch ex As Exception
+                                       failure = ex
+                                   End Try
+                                   If dialog.Visible Then dialog.Close()
+                               End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Dispose()
+        End Try
+        If failure IsNot Nothing Then Throw failure
+        Return captions
+    End Function
+
+End Module
