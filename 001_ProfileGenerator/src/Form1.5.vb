@@ -187,6 +187,8 @@ Partial Public Class Form1
         If curve Is Nothing OrElse Not mPane.FindNearestPoint(mousePt, curve, nearestCurve, index) Then Return False
 
         If e.Button = MouseButtons.Right Then
+            ' The chart's own menu stays away while the point menu is open.
+            zgControl.IsShowContextMenu = False
             ctxmnuPoint.Tag = index
             ctxmnuPoint.Show(zgControl, e.Location)
             Return True
@@ -203,6 +205,10 @@ Partial Public Class Form1
         Return False
 
     End Function
+
+    Private Sub ctxmnuPoint_ClosedChartMenu(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripDropDownClosedEventArgs) Handles ctxmnuPoint.Closed
+        ZedGraphControl1.IsShowContextMenu = True
+    End Sub
 
     '********************************************************************************************************************
     'The end of a drag: the point lands on whole steps and degrees. A segment point keeps the steps increasing; an

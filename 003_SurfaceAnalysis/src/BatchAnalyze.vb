@@ -460,7 +460,7 @@ Public Class BatchAnalyze
               If (oSurfaceOutput.SaveAction = Output.SaveActionValue.ImageOnly) Or (oSurfaceOutput.SaveAction = Output.SaveActionValue.ImageAndData) Then
                 ' Saved beside the source, e.g. part1.zenvetra_phase with suffix "_3D" and format Png
                 ' gives part1_3D.png.
-                Dim OutputFilename As String = DirectoryName & "\" & BaseFileName & oSurfaceOutput.GraphImageFilenameSuffix & "." & oSurfaceOutput.GraphFileFormat.ToString.ToLower
+                Dim OutputFilename As String = IO.Path.Combine(DirectoryName, BaseFileName & oSurfaceOutput.GraphImageFilenameSuffix & "." & oSurfaceOutput.GraphFileFormat.ToString.ToLower)
                 v3DSurfaceGraph.SaveImage(OutputFilename)
                 Results.addOutputSubtab(oSurfaceOutput.GraphImageFilenameSuffix, OutputFilename)
               End If
@@ -482,7 +482,7 @@ Public Class BatchAnalyze
                   ' One legend per output name and fixed range in each folder, shared by all
                   ' files there. E.g. output "3D" from -2 to 3 in mil with format F1 gives "3D
                   ' Legend (-2.0 to 3.0 <plural unit name>).png".
-                  Dim LegendFile As String = DirectoryName & "\" & oSurfaceOutput.Name & " Legend (" & oSurfaceOutput.zMinimum.val.ToString(NumericalFormat) & " to " & oSurfaceOutput.zMaximum.val.ToString(NumericalFormat) & " " & myZenvetraDisplacement(i).disp.unit.plural_name & ")." & oSurfaceOutput.GraphFileFormat.ToString.ToLower
+                  Dim LegendFile As String = IO.Path.Combine(DirectoryName, oSurfaceOutput.Name & " Legend (" & oSurfaceOutput.zMinimum.val.ToString(NumericalFormat) & " to " & oSurfaceOutput.zMaximum.val.ToString(NumericalFormat) & " " & myZenvetraDisplacement(i).disp.unit.plural_name & ")." & oSurfaceOutput.GraphFileFormat.ToString.ToLower)
                   If Not File.Exists(LegendFile) Then frmVTK3DDisplay.SaveLegend(LegendFile, New Size(80, 250), v3DSurfaceGraph.BackColor, v3DSurfaceGraph.CustomZMinimum, v3DSurfaceGraph.CustomZMaximum, v3DSurfaceGraph.zDecimalPlaces, v3DSurfaceGraph.Legend, myZenvetraDisplacement(i).disp.unit.plural_name)
                 End If
               End If
@@ -575,7 +575,7 @@ Public Class BatchAnalyze
 
 
               If (oChordOutput.SaveAction = Output.SaveActionValue.ImageOnly) Or (oChordOutput.SaveAction = Output.SaveActionValue.ImageAndData) Then
-                Dim OutputFilename As String = DirectoryName & "\" & BaseFileName & oChordOutput.GraphImageFilenameSuffix & "." & oChordOutput.GraphFileFormat.ToString.ToLower
+                Dim OutputFilename As String = IO.Path.Combine(DirectoryName, BaseFileName & oChordOutput.GraphImageFilenameSuffix & "." & oChordOutput.GraphFileFormat.ToString.ToLower)
                 myChordGraph.SaveImage(OutputFilename)
                 Results.addOutputSubtab(oChordOutput.Name, OutputFilename)
               End If
@@ -589,7 +589,7 @@ Public Class BatchAnalyze
               If oChordOutput.FixedZScale Then
                 ' Chord legend names carry no range, so the first one written in a folder serves
                 ' every later range for that output name.
-                Dim LegendFile As String = DirectoryName & "\" & oChordOutput.Name & " Legend." & oChordOutput.GraphFileFormat.ToString.ToLower
+                Dim LegendFile As String = IO.Path.Combine(DirectoryName, oChordOutput.Name & " Legend." & oChordOutput.GraphFileFormat.ToString.ToLower)
                 If Not File.Exists(LegendFile) Then
                   Dim LegendEntries As New List(Of String)
                   For idx As Integer = 0 To ChordData.Count - 1

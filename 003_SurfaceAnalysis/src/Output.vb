@@ -28,14 +28,6 @@ Public MustInherit Class Output
         zenvetra_disp
     End Enum
 
-    Public Enum GraphFileFormatValue
-        png
-        bmp
-        jpg
-        gif
-        tif
-    End Enum
-
     Protected mConfigurationFile As String
     Protected mHeader As String = String.Empty
     Protected mHeaderBehavior As HeaderBehaviorValue = HeaderBehaviorValue.Dynamic
@@ -51,7 +43,7 @@ Public MustInherit Class Output
     Protected mGaugeLayout As Orientation = Orientation.Horizontal
     Protected mFooterGauge As List(Of String) = New List(Of String)
     Protected mSaveAction As SaveActionValue = SaveActionValue.ImageAndData
-    Protected mGraphFileFormat As GraphFileFormatValue = GraphFileFormatValue.png
+    Protected mGraphFileFormat As VelmeRel.Graphing.Utility.ImageFileFormatValue = VelmeRel.Graphing.Utility.ImageFileFormatValue.png
     Protected mDataFileFormat As DataFileFormatValue = DataFileFormatValue.dat
 
     Public MustOverride ReadOnly Property OutputType() As OutputTypeValue
@@ -176,11 +168,11 @@ Public MustInherit Class Output
         End Set
     End Property
 
-    Public Property GraphFileFormat() As GraphFileFormatValue
+    Public Property GraphFileFormat() As VelmeRel.Graphing.Utility.ImageFileFormatValue
         Get
             Return mGraphFileFormat
         End Get
-        Set(ByVal value As GraphFileFormatValue)
+        Set(ByVal value As VelmeRel.Graphing.Utility.ImageFileFormatValue)
             mGraphFileFormat = value
         End Set
     End Property

@@ -70,8 +70,8 @@ Partial Public Class UserConfiguration
       End If
       ReadBoolean(root, "OverrideConfigurationGraphSize", mOverrideConfigurationGraphSize)
       If Child(root, "Rotation") IsNot Nothing Then mRotation = CType([Enum].Parse(GetType(AvailableRotation), Text(root, "Rotation")), AvailableRotation)
-      If Child(root, "ZUnit") IsNot Nothing Then mDisplacementUnit = New length(Text(root, "ZUnit"))
-      If Child(root, "XYUnit") IsNot Nothing Then mLateralUnit = New length(Text(root, "XYUnit"))
+      If Child(root, "ZUnit") IsNot Nothing Then mDisplacementUnit = CType(units.factory.create(Text(root, "ZUnit")), length)
+      If Child(root, "XYUnit") IsNot Nothing Then mLateralUnit = CType(units.factory.create(Text(root, "XYUnit")), length)
       If Child(root, "GaugeDisplayOrientation") IsNot Nothing Then mGaugeDisplayOrientation = CType([Enum].Parse(GetType(Orientation), Text(root, "GaugeDisplayOrientation")), Orientation)
       ReadBoolean(root, "GratingCompensation", mGratingCompensation)
       ReadBoolean(root, "SmoothDisplacement", mSmoothDisplacement)
@@ -125,7 +125,7 @@ Partial Public Class UserConfiguration
       e = Child(root, "BatchAnalysis")
       If e IsNot Nothing Then
          Dim b As New BatchAnalysisSettings
-         If Child(e, "ZUnit") IsNot Nothing Then b.DisplacementUnit = New length(Text(e, "ZUnit"))
+         If Child(e, "ZUnit") IsNot Nothing Then b.DisplacementUnit = CType(units.factory.create(Text(e, "ZUnit")), length)
          If Child(e, "Filter") IsNot Nothing Then b.Filter = Boolean.Parse(Text(e, "Filter"))
          If Child(e, "SmoothDisplacement") IsNot Nothing Then b.SmoothDisplacement = Boolean.Parse(Text(e, "SmoothDisplacement"))
          If Child(e, "Gauges") IsNot Nothing Then b.Gauge = Texts(Child(e, "Gauges"), "Gauge")
@@ -133,7 +133,7 @@ Partial Public Class UserConfiguration
          If Child(e, "Compensate") IsNot Nothing Then b.Compensate = Boolean.Parse(Text(e, "Compensate"))
          Dim p As XmlElement = Child(e, "PhysicalSize")
          If p IsNot Nothing Then
-            b.PhysicalSize = New SizeF_w_length(Single.Parse(Text(p, "Width")), Single.Parse(Text(p, "Height")), New length(Text(p, "Unit")))
+            b.PhysicalSize = New SizeF_w_length(Single.Parse(Text(p, "Width")), Single.Parse(Text(p, "Height")), CType(units.factory.create(Text(p, "Unit")), length))
          End If
          If Child(e, "Rotation") IsNot Nothing Then b.Rotation = CType([Enum].Parse(GetType(AvailableRotation), Text(e, "Rotation")), AvailableRotation)
          Dim oe As XmlElement = Child(e, "Output")
@@ -160,7 +160,7 @@ Partial Public Class UserConfiguration
       item.SaveAction = CType([Enum].Parse(GetType(Output.SaveActionValue), Text(o, "SaveAction")), Output.SaveActionValue)
       item.GaugeLayout = CType([Enum].Parse(GetType(Orientation), Text(o, "GaugeLayout")), Orientation)
       item.DataFileFormat = CType([Enum].Parse(GetType(Output.DataFileFormatValue), Text(o, "DataFileFormat")), Output.DataFileFormatValue)
-      item.GraphFileFormat = CType([Enum].Parse(GetType(Output.GraphFileFormatValue), Text(o, "GraphFileFormat")), Output.GraphFileFormatValue)
+      item.GraphFileFormat = CType([Enum].Parse(GetType(VelmeRel.Graphing.Utility.ImageFileFormatValue), Text(o, "GraphFileFormat")), VelmeRel.Graphing.Utility.ImageFileFormatValue)
       Dim z As XmlElement = Child(o, "FixedZScale")
       item.FixedZScale = Boolean.Parse(Text(z, "Enabled"))
       If Child(z, "zMinimum") IsNot Nothing Then item.zMinimum = New Single_w_unit(Single.Parse(Text(z, "zMinimum")), units.factory.create(Child(z, "zMinimum").GetAttribute("Unit")))

@@ -30,7 +30,7 @@ Public Class frmBatchOutput
         mOutput = Output
         Size = New Size(440, 250)
         Dim y As Integer = 8
-        AddRow("Header:", txtHeader, y, 200) : AddControl(cmbHeaderBehavior, 290, y, 110) : y += 28
+        AddRow("Header:", txtHeader, y, 200) : AddControl(cmbHeaderBehavior, 320, y, 110) : y += 28
         AddRow("Size (pixels):", nudWidth, y, 70) : AddControl(nudHeight, 190, y, 70) : chkLegend.Text = "Legend" : AddControl(chkLegend, 290, y, 110) : y += 28
         AddRow("Save:", cmbSaveAction, y, 120) : AddControl(cmbGraphFileFormat, 250, y, 70) : AddControl(cmbDataFileFormat, 330, y, 100) : y += 28
         AddRow("Gauge layout:", cmbGaugeLayout, y, 120) : y += 28
@@ -42,7 +42,7 @@ Public Class frmBatchOutput
 
         FillCombo(cmbHeaderBehavior, GetType(Output.HeaderBehaviorValue), mOutput.HeaderBehavior)
         FillCombo(cmbSaveAction, GetType(Output.SaveActionValue), mOutput.SaveAction)
-        FillCombo(cmbGraphFileFormat, GetType(Output.GraphFileFormatValue), mOutput.GraphFileFormat)
+        FillCombo(cmbGraphFileFormat, GetType(VelmeRel.Graphing.Utility.ImageFileFormatValue), mOutput.GraphFileFormat)
         FillCombo(cmbDataFileFormat, GetType(Output.DataFileFormatValue), mOutput.DataFileFormat)
         FillCombo(cmbGaugeLayout, GetType(Orientation), mOutput.GaugeLayout)
         For Each n As NumericUpDown In New NumericUpDown() {nudWidth, nudHeight}
@@ -103,7 +103,7 @@ Public Class frmBatchOutput
             mOutput.PixelSize = New Size(CInt(nudWidth.Value), CInt(nudHeight.Value))
             mOutput.SaveAction = CType([Enum].Parse(GetType(Output.SaveActionValue), cmbSaveAction.Text), Output.SaveActionValue)
             If Not mDataOutputEnabled Then mOutput.SaveAction = Output.SaveActionValue.ImageOnly
-            mOutput.GraphFileFormat = CType([Enum].Parse(GetType(Output.GraphFileFormatValue), cmbGraphFileFormat.Text), Output.GraphFileFormatValue)
+            mOutput.GraphFileFormat = CType([Enum].Parse(GetType(VelmeRel.Graphing.Utility.ImageFileFormatValue), cmbGraphFileFormat.Text), VelmeRel.Graphing.Utility.ImageFileFormatValue)
             mOutput.DataFileFormat = CType([Enum].Parse(GetType(Output.DataFileFormatValue), cmbDataFileFormat.Text), Output.DataFileFormatValue)
             mOutput.GaugeLayout = CType([Enum].Parse(GetType(Orientation), cmbGaugeLayout.Text), Orientation)
             mOutput.FixedZScale = chkFixedZScale.Checked

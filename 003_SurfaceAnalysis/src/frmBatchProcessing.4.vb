@@ -299,7 +299,7 @@ Partial Public Class frmBatchProcessing
 
         Dim header As String = ""
         For n_column As Integer = 0 To ListViewWithScrollEvent1.Columns.Count - 1
-            header = header & ListView1.Columns(n_column).Text & tab
+            header = header & ListViewWithScrollEvent1.Columns(n_column).Text & tab
         Next
         report_msg.WriteLine(header.Remove(header.Length - 1, 1))
 

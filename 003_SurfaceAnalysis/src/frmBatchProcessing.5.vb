@@ -346,7 +346,7 @@ Partial Public Class frmBatchProcessing
         If rbtRotateOverwriteFiles.Checked Then
             If MessageBox.Show("Are you sure you want to set the 'Overwrite Files' option?", "Confirm Setting", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
                 rbtRotateOverwriteFiles.Checked = False
-                rbtRotateOverwriteFiles.Checked = True
+                rbtRotateCreateNewFiles.Checked = True
             End If
         End If
         ' Naming options are disabled in overwrite mode because they are not used there.

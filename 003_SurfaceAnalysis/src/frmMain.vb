@@ -2098,12 +2098,12 @@ Public Class frmMain
     'A WM_CLOSE event message is received by this method
     'The CloseAllChildren() method does not catch this close event so we need to catch it here.
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-        ' The exit question is asked before CloseAllChildren runs, so answering No leaves every
+        ' The exit question, asked when ConfirmProgramExit is set, comes before CloseAllChildren runs, so answering No leaves every
         ' child window and its unsaved changes as they were.
         Const wm_Close As Integer = &H10
         Select Case m.Msg
             Case wm_Close
-                Select Case MessageBox.Show("Are you sure you want to Exit?", Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                Select Case If(UserConfiguration.Singleton.ConfirmProgramExit, MessageBox.Show("Are you sure you want to Exit?", Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question), DialogResult.Yes)
                     Case Windows.Forms.DialogResult.Yes
                         ' CloseAllChildren(True) ends the process with End once the children are
                         ' closed. It comes back to the base handler below only when its save

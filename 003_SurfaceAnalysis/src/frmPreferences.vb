@@ -234,8 +234,7 @@ Public Class frmPreferences
         End If
 
         UserConfiguration.Singleton.GraphSize = New Drawing.Size(nudGraphWidth.Value, nudGraphHeight.Value)
-        ' Always saved as True. The checkbox is not read here.
-        UserConfiguration.Singleton.OverrideConfigurationGraphSize = True
+        UserConfiguration.Singleton.OverrideConfigurationGraphSize = chkOverrideConfigurationFileSetting.Checked
 
         '---     Gauges
         UserConfiguration.Singleton.Gauge.Clear()

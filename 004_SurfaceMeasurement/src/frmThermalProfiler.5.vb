@@ -323,7 +323,10 @@ Partial Public Class frmThermalProfiler
             ' extension.
             Dim bmp As Image = ZedGraphControl1.MasterPane.GetImage()
             Dim format As ImageFormat = VelmeRel.Graphing.Utility.ImageFilenameToImageFormat(myFilename)
-            bmp.Save(myFilename, format)
+            ' Through a stream, so a path written with backslashes is found as other file access finds it.
+            Using fs As New FileStream(myFilename, FileMode.Create)
+                bmp.Save(fs, format)
+            End Using
 
             Return Path.GetDirectoryName(myFilename)
         End If
@@ -460,7 +463,9 @@ Partial Public Class frmThermalProfiler
         myImageFormat = ImageFormat.Bmp
 
 
-        Image.Save(Filename, ImageFormat.Bmp)
+        Using fs As New FileStream(Filename, FileMode.Create)
+            Image.Save(fs, ImageFormat.Bmp)
+        End Using
     End Sub
 
 
@@ -544,7 +549,9 @@ SaveImage:
                 myImageFormat = ImageFormat.Jpeg
         End Select
 
-        Image.Save(Filename, myImageFormat)
+        Using fs As New FileStream(Filename, FileMode.Create)
+            Image.Save(fs, myImageFormat)
+        End Using
     End Sub
 
     Private Function LaunchDisplacementImageSaveDialog(ByVal InitialFilename As String, Optional ByVal InitialDirectory As String = "") As String

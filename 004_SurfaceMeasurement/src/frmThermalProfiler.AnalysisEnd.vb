@@ -8,7 +8,8 @@ Partial Public Class frmThermalProfiler
     ''' <summary>
     ''' Takes the results of a measurement made during a run: each region's result gets its file in
     ''' the temporary result folder (one file per acquisition, or a folder of one file per tracked
-    ''' part), its regions are kept for the result tab, and the files are saved in the background.
+    ''' part), its regions are kept for the result tab, and the files are saved in the background
+    ''' while the tab shows the save progress.
     ''' </summary>
     Private Sub Engine_ANALYSIS_END_Handler(ByVal e As EventResult)
         If Not ThermalProfiler.singleton.IsRunning Then Exit Sub
@@ -27,6 +28,13 @@ Partial Public Class frmThermalProfiler
             saveQueue.Enqueue(kvp.Value)
         Next
         TrackedROIs.Add(rois)
+        ' The acquisition's tab shows the save progress in place of "Acquiring data..." until its
+        ' files are saved; the finished save then puts the phase and displacement there.
+        If AcquisitionCounter <= TabControl1.TabCount Then
+            Dim page As TabPage = TabControl1.TabPages(AcquisitionCounter - 1)
+            page.Controls.Clear()
+            page.Controls.Add(SaveProgressBar)
+        End If
         RaiseEvent SaveQueueAdded(AcquisitionCounter, saveQueue.Count)
         ThreadPool.QueueUserWorkItem(AddressOf BackgroundFileSave, saveQueue)
     End Sub

@@ -99,8 +99,8 @@ Namespace VelmeRel.AtalasoftSupport
 
         ''' <summary>Writes the mask as a picture: black inside the mask shapes, white elsewhere.</summary>
         Public Sub SaveMask(ByVal Filename As String)
-            Using bmp As Bitmap = MergeAllMask().make_bitmap
-                bmp.Save(Filename, ImageFiles.ImageFormatOf(Filename))
+            Using bmp As Bitmap = MergeAllMask().make_bitmap, file As New IO.FileStream(Filename, IO.FileMode.Create)
+                bmp.Save(file, ImageFiles.ImageFormatOf(Filename))
             End Using
         End Sub
 

@@ -81,19 +81,23 @@ Namespace VelmeRel.Controls
         End Function
 
         Protected Overrides Sub OnMouseClick(ByVal e As MouseEventArgs)
+            Console.WriteLine("DBG clk " & e.Clicks)
             MyBase.OnMouseClick(e)
             If Not DoubleClickActivation Then RaiseClicked(e)
         End Sub
 
         Protected Overrides Sub OnMouseDoubleClick(ByVal e As MouseEventArgs)
+            Console.WriteLine("DBG dbl")
             MyBase.OnMouseDoubleClick(e)
             If DoubleClickActivation Then RaiseClicked(e)
         End Sub
 
         Private Sub RaiseClicked(ByVal e As MouseEventArgs)
+            Console.WriteLine("DBG click " & e.X & "," & e.Y & " item=" & If(GetItemAt(e.X, e.Y) Is Nothing, "none", GetItemAt(e.X, e.Y).Index.ToString()) & " sub=" & GetSubItemIndexAt(e.X, e.Y))
             Dim item As ListViewItem = GetItemAt(e.X, e.Y)
             Dim subItem As Integer = GetSubItemIndexAt(e.X, e.Y)
-            If item IsNot Nothing AndAlso subItem >= 0 Then RaiseEvent SubItemClicked(Me, New SubItemEventArgs(item, subItem))
+            ' Raised once the list has handled the click itself, so an editor started by it keeps the focus.
+            If item IsNot Nothing AndAlso subItem >= 0 Then BeginInvoke(New Action(Sub() RaiseEvent SubItemClicked(Me, New SubItemEventArgs(item, subItem))))
         End Sub
 
         ''' <summary>
@@ -108,8 +112,12 @@ Namespace VelmeRel.Controls
             editor.Bounds = New Rectangle(column.Left, cell.Top, column.Width, cell.Height)
             Dim text As String = item.SubItems(subItem).Text
             Dim list As ComboBox = TryCast(editor, ComboBox)
+            Dim number As NumericUpDown = TryCast(editor, NumericUpDown)
+            Dim value As Decimal
             If list IsNot Nothing Then
                 list.SelectedIndex = list.FindStringExact(text)
+            ElseIf number IsNot Nothing AndAlso Decimal.TryParse(text, value) Then
+                number.Value = Math.Min(Math.Max(value, number.Minimum), number.Maximum)
             Else
                 editor.Text = text
             End If
@@ -132,10 +140,12 @@ Namespace VelmeRel.Controls
             mEditor = Nothing
             RemoveHandler editor.Leave, AddressOf Editor_Leave
             If accept Then
+                Dim text As String = editor.Text
                 Dim number As NumericUpDown = TryCast(editor, NumericUpDown)
-                ' Reading Value first brings typed text into the editor's range.
-                If number IsNot Nothing Then mEditItem.SubItems(mEditSubItem).Text = number.Value.ToString() _
-                    Else mEditItem.SubItems(mEditSubItem).Text = editor.Text
+                Dim value As Decimal
+                ' A number goes in brought into the editor's range.
+                If number IsNot Nothing AndAlso Decimal.TryParse(text, value) Then text = Math.Min(Math.Max(value, number.Minimum), number.Maximum).ToString()
+                mEditItem.SubItems(mEditSubItem).Text = text
             End If
             editor.Visible = False
             RaiseEvent SubItemEndEditing(Me, New SubItemEndEditingEventArgs(mEditItem, mEditSubItem, accept))

@@ -18,18 +18,6 @@ Namespace VelmeRel.Controls
             mForm = form
         End Sub
 
-        Public ReadOnly Property Edge() As Win32API.APPBAREDGE
-            Get
-                Return mEdge
-            End Get
-        End Property
-
-        Public ReadOnly Property IsDocked() As Boolean
-            Get
-                Return mDocked.Contains(Me)
-            End Get
-        End Property
-
         ''' <summary>
         ''' Places the form along the given edge of the working area left free by the other docked
         ''' bars: full height at the left or right, full width at the top or bottom. The form keeps

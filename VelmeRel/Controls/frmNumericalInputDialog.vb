@@ -96,7 +96,11 @@ Namespace VelmeRel.Controls
         End Property
 
         Public Shadows Function ShowDialog() As DialogResult Implements IfrmNumericalInputDialog.ShowDialog
-            Return MyBase.ShowDialog()
+            Dim result As DialogResult = MyBase.ShowDialog()
+            ' A number typed and left by clicking OK counts, though the box has not taken it yet.
+            Dim typed As Decimal
+            If result = DialogResult.OK AndAlso Decimal.TryParse(nudValue.Text, typed) Then Value = typed
+            Return result
         End Function
     End Class
 

@@ -80,6 +80,12 @@ Namespace VelmeRel.Engine
         Public Function load_profile(ByVal profile As InputProfile) As List(Of InputProfileStep)
             If IsRunning Then Throw New InvalidOperationException("A profile is running.")
             mSteps = profile.InputZoneProfiles(0).Discretize()
+            ' The profile editor writes a measurement as Acquisition; the profiler measures at StartMeasurement.
+            For Each s As InputProfileStep In mSteps
+                For a As Integer = 0 To s.Actions.Count - 1
+                    If s.Actions(a) = InputProfileAction.ActionValue.Acquisition Then s.Actions(a) = InputProfileAction.ActionValue.StartMeasurement
+                Next
+            Next
             Return mSteps
         End Function
 
@@ -168,6 +174,7 @@ Namespace VelmeRel.Engine
                 set_state(State_t.STOPPED)
                 EventMgr.singleton.raise_PROFILE_STOP(New EventProfileStop(mOutput))
             Catch ex As Exception
+                Console.Error.WriteLine("DEBUGTP " & ex.ToString)
                 set_state(State_t.STOPPED)
                 EventMgr.singleton.raise_PROFILE_ERROR(New EventProfileError(ex.Message))
             End Try

@@ -23,8 +23,6 @@ Namespace VelmeRel.Utility
         ''' <summary>Plain-text data file formats.</summary>
         Public Enum DataFileFormatValue
             CSV
-            dat
-            txt
         End Enum
 
     End Class

@@ -1,7 +1,7 @@
+' Stand-in for the Windows user32 calls that track the mouse over a window caption and read a
+' list's scroll position: there is no user32 under Mono, so they report nothing.
 Namespace VelmeRel.Utility
 
-    ' Stand-in for the Windows user32 calls that track the mouse over a window caption and read a
-    ' list's scroll position: there is no user32 under Mono, so they report nothing.
     Partial Public Class Win32API
 
         Public Structure tagTRACKMOUSEEVENT
@@ -14,11 +14,7 @@ Namespace VelmeRel.Utility
         Public Structure SCROLLINFO
             Public cbSize As Integer
             Public fMask As Integer
-            Public nMin As Integer
-            Public nMax As Integer
-            Public nPage As Integer
             Public nPos As Integer
-            Public nTrackPos As Integer
         End Structure
 
         Public Const SB_HORZ As Integer = 0

@@ -38,8 +38,8 @@ Public Class Form1Tests
         Member(Of RadioButton)(form, name).Checked = True
     End Sub
 
-    ''' <summary>Adds a segment of one of the five kinds through Add Segment.</summary>
-    Private Shared Sub AddSegment(ByVal form As Form1, ByVal kind As String, ByVal a As Decimal, ByVal b As Decimal)
+    ''' <summary>Adds a segment of one of the five kinds through Add Segment; returns the caption of a refusal, if any.</summary>
+    Private Shared Function AddSegment(ByVal form As Form1, ByVal kind As String, ByVal a As Decimal, ByVal b As Decimal)
         Select Case kind
             Case "RampFor"
                 Check(form, "rbtRampForNSteps") : Nud(form, "nudRampForNSteps").Value = a : Nud(form, "nudRampRate").Value = b
@@ -52,8 +52,8 @@ Public Class Form1Tests
             Case "EndNext"
                 Check(form, "rbtEndNextSegment") : Nud(form, "nudNextSegmentEndStep").Value = a : Nud(form, "nudNextSegmentEndTemperature").Value = b
         End Select
-        Click(form, "btnAddSegment_Click")
-    End Sub
+        Return WithDialog(Sub() Click(form, "btnAddSegment_Click"))
+    End Function
 
     ''' <summary>Places the tool's action at a step through Add Action; returns the caption of a refusal, if any.</summary>
     Private Shared Function AddActionAtStep(ByVal form As Form1, ByVal tool As Form1.ProfileTool, ByVal stepIndex As Integer) As String
@@ -69,13 +69,13 @@ Public Class Form1Tests
         Return New MouseEventArgs(button, 1, CInt(pixel.X), CInt(pixel.Y), 0)
     End Function
 
-    ''' <summary>Drags with the left button from one chart position to another, as the mouse would.</summary>
-    Private Shared Sub Drag(ByVal form As Form1, ByVal fromX As Double, ByVal fromY As Double, ByVal toX As Double, ByVal toY As Double)
+    ''' <summary>Drags with the left button from one chart position to another, as the mouse would; returns the caption of a refusal, if any.</summary>
+    Private Shared Function Drag(ByVal form As Form1, ByVal fromX As Double, ByVal fromY As Double, ByVal toX As Double, ByVal toY As Double)
         Dim down As MouseEventArgs = MouseAt(form, MouseButtons.Left, fromX, fromY)
         Dim offset As PointF = Chart(form).GraphPane.GeneralTransform(toX - fromX, toY - fromY, CoordType.AxisXYScale) - New SizeF(Chart(form).GraphPane.GeneralTransform(0, 0, CoordType.AxisXYScale))
         Run(form, "ZedGraphControl1_MouseDownEvent", Chart(form), down)
-        Run(form, "ZedGraphControl1_MouseUpEvent", Chart(form), New MouseEventArgs(MouseButtons.Left, 1, down.X + CInt(offset.X), down.Y + CInt(offset.Y), 0))
-    End Sub
+        Return WithDialog(Sub() Run(form, "ZedGraphControl1_MouseUpEvent", Chart(form), New MouseEventArgs(MouseButtons.Left, 1, down.X + CInt(offset.X), down.Y + CInt(offset.Y), 0)))
+    End Function
 
     ' ---- jobs ----
 
@@ -254,7 +254,7 @@ Public Class Form1Tests
     <InlineData("RampFor", 50, 10, "The desired segment ending temperature (525°C) is outside")>
     Public Sub AddSegmentRefusals(ByVal kind As String, ByVal a As Decimal, ByVal b As Decimal, ByVal message As String)
         Using form As Form1 = Open()
-            Assert.Equal("Add Segment Error", WithDialog(Sub() AddSegment(form, kind, a, b)))
+            Assert.Equal("Add Segment Error", AddSegment(form, kind, a, b))
             Assert.StartsWith(message, LastMessage)
             Assert.Equal(1, Curve(form, Form1.ProfileTool.Point).NPts)
         End Using

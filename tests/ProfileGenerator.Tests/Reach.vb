@@ -27,34 +27,42 @@ Friend Module Reach
         Run(o, name, o, EventArgs.Empty)
     End Sub
 
-    ''' <summary>The text of the last message box WithDialog closed.</summary>
+    ''' <summary>The text of the last message box WithDialog answered.</summary>
     Public LastMessage As String
 
     ''' <summary>
     ''' Runs action; the modal dialog it opens goes to answer (a message box is just closed). Returns the dialog's caption,
-    ''' or Nothing when none opened.
+    ''' or Nothing when none opened. A second dialog fails the call.
     ''' </summary>
     Public Function WithDialog(ByVal action As Action, Optional ByVal answer As Action(Of Form) = Nothing) As String
         Dim caption As String = Nothing
         Dim failure As Exception = Nothing
+        Dim seen As New List(Of Form)
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
-                                   Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
+                                   Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not seen.Contains(f))
                                    If dialog Is Nothing Then Return
-                                   timer.Stop()
-                                   caption = dialog.Text
+                                   seen.Add(dialog)
                                    Dim text As Reflection.FieldInfo = dialog.GetType().GetField("msgbox_text", Flags)
-                                   If text IsNot Nothing Then LastMessage = CStr(text.GetValue(dialog))
-                                   Try
-                                       If answer IsNot Nothing Then answer(dialog)
-                                   Catch ex As Exception
-                                       failure = ex
-                                   End Try
+                                   If seen.Count > 1 Then
+                                       failure = If(failure, New Exception("Unexpected dialog: " & dialog.Text & " " & CStr(text?.GetValue(dialog))))
+                                   Else
+                                       caption = dialog.Text
+                                       If text IsNot Nothing Then LastMessage = CStr(text.GetValue(dialog))
+                                       Try
+                                           If answer IsNot Nothing Then answer(dialog)
+                                       Catch ex As Exception
+                                           failure = ex
+                                       End Try
+                                   End If
                                    If dialog.Visible Then dialog.Close()
                                End Sub
         timer.Start()
-        action()
-        timer.Dispose()
+        Try
+            action()
+        Finally
+            timer.Dispose()
+        End Try
         If failure IsNot Nothing Then Throw failure
         Return caption
     End Function

@@ -28,7 +28,9 @@ Public Class WindowTests
     Private Shared Function OpenSample(ByVal main As frmMain) As frmImage
         Dim copy As String = IO.Path.Combine(SettingsFolder, Guid.NewGuid.ToString & ".zenvetra_phase")
         IO.Directory.CreateDirectory(SettingsFolder)
-        IO.File.Copy(Sample, copy)
+        Using source As IO.Stream = GetType(frmMain).Assembly.GetManifestResourceStream("SurfaceAnalysis.Sample.zenvetra_phase"), target As IO.Stream = IO.File.Create(copy)
+            source.CopyTo(target)
+        End Using
         WithDialogs(Sub() main.OpenFile(copy))
         Application.DoEvents()
         Return main.MdiChildren.OfType(Of frmImage).Last
@@ -45,6 +47,7 @@ Public Class WindowTests
     <Fact>
     Public Sub Start_WritesDefaultConfigurationAndCopiesTheSample()
         IO.File.Delete(Globals.Singleton.UserConfigurationFilename)
+        IO.File.Delete(Sample)
         Dim main As frmMain = Start()
         Try
             Assert.True(IO.File.Exists(Globals.Singleton.UserConfigurationFilename))
@@ -146,6 +149,270 @@ Public Class WindowTests
             IO.File.Delete(Globals.Singleton.UserConfigurationFilename)
             WithDialogs(Sub() Run(main, "LaunchOptionsDialog"), Sub(f) If TypeOf f Is frmPreferences Then Member(Of Button)(f, "OK_Button").PerformClick())
             Assert.True(IO.File.Exists(Globals.Singleton.UserConfigurationFilename))
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    Private Shared Sub Analyze(ByVal image As frmImage, Optional ByVal relative As Boolean = False)
+        Dim item As ToolStripMenuItem = Member(Of ToolStripMenuItem)(image, If(relative, "AnalyzeRelativeToolStripMenuItem", "AnalyzeToolStripMenuItem"))
+        WithDialogs(Sub() Run(image, "AnalyzeToolStripMenuItem_Click", item, EventArgs.Empty))
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Clicks an item of the graph's context menu, opened over the graph as a right click opens it.</summary>
+    Private Shared Sub GraphMenu(ByVal graph As Form, ByVal ParamArray path() As String)
+        graph.Activate()
+        Application.DoEvents()
+        Dim menu As ContextMenuStrip = graph.ContextMenuStrip
+        ' A right click on the graph's picture makes it the menu's source control before showing it.
+        Dim picture As Control = graph.Controls.Cast(Of Control).First(Function(c) c.ContextMenuStrip Is menu)
+        GetType(ContextMenuStrip).GetField("source_control", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(menu, picture)
+        menu.Show(graph, New Point(5, 5))
+        Dim items As ToolStripItemCollection = menu.Items
+        Dim item As ToolStripMenuItem = Nothing
+        For Each text As String In path
+            item = items.OfType(Of ToolStripMenuItem).First(Function(i) i.Text = text OrElse i.Name = text)
+            items = item.DropDownItems
+        Next
+        WithDialogs(Sub() item.PerformClick())
+        menu.Close()
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub SurfaceGraphMenu_SmoothPlotChordsAndUseAsReference()
+        Dim main As frmMain = Start()
+        Try
+            Dim image As frmImage = OpenSample(main)
+            Analyze(image)
+            Dim graph As VelmeRel.Graphing.frmVTK3DDisplay = main.MdiChildren.OfType(Of VelmeRel.Graphing.frmVTK3DDisplay).First
+            GraphMenu(graph, "Smooth")
+            Assert.Contains(main.MdiChildren, Function(f) f.Text.EndsWith("(Smoothed)"))
+            Dim chords As Integer = main.MdiChildren.OfType(Of VelmeRel.Graphing.frmZedGraph2DDisplay).Count
+            GraphMenu(graph, "Plot Chord(s)", "VerticalEdges")
+            Assert.Equal(chords + 1, main.MdiChildren.OfType(Of VelmeRel.Graphing.frmZedGraph2DDisplay).Count)
+            GraphMenu(graph, "UseAsReferenceSurfaceToolStripMenuItem")
+            Assert.NotNull(UserConfiguration.Singleton.Reference.Surface)
+            Analyze(image, True)
+            Dim relative As Displacement = DisplacementOf(image)
+            Assert.InRange(relative.max - relative.min, 0, 0.001)
+            GraphMenu(graph, "UseAsReferenceSurfaceToolStripMenuItem")
+            Assert.Null(UserConfiguration.Singleton.Reference.Surface)
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub OpenDisplacementFile_ShowsTheEnabledOutputs()
+        Dim main As frmMain = Start()
+        Try
+            Dim image As frmImage = OpenSample(main)
+            Run(image, "AnalyzePhase", False)
+            Dim file As String = IO.Path.Combine(SettingsFolder, Guid.NewGuid.ToString & ".zenvetra_disp")
+            Member(Of zenvetra_disp)(image, "mZenvetraDisplacement").save(file)
+            WithDialogs(Sub() main.OpenFile(file))
+            Application.DoEvents()
+            Dim name As String = IO.Path.GetFileNameWithoutExtension(file)
+            Assert.Contains(main.MdiChildren, Function(f) TypeOf f Is VelmeRel.Graphing.frmVTK3DDisplay AndAlso f.Text.StartsWith(name))
+            Assert.Contains(main.MdiChildren, Function(f) TypeOf f Is VelmeRel.Graphing.frmZedGraph2DDisplay AndAlso f.Text.StartsWith(name))
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ViewsRotateAndDuplicate_WorkOnTheImageWindow()
+        Dim main As frmMain = Start()
+        Try
+            Dim image As frmImage = OpenSample(main)
+            Dim view As ToolStripMenuItem = Member(Of ToolStripMenuItem)(image, "ViewToolStripMenuItem")
+            view.DropDownItems.OfType(Of ToolStripMenuItem).First(Function(i) i.Text = "Intensity 2").PerformClick()
+            Assert.Equal(frmImage.ViewValue.Intensity, image.View)
+            view.DropDownItems.OfType(Of ToolStripMenuItem).First(Function(i) i.Text = "Surface").PerformClick()
+            Assert.Equal(frmImage.ViewValue.Brightness, image.View)
+            Member(Of ToolStripMenuItem)(image, "Rotate90CWToolStripMenuItem").PerformClick()
+            Assert.Equal(New Size(60, 80), PhaseOf(image).phase.size)
+            Assert.Null(PhaseOf(image).intensity)
+            Member(Of ToolStripMenuItem)(image, "DuplicateToolStripMenuItem").PerformClick()
+            Dim copy As frmImage = main.MdiChildren.OfType(Of frmImage).Last
+            Assert.NotSame(image, copy)
+            Assert.Equal(New Size(60, 80), PhaseOf(copy).phase.size)
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PartitionExtractAndCloseArchive_OpenTheRegionAndKeepTheTools()
+        Dim main As frmMain = Start()
+        Try
+            Dim image As frmImage = OpenSample(main)
+            Dim partition As PartitionTool = Member(Of PartitionTool)(image, "myPartitionTool")
+            partition.ContextMenuStripItem.DropDownItems(0).PerformClick()
+            partition.ContextMenuStripItem.DropDownItems(1).PerformClick()
+            Application.DoEvents()
+            Dim region As frmImage = main.MdiChildren.OfType(Of frmImage).Last
+            Assert.Equal("Region 1", region.Text)
+            Assert.Equal(New Size(40, 30), PhaseOf(region).phase.size)
+            Dim archive As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "Velmerel", "Surface Analysis")
+            Dim before As Integer = IO.Directory.GetDirectories(archive).Length
+            Member(Of MaskTool)(image, "myMaskTool").AddMask(VelmeRel.Partitioning.RegionOfInterest.ShapeValue.Elliptical, New Rectangle(5, 5, 10, 10))
+            image.CloseAndIgnoreChanges()
+            Dim folder As String = IO.Directory.GetDirectories(archive).OrderBy(Function(d) IO.Directory.GetCreationTime(d)).Last
+            Assert.Equal(before + 1, IO.Directory.GetDirectories(archive).Length)
+            Assert.Contains(IO.Directory.GetFiles(folder), Function(f) f.EndsWith("Mask.bmp"))
+            Assert.Contains(IO.Directory.GetFiles(folder), Function(f) f.EndsWith("Partition.zenvetra_partition"))
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CommandLine_TemporaryFileOpensUnsavedAndIsDeleted()
+        Dim file As String = IO.Path.Combine(SettingsFolder, "Measured part.zenvetra_phase")
+        IO.Directory.CreateDirectory(SettingsFolder)
+        Using source As IO.Stream = GetType(frmMain).Assembly.GetManifestResourceStream("SurfaceAnalysis.Sample.zenvetra_phase"), target As IO.Stream = IO.File.Create(file)
+            source.CopyTo(target)
+        End Using
+        Dim application As Object = Activator.CreateInstance(GetType(frmMain).Assembly.GetType("SurfaceAnalysis.My.MyApplication"), True)
+        Dim main As frmMain = Nothing
+        WithDialogs(Sub() Run(application, "ParseCommandLineArguments", New ObjectModel.ReadOnlyCollection(Of String)({"-t", file})))
+        main = Member(Of frmMain)(GetType(frmMain).Assembly.GetType("SurfaceAnalysis.My.MyProject").GetProperty("Forms", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(Nothing), "frmMain")
+        Try
+            Assert.False(IO.File.Exists(file))
+            Dim image As frmImage = main.MdiChildren.OfType(Of frmImage).Single
+            Assert.Equal("Measured part", image.Text)
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DragDrop_OpensTheDroppedPhaseFilesAndListsThemAsRecent()
+        Dim main As frmMain = Start()
+        Try
+            Dim file As String = IO.Path.ChangeExtension(OpenSample(main).FileName, "dropped.zenvetra_phase")
+            IO.File.Copy(main.MdiChildren.OfType(Of frmImage).Last.FileName, file)
+            Dim data As New DataObject(DataFormats.FileDrop, New String() {file, IO.Path.ChangeExtension(file, "txt")})
+            Dim images As Integer = main.MdiChildren.OfType(Of frmImage).Count
+            WithDialogs(Sub() Run(main, "frmMain_DragDrop", main, New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)))
+            Assert.Equal(images + 1, main.MdiChildren.OfType(Of frmImage).Count)
+            Assert.Equal(file, UserConfiguration.Singleton.RecentFile(0))
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Exit_AnsweringNoKeepsTheProgramOpen()
+        Dim main As frmMain = Start()
+        Try
+            Dim captions As List(Of String) = WithDialogs(Sub() main.Close(), Sub(f) f.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "No").PerformClick())
+            Assert.Equal(1, captions.Count)
+            Assert.False(main.IsDisposed)
+            Assert.True(main.Visible)
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TemporaryGraphFiles_AreDeletedWhenTheMainWindowCloses()
+        Dim main As frmMain = Start()
+        Try
+            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath, Guid.NewGuid.ToString & ".zenvetra_3dConfig")
+            IO.File.WriteAllText(file, "")
+            Run(main, "frmMain_FormClosed", main, New FormClosedEventArgs(CloseReason.UserClosing))
+            Assert.False(IO.File.Exists(file))
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ShapeSelector_GivesTheToolsItsShape()
+        Dim main As frmMain = Start()
+        Try
+            Dim image As frmImage = OpenSample(main)
+            Click(main, "ShapeSelectorToolStripMenuItem_Click")
+            Assert.True(frmShapeSelector.thefrmShapeSelector.Visible)
+            frmShapeSelector.thefrmShapeSelector.Shape = frmShapeSelector.ShapeValue.Elliptical
+            Assert.Equal(frmShapeSelector.ShapeValue.Elliptical, Member(Of MaskTool)(image, "myMaskTool").Shape)
+            frmShapeSelector.thefrmShapeSelector.Shape = frmShapeSelector.ShapeValue.Rectangular
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ChordTool_PlotsADrawnChord()
+        Dim main As frmMain = Start()
+        Try
+            Dim image As frmImage = OpenSample(main)
+            Dim chords As ChordTool = Member(Of ChordTool)(image, "myChordTool")
+            Dim add As ToolStripMenuItem = CType(chords.ContextMenuStripItem.DropDownItems(0), ToolStripMenuItem)
+            add.DropDownItems.OfType(Of ToolStripMenuItem).First(Function(i) i.Text = "Custom").PerformClick()
+            Dim before As Integer = main.MdiChildren.OfType(Of VelmeRel.Graphing.frmZedGraph2DDisplay).Count
+            WithDialogs(Sub() chords.ContextMenuStripItem.DropDownItems.OfType(Of ToolStripMenuItem).First(Function(i) i.Text = "Plot Chord").PerformClick())
+            Assert.Equal(before + 1, main.MdiChildren.OfType(Of VelmeRel.Graphing.frmZedGraph2DDisplay).Count)
+            Assert.Equal(1, chords.SetCount)
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SmoothPhase_ChangesThePhaseAndCanBeUndone()
+        Dim main As frmMain = Start()
+        Try
+            Dim image As frmImage = OpenSample(main)
+            PhaseBytes(image)(30 * 80 + 40) = CByte((PhaseBytes(image)(30 * 80 + 40) + 128) Mod 255 + 1)
+            Dim before As Byte() = CType(PhaseBytes(image).Clone, Byte())
+            Click(image, "SmoothToolStripMenuItem_Click")
+            Assert.NotEqual(before(30 * 80 + 40), PhaseBytes(image)(30 * 80 + 40))
+            Dim undo As ToolStripMenuItem = Member(Of ToolStripMenuItem)(image, "UndoToolStripMenuItem")
+            Assert.Equal("Smooth Phase", undo.DropDownItems(0).Text)
+            undo.DropDownItems(0).PerformClick()
+            Assert.Equal(before, PhaseBytes(image))
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    Private Shared Function PhaseBytes(ByVal image As frmImage) As Byte()
+        Return CType(GetType(MatrixByte).GetField("data", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(PhaseOf(image).phase), Byte())
+    End Function
+
+    <Fact>
+    Public Sub SurfaceGraphMenu_FitDataOpensTheFittedSurface()
+        Dim main As frmMain = Start()
+        Try
+            Analyze(OpenSample(main))
+            Dim graph As VelmeRel.Graphing.frmVTK3DDisplay = main.MdiChildren.OfType(Of VelmeRel.Graphing.frmVTK3DDisplay).First
+            graph.Activate()
+            Application.DoEvents()
+            WithDialogs(Sub() GraphMenu(graph, "Fit Data..."), Sub(f) If TypeOf f Is frmFitData Then Member(Of Button)(f, "OK_Button").PerformClick())
+            Assert.Contains(main.MdiChildren, Function(f) f.Text.Contains("Order Surface Fit"))
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CloseAllWindows_SavesTheCheckedModifiedPhases()
+        Dim main As frmMain = Start()
+        Try
+            Dim image As frmImage = OpenSample(main)
+            Dim file As String = image.FileName
+            Click(image, "SmoothToolStripMenuItem_Click")
+            IO.File.Delete(file)
+            Dim captions As List(Of String) = WithDialogs(Sub() Click(main, "CloseAllWindowsToolStripMenuItem_Click"),
+                                                          Sub(f) If TypeOf f Is VelmeRel.Controls.CloseMultipleWindowsDialog Then CType(f.AcceptButton, Button).PerformClick())
+            Assert.Equal({"Close All Windows"}, captions)
+            Assert.True(IO.File.Exists(file))
+            Assert.Empty(main.MdiChildren)
         Finally
             main.Dispose()
         End Try
