@@ -317,7 +317,7 @@ Public Class UserConfiguration
          Return mDisplacementUnit
       End Get
       Set(ByVal value As length)
-         mDisplacementUnit = value
+         mDisplacementUnit = CType(units.factory.create(value.name), length)
       End Set
    End Property
 
@@ -326,7 +326,7 @@ Public Class UserConfiguration
          Return mLateralUnit
       End Get
       Set(ByVal value As length)
-         mLateralUnit = value
+         mLateralUnit = CType(units.factory.create(value.name), length)
       End Set
    End Property
 

@@ -103,6 +103,11 @@ Public Class frmDICcameras
             New ToolStripMenuItem("Shrink To Fit", Nothing, AddressOf ShrinkToFitContextMenuItem_Click)
         ShrinkToFitContextMenuItem.CheckOnClick = True
 
+        ' Live view is on from the start; unchecking it halts the cameras and keeps one image pair.
+        LiveViewContextMenuItem = New ToolStripMenuItem("Live View", Nothing, AddressOf LiveViewContextMenuItem_Click)
+        LiveViewContextMenuItem.CheckOnClick = True
+        LiveViewContextMenuItem.Checked = True
+        ctxmnuAnnotateViewer.Items.Add(LiveViewContextMenuItem)
 
         ctxmnuAnnotateViewer.Items.Add(AcquireContextMenuItem)
         ctxmnuAnnotateViewer.Items.Add(ShrinkToFitContextMenuItem)

@@ -81,7 +81,7 @@ Namespace VelmeRel.Algorithms
                 For i As Integer = 0 To data.Length - 1
                     data(i) *= factor
                 Next
-                mUnit = value
+                mUnit = length_unit(value.name)
             End Set
         End Property
 

@@ -43,7 +43,7 @@ Namespace VelmeRel.Algorithms
                 Return mLres
             End Get
             Set(ByVal value As SizeF_w_length)
-                mLres = value
+                mLres = New SizeF_w_length(value.val, length_unit(value.unit.name))
             End Set
         End Property
 
@@ -53,7 +53,7 @@ Namespace VelmeRel.Algorithms
                 Return mLres.unit
             End Get
             Set(ByVal value As units.length)
-                mLres = New SizeF_w_length(mLres.val_as(value), value)
+                mLres = New SizeF_w_length(mLres.val_as(value), length_unit(value.name))
             End Set
         End Property
 

@@ -30,16 +30,24 @@ Namespace VelmeRel.Controls
 
         Public Class SubItemEndEditingEventArgs
             Inherits SubItemEventArgs
-            Private ReadOnly mAccepted As Boolean
-            Public Sub New(ByVal item As ListViewItem, ByVal subItemIndex As Integer, ByVal accepted As Boolean)
+            Public Sub New(ByVal item As ListViewItem, ByVal subItemIndex As Integer)
                 MyBase.New(item, subItemIndex)
-                mAccepted = accepted
             End Sub
-            Public ReadOnly Property Accepted() As Boolean
-                Get
-                    Return mAccepted
-                End Get
-            End Property
+        End Class
+
+        ''' <summary>
+        ''' Holds the editor above the list, in the list's container, and hands the editor's dialog keys to the list.
+        ''' </summary>
+        Private Class EditorHost
+            Inherits Panel
+            Private ReadOnly mList As AdvancedListView
+            Public Sub New(ByVal list As AdvancedListView)
+                mList = list
+                Visible = False
+            End Sub
+            Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
+                Return mList.EditorKey(keyData) OrElse MyBase.ProcessDialogKey(keyData)
+            End Function
         End Class
 
         Public Event SubItemClicked(ByVal sender As Object, ByVal e As SubItemEventArgs)
@@ -50,9 +58,14 @@ Namespace VelmeRel.Controls
         Public Property DoubleClickActivation As Boolean
         Public Property LosesFocusOnTab As Boolean = True
 
+        Private ReadOnly mHost As EditorHost
         Private mEditor As Control
         Private mEditItem As ListViewItem
         Private mEditSubItem As Integer
+
+        Public Sub New()
+            mHost = New EditorHost(Me)
+        End Sub
 
         Public ReadOnly Property EditingControl() As Control
             Get
@@ -81,19 +94,16 @@ Namespace VelmeRel.Controls
         End Function
 
         Protected Overrides Sub OnMouseClick(ByVal e As MouseEventArgs)
-            Console.WriteLine("DBG clk " & e.Clicks)
             MyBase.OnMouseClick(e)
             If Not DoubleClickActivation Then RaiseClicked(e)
         End Sub
 
         Protected Overrides Sub OnMouseDoubleClick(ByVal e As MouseEventArgs)
-            Console.WriteLine("DBG dbl")
             MyBase.OnMouseDoubleClick(e)
             If DoubleClickActivation Then RaiseClicked(e)
         End Sub
 
         Private Sub RaiseClicked(ByVal e As MouseEventArgs)
-            Console.WriteLine("DBG click " & e.X & "," & e.Y & " item=" & If(GetItemAt(e.X, e.Y) Is Nothing, "none", GetItemAt(e.X, e.Y).Index.ToString()) & " sub=" & GetSubItemIndexAt(e.X, e.Y))
             Dim item As ListViewItem = GetItemAt(e.X, e.Y)
             Dim subItem As Integer = GetSubItemIndexAt(e.X, e.Y)
             ' Raised once the list has handled the click itself, so an editor started by it keeps the focus.
@@ -108,8 +118,10 @@ Namespace VelmeRel.Controls
             EnsureVisible(item.Index)
             Dim column As Rectangle = ColumnBounds(subItem)
             Dim cell As Rectangle = item.Bounds
-            editor.Parent = Me
-            editor.Bounds = New Rectangle(column.Left, cell.Top, column.Width, cell.Height)
+            mHost.Parent = Parent
+            mHost.Bounds = New Rectangle(Parent.PointToClient(PointToScreen(New Point(column.Left, cell.Top))), New Size(column.Width, cell.Height))
+            editor.Parent = mHost
+            editor.Dock = DockStyle.Fill
             Dim text As String = item.SubItems(subItem).Text
             Dim list As ComboBox = TryCast(editor, ComboBox)
             Dim number As NumericUpDown = TryCast(editor, NumericUpDown)
@@ -126,13 +138,14 @@ Namespace VelmeRel.Controls
             mEditor = editor
             AddHandler editor.Leave, AddressOf Editor_Leave
             editor.Visible = True
-            editor.BringToFront()
+            mHost.Visible = True
+            mHost.BringToFront()
             editor.Focus()
             RaiseEvent SubItemBeginEditing(Me, New SubItemEventArgs(item, subItem))
         End Sub
 
         ''' <summary>
-        ''' Hides the editor; when accept is True its text goes into the cell first.
+        ''' Hides the editor; when accept is True its text goes into the cell first (a number brought into its range).
         ''' </summary>
         Public Sub EndEditing(ByVal accept As Boolean)
             If mEditor Is Nothing Then Exit Sub
@@ -143,38 +156,40 @@ Namespace VelmeRel.Controls
                 Dim text As String = editor.Text
                 Dim number As NumericUpDown = TryCast(editor, NumericUpDown)
                 Dim value As Decimal
-                ' A number goes in brought into the editor's range.
                 If number IsNot Nothing AndAlso Decimal.TryParse(text, value) Then text = Math.Min(Math.Max(value, number.Minimum), number.Maximum).ToString()
                 mEditItem.SubItems(mEditSubItem).Text = text
             End If
             editor.Visible = False
-            RaiseEvent SubItemEndEditing(Me, New SubItemEndEditingEventArgs(mEditItem, mEditSubItem, accept))
+            mHost.Visible = False
+            RaiseEvent SubItemEndEditing(Me, New SubItemEndEditingEventArgs(mEditItem, mEditSubItem))
         End Sub
 
         Private Sub Editor_Leave(ByVal sender As Object, ByVal e As EventArgs)
             EndEditing(True)
         End Sub
 
-        Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
-            If mEditor IsNot Nothing Then
-                Select Case keyData
-                    Case Keys.Enter
-                        EndEditing(True)
-                        Focus()
+        ''' <summary>
+        ''' A dialog key pressed in the editor: True when it was taken.
+        ''' </summary>
+        Private Function EditorKey(ByVal keyData As Keys) As Boolean
+            If mEditor Is Nothing Then Return False
+            Select Case keyData
+                Case Keys.Enter
+                    EndEditing(True)
+                    Focus()
+                    Return True
+                Case Keys.Escape
+                    EndEditing(False)
+                    Focus()
+                    Return True
+                Case Keys.Tab
+                    If Not LosesFocusOnTab Then
+                        RaiseEvent TabPressedWhileEditing(Me, New SubItemEventArgs(mEditItem, mEditSubItem))
                         Return True
-                    Case Keys.Escape
-                        EndEditing(False)
-                        Focus()
-                        Return True
-                    Case Keys.Tab
-                        If Not LosesFocusOnTab Then
-                            RaiseEvent TabPressedWhileEditing(Me, New SubItemEventArgs(mEditItem, mEditSubItem))
-                            Return True
-                        End If
-                        EndEditing(True)
-                End Select
-            End If
-            Return MyBase.ProcessDialogKey(keyData)
+                    End If
+                    EndEditing(True)
+            End Select
+            Return False
         End Function
 
     End Class

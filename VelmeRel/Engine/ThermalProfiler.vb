@@ -174,7 +174,6 @@ Namespace VelmeRel.Engine
                 set_state(State_t.STOPPED)
                 EventMgr.singleton.raise_PROFILE_STOP(New EventProfileStop(mOutput))
             Catch ex As Exception
-                Console.Error.WriteLine("DEBUGTP " & ex.ToString)
                 set_state(State_t.STOPPED)
                 EventMgr.singleton.raise_PROFILE_ERROR(New EventProfileError(ex.Message))
             End Try

@@ -114,6 +114,9 @@ Namespace VelmeRel.PartTracking
             chkRetain.SetBounds(8, 120, 240, 20)
             lstTargets.SetBounds(8, 144, 244, 88)
             Controls.AddRange(New Control() {chkEnabled, lstModels, chkRetain, lstTargets})
+            ' Tracking starts with a rectangle model in the middle of the search area, which the
+            ' camera window's Assign Rectangle Model then replaces.
+            SetRectangleModel(New Size(mFrame.Width \ 4, mFrame.Height \ 4))
         End Sub
 
         Public ReadOnly Property PartTracker() As PartTracker

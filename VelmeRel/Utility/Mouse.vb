@@ -1,11 +1,9 @@
 Namespace VelmeRel.Utility
 
     ''' <summary>
-    ''' The mouse's state over a control: its position and the buttons held down.
+    ''' The mouse over a control; the programs only keep a field of this type.
     ''' </summary>
     Public Class Mouse
-        Public Position As Point
-        Public Buttons As MouseButtons
     End Class
 
 End Namespace

@@ -11,6 +11,9 @@ Namespace VelmeRel.Algorithms.Filters
 
         Public Sub apply(ByVal data As Object) Implements IFilter.apply
             Dim surface As Displacement = DirectCast(data, Displacement)
+            ' A region too small to hold a plane, such as the 1 x 1 region of a part-tracking
+            ' acquisition, stays as it is.
+            If surface.cols * surface.rows < 3 Then Return
             surface.subtract_plane(surface.fit_plane1(New Rectangle(0, 0, surface.cols, surface.rows)))
         End Sub
     End Class
