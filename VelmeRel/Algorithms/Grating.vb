@@ -8,12 +8,15 @@ Namespace VelmeRel.Algorithms
     ''' </summary>
     Public Class Grating
 
-        ''' <summary>FrequencyValue and PitchValue are the same definitions as FREQUENCY and PITCH.</summary>
+        ''' <summary>
+        ''' FrequencyValue and PitchValue are the same definitions as FREQUENCY and PITCH; gratings counted in fringe
+        ''' spaces are defined by frequency, precalibrated MP10 gratings by pitch.
+        ''' </summary>
         Public Enum GratingDefinition
             FREQUENCY = 0
             PITCH = 1
-            FringeSpaces = 2
-            MP10Precalibrated = 3
+            FringeSpaces = FREQUENCY
+            MP10Precalibrated = PITCH
             FrequencyValue = FREQUENCY
             PitchValue = PITCH
         End Enum

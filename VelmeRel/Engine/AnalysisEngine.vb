@@ -210,7 +210,6 @@ Namespace VelmeRel.Engine
                     EventMgr.singleton.raise_ANALYSIS_END(New EventResult(results, fullField))
                 End If
             Catch ex As Exception
-                IO.File.AppendAllText("/tmp/engine_err.txt", ex.ToString & vbLf)
                 EventMgr.singleton.raise_FAILURE(New EventFailure("Acquisition failed: " & ex.GetBaseException.Message))
             Finally
                 set_state(State_t.IDLE)

@@ -31,6 +31,7 @@ Namespace VelmeRel.Devices
         Private mScene(,) As Single
         Private ReadOnly mRandom As New Random
         Private ReadOnly mLock As New Object
+        Private ReadOnly mWriteLock As New Object
 
         Public Event FrameGrabbed() Implements ICameraDriver.FrameGrabbed
 
@@ -89,9 +90,14 @@ Namespace VelmeRel.Devices
         Private Sub live_loop(ByVal buffers As List(Of IntPtr), ByVal rowStride As Integer, ByVal depth As Integer)
             Dim me_thread As Thread = Thread.CurrentThread
             While mLive AndAlso mLiveThread Is me_thread
-                For i As Integer = 0 To Math.Min(buffers.Count, mCameras) - 1
-                    write_frame(frame(i), buffers(i), rowStride, depth)
-                Next
+                ' Frames are written under the lock that halt waits for, so no frame is written
+                ' into a buffer after halt returns.
+                SyncLock mWriteLock
+                    If Not (mLive AndAlso mLiveThread Is me_thread) Then Exit While
+                    For i As Integer = 0 To Math.Min(buffers.Count, mCameras) - 1
+                        write_frame(frame(i), buffers(i), rowStride, depth)
+                    Next
+                End SyncLock
                 If mLive AndAlso mLiveThread Is me_thread Then RaiseEvent FrameGrabbed()
                 Thread.Sleep(CInt(1000 / mFrameRate))
             End While
@@ -134,6 +140,8 @@ Namespace VelmeRel.Devices
         Public Sub halt() Implements ICameraDriver.halt
             mLive = False
             mLiveThread = Nothing
+            SyncLock mWriteLock
+            End SyncLock
         End Sub
 
         ''' <summary>One frame of camera i: the part's fringes at the fringe stage's present position.</summary>

@@ -164,7 +164,7 @@ Public Class BatchTests
             CheckGauge(batch, "Max")
             Analyze(batch, folder)
             Dim file As String = IO.Path.Combine(folder, "table.txt")
-            Run(batch, "SaveTable", file)
+            WithDialogs(Sub() Click(batch, "SaveTableAsToolStripMenuItem_Click"), Sub(f) TypeFileName(f, file))
             Dim lines() As String = IO.File.ReadAllLines(file)
             Dim heading As String = lines.First(Function(l) l.StartsWith("Filename" & vbTab))
             Assert.Contains(vbTab & "Max", heading)

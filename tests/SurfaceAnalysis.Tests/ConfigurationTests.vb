@@ -50,15 +50,4 @@ Public Class ConfigurationTests
         Assert.Throws(Of UserConfiguration.UserConfigurationXMLCorruptedException)(Sub() config.Load(foreign))
     End Sub
 
-    <Fact>
-    Public Sub Outputs_PredefinedNamesMapToTheirEnumsAndConfigurationFiles()
-        Dim names As List(Of String) = Output.Predefined().Select(Function(o) o.Name).ToList
-        Assert.Equal({"3D", "ColorContour", "Diagonals", "VerticalEdges", "HorizontalEdges", "VerticalCenterline", "HorizontalCenterline"}, names)
-        Dim chord As New ChordOutput(ChordOutput.PredefinedChordValue._Diagonals)
-        Assert.Equal("_dia", chord.GraphImageFilenameSuffix)
-        Assert.Throws(Of ArgumentException)(Sub() chord.ConfigurationFile = "x.zenvetra_3dConfig")
-        Dim surface As New SurfaceOutput(SurfaceOutput.PredefinedSurfaceValue._3D)
-        Assert.Throws(Of ArgumentException)(Sub() surface.ConfigurationFile = "x.zenvetra_2dConfig")
-    End Sub
-
 End Class

@@ -35,6 +35,20 @@ Friend Module Reach
         Run(o, name, o, EventArgs.Empty)
     End Sub
 
+    ''' <summary>Answers a file dialog: types the file name into its name box and presses Open or Save.</summary>
+    Public Sub TypeFileName(ByVal dialog As Form, ByVal file As String)
+        Dim controls As New List(Of Control)
+        Dim collect As Action(Of Control) = Sub(c)
+                                                controls.Add(c)
+                                                For Each child As Control In c.Controls
+                                                    collect(child)
+                                                Next
+                                            End Sub
+        collect(dialog)
+        controls.OfType(Of ComboBox).First(Function(c) c.Visible AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+        CType(dialog.AcceptButton, Button).PerformClick()
+    End Sub
+
     ''' <summary>Runs action; each modal dialog it opens goes to answer (or is closed). Returns the captions seen.</summary>
     Public Function WithDialogs(ByVal action As Action, Optional ByVal answer As Action(Of Form) = Nothing) As List(Of String)
         Dim captions As New List(Of String)

@@ -65,7 +65,6 @@ Public Class WindowTests
         Try
             Dim image As frmImage = OpenSample(main)
             Assert.Equal(80, PhaseOf(image).phase.cols)
-            Dim rotation = image.Rotation
             WithDialogs(Sub() Run(image, "AnalyzePhase", False))
             Dim d As Displacement = DisplacementOf(image)
             Assert.Equal(80 * 60, d.count_unmasked)
@@ -123,23 +122,39 @@ Public Class WindowTests
     End Sub
 
     <Fact>
-    Public Sub ShiftDialog_OkTakesTheShift()
-        Dim dialog As New frmShiftImage(50, 40)
-        Member(Of NumericUpDown)(dialog, "nudShiftX").Value = -7
-        Member(Of NumericUpDown)(dialog, "nudShiftY").Value = 3
-        Click(dialog, "OK_Button_Click")
-        Assert.Equal(New Point(-7, 3), dialog.Shift)
-        Assert.Equal(DialogResult.OK, dialog.DialogResult)
+    Public Sub Shift_MovesThePhaseByTheOffsetsGiven()
+        Dim main As frmMain = Start()
+        Try
+            Dim image As frmImage = OpenSample(main)
+            Dim before As Byte() = CType(PhaseBytes(image).Clone, Byte())
+            WithDialogs(Sub() Member(Of ToolStripMenuItem)(image, "ShiftToolStripMenuItem").PerformClick(),
+                        Sub(f)
+                            Member(Of NumericUpDown)(f, "nudShiftX").Value = -7
+                            Member(Of NumericUpDown)(f, "nudShiftY").Value = 3
+                            Member(Of Button)(f, "OK_Button").PerformClick()
+                        End Sub)
+            Assert.Equal("Shift -7, 3", Member(Of ToolStripMenuItem)(image, "UndoToolStripMenuItem").DropDownItems(0).Text)
+            Assert.Equal(before(20 * 80 + 30), PhaseBytes(image)(23 * 80 + 23))
+        Finally
+            main.Dispose()
+        End Try
     End Sub
 
     <Fact>
-    Public Sub PhysicalSizeDialog_SizeAndResolutionFollowEachOther()
-        Dim dialog As New frmPhysicalSize(New Size(100, 50), New VelmeRel.Utility.SizeF_w_length(0.01F, 0.02F, VelmeRel.Utility.units.length.inch), VelmeRel.Utility.units.length.inch)
-        Dim size As IPhysicalSize = dialog
-        Assert.Equal(1.0F, size.PhysicalSize.val.Width, 4)
-        Assert.Equal(1.0F, size.PhysicalSize.val.Height, 4)
-        dialog.Controls.OfType(Of NumericUpDown).First.Value = 2
-        Assert.Equal(0.02F, size.LateralResolution.val.Width, 4)
+    Public Sub AssignSize_ResolutionFollowsTheWidthGiven()
+        Dim main As frmMain = Start()
+        Try
+            Dim image As frmImage = OpenSample(main)
+            WithDialogs(Sub() Member(Of ToolStripMenuItem)(image, "AssignSizeToolStripMenuItem").PerformClick(),
+                        Sub(f)
+                            Member(Of NumericUpDown)(f, "nudWidth").Value = 2
+                            Member(Of Button)(f, "OK_Button").PerformClick()
+                        End Sub)
+            Assert.Equal(2.0F / 80, PhaseOf(image).phase.lres.val.Width, 5)
+            Assert.Same(VelmeRel.Utility.units.length.inch, PhaseOf(image).phase.lres_unit)
+        Finally
+            main.Dispose()
+        End Try
     End Sub
 
     <Fact>
@@ -149,6 +164,8 @@ Public Class WindowTests
             IO.File.Delete(Globals.Singleton.UserConfigurationFilename)
             WithDialogs(Sub() Run(main, "LaunchOptionsDialog"), Sub(f) If TypeOf f Is frmPreferences Then Member(Of Button)(f, "OK_Button").PerformClick())
             Assert.True(IO.File.Exists(Globals.Singleton.UserConfigurationFilename))
+            ' The gauges and graphs format mil and micron values by the shared unit instances.
+            Assert.Same(VelmeRel.Utility.units.length.mil, UserConfiguration.Singleton.DisplacementUnit)
         Finally
             main.Dispose()
         End Try
@@ -161,7 +178,7 @@ Public Class WindowTests
     End Sub
 
     ''' <summary>Clicks an item of the graph's context menu, opened over the graph as a right click opens it.</summary>
-    Private Shared Sub GraphMenu(ByVal graph As Form, ByVal ParamArray path() As String)
+    Private Shared Function GraphMenu(ByVal graph As Form, ByVal ParamArray path() As String) As List(Of String)
         graph.Activate()
         Application.DoEvents()
         Dim menu As ContextMenuStrip = graph.ContextMenuStrip
@@ -175,10 +192,11 @@ Public Class WindowTests
             item = items.OfType(Of ToolStripMenuItem).First(Function(i) i.Text = text OrElse i.Name = text)
             items = item.DropDownItems
         Next
-        WithDialogs(Sub() item.PerformClick())
+        Dim captions As List(Of String) = WithDialogs(Sub() item.PerformClick())
         menu.Close()
         Application.DoEvents()
-    End Sub
+        Return captions
+    End Function
 
     <Fact>
     Public Sub SurfaceGraphMenu_SmoothPlotChordsAndUseAsReference()
@@ -188,7 +206,10 @@ Public Class WindowTests
             Analyze(image)
             Dim graph As VelmeRel.Graphing.frmVTK3DDisplay = main.MdiChildren.OfType(Of VelmeRel.Graphing.frmVTK3DDisplay).First
             GraphMenu(graph, "Smooth")
-            Assert.Contains(main.MdiChildren, Function(f) f.Text.EndsWith("(Smoothed)"))
+            Dim smoothed As Form = main.MdiChildren.First(Function(f) f.Text.EndsWith("(Smoothed)"))
+            GraphMenu(graph, "Show Relative To", smoothed.Text)
+            Assert.Contains(main.MdiChildren, Function(f) f.Text.EndsWith("Relative To  " & smoothed.Text))
+            Assert.Equal({"Properties - " & graph.Text}, GraphMenu(graph, "Properties..."))
             Dim chords As Integer = main.MdiChildren.OfType(Of VelmeRel.Graphing.frmZedGraph2DDisplay).Count
             GraphMenu(graph, "Plot Chord(s)", "VerticalEdges")
             Assert.Equal(chords + 1, main.MdiChildren.OfType(Of VelmeRel.Graphing.frmZedGraph2DDisplay).Count)
@@ -413,6 +434,135 @@ Public Class WindowTests
             Assert.Equal({"Close All Windows"}, captions)
             Assert.True(IO.File.Exists(file))
             Assert.Empty(main.MdiChildren)
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub OpenDialogAndRecentList_OpenTheChosenPhaseFile()
+        Dim main As frmMain = Start()
+        Try
+            Dim file As String = OpenSample(main).FileName
+            main.MdiChildren.OfType(Of frmImage).Single.CloseAndIgnoreChanges()
+            WithDialogs(Sub() Click(main, "OpenToolStripMenuItem_Click"), Sub(f) TypeFileName(f, file))
+            Assert.Equal(IO.Path.GetFileName(file), main.MdiChildren.OfType(Of frmImage).Single.Text)
+            main.MdiChildren.OfType(Of frmImage).Single.CloseAndIgnoreChanges()
+            Dim menu As ToolStripMenuItem = Member(Of ToolStripMenuItem)(main, "FileToolStripMenuItem")
+            menu.DropDownItems.OfType(Of ToolStripMenuItem).First(Function(i) i.Text.EndsWith(file)).PerformClick()
+            Assert.Equal(IO.Path.GetFileName(file), main.MdiChildren.OfType(Of frmImage).Single.Text)
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SaveAndSaveImage_WriteThePhaseAndTheImageNamedInTheDialogs()
+        Dim main As frmMain = Start()
+        Try
+            Dim image As frmImage = OpenSample(main)
+            Dim phase As String = IO.Path.Combine(SettingsFolder, Guid.NewGuid.ToString & ".zenvetra_phase")
+            WithDialogs(Sub() Member(Of ToolStripMenuItem)(image, "SaveToolStripMenuItem").PerformClick(), Sub(f) TypeFileName(f, phase))
+            Assert.Equal(New Size(80, 60), New zenvetra_phase(phase).phase.size)
+            Assert.Equal(IO.Path.GetFileName(phase), image.Text)
+            Dim picture As String = IO.Path.ChangeExtension(phase, "bmp")
+            WithDialogs(Sub() Member(Of ToolStripMenuItem)(image, "SaveImageToolStripMenuItem").PerformClick(), Sub(f) TypeFileName(f, picture))
+            Using saved As New Bitmap(picture)
+                Assert.Equal(New Size(80, 60), saved.Size)
+            End Using
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub GraphSaveImageAndData_WriteTheFilesAndEveryGraphTakesTheImageFormat()
+        Dim main As frmMain = Start()
+        Try
+            Analyze(OpenSample(main))
+            Dim surface As VelmeRel.Graphing.frmVTK3DDisplay = main.MdiChildren.OfType(Of VelmeRel.Graphing.frmVTK3DDisplay).First
+            Dim chord As VelmeRel.Graphing.frmZedGraph2DDisplay = main.MdiChildren.OfType(Of VelmeRel.Graphing.frmZedGraph2DDisplay).First
+            Dim picture As String = IO.Path.Combine(SettingsFolder, Guid.NewGuid.ToString & ".bmp")
+            WithDialogs(Sub() Member(Of ToolStripMenuItem)(surface, "mnuSaveImage").PerformClick(), Sub(f) TypeFileName(f, picture))
+            Using saved As New Bitmap(picture)
+                Assert.Equal(surface.GraphSize, saved.Size)
+            End Using
+            Assert.Equal(VelmeRel.Graphing.Utility.ImageFileFormatValue.bmp, chord.ImageFileFormat)
+            Dim data As String = IO.Path.ChangeExtension(picture, "txt")
+            WithDialogs(Sub() Member(Of ToolStripMenuItem)(chord, "mnuSaveData").PerformClick(), Sub(f) TypeFileName(f, data))
+            Assert.True(IO.File.ReadAllLines(data).Length > 10)
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>Opens the image window's context menu and clicks its Paste item; returns the item's text.</summary>
+    Private Shared Function Paste(ByVal image As frmImage) As String
+        Dim menu As ContextMenuStrip = Member(Of ContextMenuStrip)(image, "myContextMenuStrip")
+        menu.Show(Member(Of Control)(image, "wvrDisplay"), New Point(5, 5))
+        Dim item As ToolStripMenuItem = menu.Items.OfType(Of ToolStripMenuItem).First(Function(i) i.Text.StartsWith("Paste"))
+        item.PerformClick()
+        menu.Close()
+        Return item.Text
+    End Function
+
+    <Fact>
+    Public Sub PasteMaskAndRegion_AddTheShapesCopiedInAnotherWindow()
+        Dim main As frmMain = Start()
+        Try
+            Dim source As frmImage = OpenSample(main)
+            Dim target As frmImage = OpenSample(main)
+            Dim mask As MaskTool = Member(Of MaskTool)(source, "myMaskTool")
+            mask.AddMask(VelmeRel.Partitioning.RegionOfInterest.ShapeValue.Elliptical, New Rectangle(5, 5, 10, 10))
+            mask.ContextMenuStripItem.DropDownItems.OfType(Of ToolStripMenuItem).First(Function(i) i.Text = "Copy Masks").PerformClick()
+            Assert.Equal("Paste Mask", Paste(target))
+            Assert.Equal(1, Member(Of MaskTool)(target, "myMaskTool").Layer.Count)
+            Dim partition As PartitionTool = Member(Of PartitionTool)(source, "myPartitionTool")
+            partition.ContextMenuStripItem.DropDownItems(0).PerformClick()
+            partition.ContextMenuStripItem.DropDownItems.OfType(Of ToolStripMenuItem).First(Function(i) i.Text = "Copy Regions").PerformClick()
+            Assert.Equal("Paste Partition Region", Paste(target))
+            Assert.Equal(1, Member(Of PartitionTool)(target, "myPartitionTool").Layer.Count)
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ImageProperties_ShowTheIntensitiesAndThePhase()
+        Dim main As frmMain = Start()
+        Try
+            Dim image As frmImage = OpenSample(main)
+            Dim tabs As New List(Of String)
+            WithDialogs(Sub() Member(Of ToolStripMenuItem)(image, "PropertiesToolStripMenuItem").PerformClick(),
+                        Sub(f) tabs.AddRange(f.Controls.OfType(Of TabControl).Single.TabPages.Cast(Of TabPage).Select(Function(t) t.Text)))
+            Assert.Equal({"Intensity 0", "Intensity 1", "Intensity 2", "Intensity 3", "Phase"}, tabs)
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RotateArbitrary_TurnsThePhaseByTheAngleGiven()
+        Dim main As frmMain = Start()
+        Try
+            Dim image As frmImage = OpenSample(main)
+            WithDialogs(Sub() Member(Of ToolStripMenuItem)(image, "RotateArbitraryToolStripMenuItem").PerformClick(),
+                        Sub(f)
+                            Member(Of VelmeRel.Controls.AdvancedNumericUpDown)(f, "advnudAngle").Value = 90
+                            Member(Of Button)(f, "OK_Button").PerformClick()
+                        End Sub)
+            Assert.Equal(New Size(60, 80), PhaseOf(image).phase.size)
+            Assert.Equal("Rotate 90 deg CW", Member(Of ToolStripMenuItem)(image, "UndoToolStripMenuItem").DropDownItems(0).Text)
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UserManual_ReportsTheMissingPdf()
+        Dim main As frmMain = Start()
+        Try
+            Assert.Equal({"Help Error"}, WithDialogs(Sub() Click(main, "UserGuideToolStripMenuItem_Click")))
         Finally
             main.Dispose()
         End Try

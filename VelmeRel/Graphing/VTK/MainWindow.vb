@@ -17,12 +17,6 @@ Namespace VelmeRel.Graphing.VTK
             mRenderer.SetRenderWindow(mRenderWindow)
         End Sub
 
-        Public ReadOnly Property RenderWindow() As vtkRenderWindow
-            Get
-                Return mRenderWindow
-            End Get
-        End Property
-
         ''' <summary>Replaces the scene with disp, every stepSize-th pixel along each side.</summary>
         Public Sub Display(ByVal disp As Displacement, ByVal wireFrame As Boolean, ByVal view As Util.View, ByVal stepSize As Integer)
             Dim cells As New vtkCellArray
