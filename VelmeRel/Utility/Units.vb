@@ -192,10 +192,6 @@ Namespace VelmeRel.Utility
                 MyBase.New(unit_category.temperature, name, pluralName, abbr, scale, 0)
             End Sub
 
-            Public Sub New(ByVal name As String)
-                MyBase.New(unit_category.temperature, name)
-            End Sub
-
             Public Shared ReadOnly Property none() As temperature
                 Get
                     Return mNone
@@ -223,10 +219,6 @@ Namespace VelmeRel.Utility
 
             Private Sub New(ByVal name As String, ByVal pluralName As String, ByVal abbr As String, ByVal seconds As Double)
                 MyBase.New(unit_category.time, name, pluralName, abbr, seconds, 0)
-            End Sub
-
-            Public Sub New(ByVal name As String)
-                MyBase.New(unit_category.time, name)
             End Sub
 
             Public Shared ReadOnly Property none() As time

@@ -119,9 +119,6 @@ Namespace VelmeRel.Utility
         Public Sub New(ByVal value As Single, ByVal unit As units.unit)
             MyBase.New(value, unit)
         End Sub
-        Public Sub New(ByVal other As Single_w_unit)
-            MyBase.New(other)
-        End Sub
     End Class
 
     ''' <summary>A width and height with their length unit.</summary>

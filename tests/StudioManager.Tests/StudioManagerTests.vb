@@ -30,21 +30,53 @@ Public Class StudioManagerTests
         End Using
     End Sub
 
+    ''' <summary>Form1.New writes the defaults when the load reports a missing file.</summary>
     <Fact>
-    Public Sub ConfigurationRoundTripsVisibilityAndMissingFileThrows()
+    Public Sub LoadingAMissingConfigurationThrowsFileNotFound()
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".xml")
+        Assert.Throws(Of IO.FileNotFoundException)(Sub() StudioManager.UserConfiguration.Singleton().Load(file))
+    End Sub
+
+    ''' <summary>
+    ''' The bar as Form1.New leaves it behind the licence check: its form and controls, and the shared state that
+    ''' Dockk and Undock read (the bar, its app bar and the configuration file), and its close handler.
+    ''' </summary>
+    Private Shared Function BarBehindTheCheck(ByVal configurationFile As String) As StudioManager.Form1
+        Dim bar As StudioManager.Form1 = CType(FormatterServices.GetUninitializedObject(GetType(StudioManager.Form1)), StudioManager.Form1)
+        GetType(Form).GetConstructor(Type.EmptyTypes).Invoke(bar, Nothing)
+        Dim flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
+        GetType(StudioManager.Form1).GetMethod("InitializeComponent", flags).Invoke(bar, Nothing)
+        GetType(StudioManager.Form1).GetField("mypointer", flags).SetValue(Nothing, bar)
+        GetType(StudioManager.Form1).GetField("myAppBar", flags).SetValue(Nothing, New ApplicationBar(bar))
+        GetType(StudioManager.Form1).GetField("UserConfigurationFile", flags).SetValue(Nothing, configurationFile)
+        AddHandler bar.FormClosing, CType([Delegate].CreateDelegate(GetType(FormClosingEventHandler), bar, "Form1_FormClosing"), FormClosingEventHandler)
+        Return bar
+    End Function
+
+    <Fact>
+    Public Sub TrayShowDocksTheBarAndClosingHidesItEachSavedAsTheNextStartsState()
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".xml")
         Dim config As StudioManager.UserConfiguration = StudioManager.UserConfiguration.Singleton()
-        Assert.Throws(Of IO.FileNotFoundException)(Sub() config.Load(file))
-        Try
-            config.StudioManagerVisible = False
-            config.Save(file)
-            config.StudioManagerVisible = True
-            config.Load(file)
-            Assert.False(config.StudioManagerVisible)
-        Finally
-            IO.File.Delete(file)
-            config.StudioManagerVisible = True
-        End Try
+        Using bar As StudioManager.Form1 = BarBehindTheCheck(file)
+            Try
+                GetType(StudioManager.Form1).GetMethod("VisibleToolStripMenuItem_Click", BindingFlags.NonPublic Or BindingFlags.Instance) _
+                    .Invoke(bar, New Object() {Nothing, EventArgs.Empty})
+                Assert.True(bar.Visible)
+                Assert.Equal(Screen.PrimaryScreen.WorkingArea.Location, bar.Location)
+                config.StudioManagerVisible = False
+                config.Load(file)
+                Assert.True(config.StudioManagerVisible)
+
+                bar.Close()
+                Assert.False(bar.Visible)
+                Assert.False(bar.IsDisposed)
+                config.Load(file)
+                Assert.False(config.StudioManagerVisible)
+            Finally
+                IO.File.Delete(file)
+                config.StudioManagerVisible = True
+            End Try
+        End Using
     End Sub
 
     ''' <summary>
@@ -57,11 +89,24 @@ Public Class StudioManagerTests
         IO.File.Delete(record)
         IO.File.WriteAllText(script, "#!/bin/sh" & vbLf & "echo ""$0|$*"" > """ & record & """" & vbLf)
         Process.Start("chmod", "+x """ & script & """").WaitForExit()
+        ' A message box (the program not found) is closed by the timer and fails the launch.
+        Dim shown As String = Nothing
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                       Dim text As FieldInfo = open.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                       shown = open.Text & ": " & CStr(text?.GetValue(open))
+                                       open.Close()
+                                   Next
+                               End Sub
         Try
             Dim bar As Object = FormatterServices.GetUninitializedObject(GetType(StudioManager.Form1))
             GC.SuppressFinalize(bar)
+            timer.Start()
             GetType(StudioManager.Form1).GetMethod("btnProfileGenerator_Click", BindingFlags.NonPublic Or BindingFlags.Instance) _
                 .Invoke(bar, New Object() {Nothing, EventArgs.Empty})
+            timer.Stop()
+            Assert.True(shown Is Nothing, "the launch showed " & shown)
             Dim waited As Integer = 0
             While Not IO.File.Exists(record) AndAlso waited < 100
                 Threading.Thread.Sleep(100)
@@ -70,6 +115,7 @@ Public Class StudioManagerTests
             Threading.Thread.Sleep(100)
             Return IO.File.ReadAllText(record).Trim()
         Finally
+            timer.Dispose()
             IO.File.Delete(script)
             IO.File.Delete(record)
         End Try

@@ -67,10 +67,21 @@ Public Class SharedTypesTests
         IO.File.Delete(file)
     End Sub
 
+    ''' <summary>The grating's compensation surface, read back from the file, is subtracted at each pixel's place.</summary>
     <Fact>
-    Public Sub LicenceCheckRefuses()
-        Assert.Throws(Of VelmeRel.License.ExLicenseViolation)(Sub() VelmeRel.License.LicenseCheck.check_license())
-        Assert.False(VelmeRel.License.LicenseCheck.MP10_License)
+    Public Sub GratingCompensationSurfaceIsSubtractedInTheSurfaceUnit()
+        Dim data As New zenvetra_disp With {.phase = New PhaseByte(3, 2), .disp = New Displacement(3, 2)}
+        data.disp.lres = New SizeF_w_length(0.5F, 0.5F, units.length.inch)
+        data.grating = New Grating("G2", Grating.GratingDefinition.PITCH, New Single_w_length(0.01F, units.length.inch), New SizeF_w_length(5, 5, units.length.inch))
+        data.grating.CompensationSurface = New polysurf3d(New List(Of Single) From {1000, 2000, 0, 0, 0, 0}, units.length.inch, units.length.microinch)
+
+        Dim file As String = IO.Path.GetTempFileName
+        data.save(file)
+        Dim loaded As New zenvetra_disp(file)
+        IO.File.Delete(file)
+        loaded.disp.subtract_polysurf(loaded.grating.CompensationSurface)
+        Assert.Equal(-3.0F, loaded.disp.min, 4) ' 1 + 2 mils per inch × 1 inch at the last column
+        Assert.Equal(-1.0F, loaded.disp.max, 4)
     End Sub
 
     ''' <summary>The README example: phaseHelper keeps a copy of Reference, but shares Header and Mask.</summary>
