@@ -143,7 +143,8 @@ Partial Public Class Form1
             'Set the image into the color line symbol
             If Not ToolImage Is Nothing Then
                 ToolCurve.Symbol.Type = SymbolType.Square
-                ToolCurve.Symbol.Fill = New Fill(ToolImage, System.Drawing.Drawing2D.WrapMode.Clamp)
+                ' Tiled, because a clamped image fill is drawn on the first symbol of the curve only under Mono.
+                ToolCurve.Symbol.Fill = New Fill(ToolImage, System.Drawing.Drawing2D.WrapMode.Tile)
                 ToolCurve.Symbol.Size = 16
                 ToolCurve.Symbol.Border.IsVisible = False
                 ToolCurve.Symbol.IsVisible = True
@@ -503,6 +504,12 @@ Partial Public Class Form1
                 Next
             End If
         Next
+        ' The segment and action limits follow the profile's end, which a moved, edited or deleted point changes.
+        With ProfileEndPoint()
+            rbtSoakAtTemperature.Text = "Soak at " & .Y & "°C"
+            nudActionStep.Maximum = .X
+            nudNextSegmentEndStep.Minimum = nudActionStep.Maximum + 1
+        End With
         ZedGraphControl1.Refresh()
         Summary()
     End Sub

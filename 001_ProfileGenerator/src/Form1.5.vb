@@ -198,7 +198,6 @@ Partial Public Class Form1
             startPair = curve.Points(index)
             startPt = New PointF(CSng(startPair.X), CSng(startPair.Y))
             mPane.ReverseTransform(mousePt, startX, startY)
-            MouseDownGraphXY = New Point(CInt(startX), CInt(startY))
             isDragPoint = True
             Return True
         End If
@@ -221,7 +220,6 @@ Partial Public Class Form1
 
         Dim x, y As Double
         mPane.ReverseTransform(New PointF(e.X, e.Y), x, y)
-        MouseUpGraphXY = New Point(CInt(x), CInt(y))
         Dim NewPosition As PointF = MovePoint(New PointF(CSng(startPair.X + x - startX), CSng(startPair.Y + y - startY)), New PointF(1, 1))
 
         ' The dragged point goes back to where it started, so the snapshot holds the curve before the move.
@@ -237,11 +235,6 @@ Partial Public Class Form1
                 startPair.Y = NewPosition.Y
                 MonotonicallyIncreasing()
                 AlignInstructions(False)
-                With ProfileEndPoint()
-                    rbtSoakAtTemperature.Text = "Soak at " & .Y & "°C"
-                    nudActionStep.Maximum = .X
-                    nudNextSegmentEndStep.Minimum = nudActionStep.Maximum + 1
-                End With
             End If
         ElseIf CInt(NewPosition.X) <> CInt(startPt.X) Then
             Try

@@ -497,6 +497,8 @@ Partial Public Class Form1
 
             ' Actions are enabled after loading, even when the file has none.
             grpActions.Enabled = True
+            ' This also sets the segment and action limits that follow the loaded profile's end.
+            AlignInstructions(False)
             'Set the scrollbar to reflect the integration or soak profile's working end.
             Dim pnt As Point = ProfileEndPoint()
             If pnt.X >= Me.ZedGraphControl1.ScrollMaxX And pnt.X > 600 Then

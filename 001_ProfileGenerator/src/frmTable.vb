@@ -417,9 +417,10 @@ Not_found:
         Select Case lstvwProfile.SelectedItems.Count
             Case 0
                 For j As Integer = 0 To StepClipboard.Length - 1
-                    ' Items are cloned again because a ListViewItem can belong to only one
-                    ' ListView. This also lets the same clipboard be pasted many times.
-                    lstvwProfile.Items.Add(StepClipboard(j).Clone)
+                    ' A new item is made from the clipboard's texts each time, because a ListViewItem can belong
+                    ' to only one ListView, and under Mono a clone's cells are not drawn in its own row.
+                    ' This also lets the same clipboard be pasted many times.
+                    lstvwProfile.Items.Add(New ListViewItem((From c As ListViewItem.ListViewSubItem In StepClipboard(j).SubItems Select c.Text).ToArray(), StepClipboard(j).ImageIndex))
                 Next
             Case 1
                 Dim index As Integer = lstvwProfile.SelectedIndices(0)
@@ -428,7 +429,7 @@ Not_found:
                 ' restores the clipboard for the next paste.
                 Array.Reverse(StepClipboard)
                 For j As Integer = 0 To StepClipboard.Length - 1
-                    lstvwProfile.Items.Insert(index, StepClipboard(j).Clone)
+                    lstvwProfile.Items.Insert(index, New ListViewItem((From c As ListViewItem.ListViewSubItem In StepClipboard(j).SubItems Select c.Text).ToArray(), StepClipboard(j).ImageIndex))
                 Next
                 Array.Reverse(StepClipboard)
                 lstvwProfile.SelectedItems.Clear()

@@ -93,7 +93,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub SaveThenOpenRestoresProfileAndActions()
-        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "pg_roundtrip.zenvetra_profile")
+        Dim file As String = IO.Path.Combine(TempFolder, "pg_roundtrip.zenvetra_profile")
         Dim expected As New List(Of List(Of String))
         Using form As Form1 = Open()
             AddSegment(form, "RampFor", 50, 2)
@@ -107,14 +107,17 @@ Public Class Form1Tests
             Next
         End Using
         Using form As Form1 = Open()
+            Check(form, "rbtEndNextSegment")
             Run(form, "LoadProfile", file)
             Assert.Equal(expected, Chart(form).GraphPane.CurveList.Select(Function(c) Points(c)).ToList())
+            ' The next segment still has to end past the loaded profile.
+            Assert.Equal(81D, Nud(form, "nudNextSegmentEndStep").Minimum)
         End Using
     End Sub
 
     <Fact>
     Public Sub ImportReadsInputTextProfile()
-        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "pg_import_in.txt")
+        Dim file As String = IO.Path.Combine(TempFolder, "pg_import_in.txt")
         IO.File.WriteAllLines(file, {"0" & vbTab & "25", "1" & vbTab & "30" & vbTab & "Acquisition", "2" & vbTab & "35"})
         Using form As Form1 = Open()
             Run(form, "ImportProfile", file)
@@ -126,7 +129,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub RecentFileReopensAndDropsMissingOne()
-        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "pg_recent.zenvetra_profile")
+        Dim file As String = IO.Path.Combine(TempFolder, "pg_recent.zenvetra_profile")
         Using form As Form1 = Open()
             AddSegment(form, "RampFor", 50, 2)
             Run(form, "SaveProfile", file)
@@ -343,6 +346,7 @@ Public Class Form1Tests
                                                 Member(Of Button)(dialog, "OK_Button").PerformClick()
                                             End Sub))
             Assert.Equal({"0,25", "40,100"}, Points(Curve(form, Form1.ProfileTool.Point)))
+            Assert.Equal("Soak at 100°C", Member(Of RadioButton)(form, "rbtSoakAtTemperature").Text)
             Run(form, "tsmiDelete_Click", Member(Of ToolStripMenuItem)(form, "tsmiPointDelete"), EventArgs.Empty)
             Assert.Equal({"0,25"}, Points(Curve(form, Form1.ProfileTool.Point)))
         End Using
@@ -387,7 +391,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub ProfileFileRoundTripAndDiscretize()
-        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "pg_rule.zenvetra_profile")
+        Dim file As String = IO.Path.Combine(TempFolder, "pg_rule.zenvetra_profile")
         Dim profile As New InputProfile
         profile.InputZoneProfiles.Add(New InputZoneProfile)
         With profile.InputZoneProfiles(0)

@@ -27,6 +27,9 @@ Friend Module Reach
         Run(o, name, o, EventArgs.Empty)
     End Sub
 
+    ''' <summary>A folder of this test run's own, so that runs side by side share no files.</summary>
+    Public ReadOnly TempFolder As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "ProfileGenerator.Tests." & Diagnostics.Process.GetCurrentProcess().Id)).FullName
+
     ''' <summary>The text of the last message box WithDialog answered.</summary>
     Public LastMessage As String
 
