@@ -307,7 +307,7 @@ Acquire:
         annvwrImageDisplay.Burn(ROISearchAreaLayer)
         ' Burning writes the annotation pixels into the displayed image. The ROI layer is always
         ' burned; tracked parts are burned only when some exist.
-        If TrackedPartsLayer.Count > 0 Then annvwrImageDisplay.Burn(TrackedPartsLayer)
+        If TrackedPartsLayer IsNot Nothing AndAlso TrackedPartsLayer.Count > 0 Then annvwrImageDisplay.Burn(TrackedPartsLayer)
         ' Save the File, picking the format from the file extension
 
         Dim ImageType As Atalasoft.Imaging.Codec.ImageType
@@ -416,6 +416,7 @@ Acquire:
                 myGroup.Location = frm.Location
                 myGroup.Size = frm.Size
             Else
+                myRegionOfInterest.Size = New SizeF(1, 1)
                 myRegionOfInterest.Location = frm.Location
                 myRegionOfInterest.Size = frm.Size
             End If

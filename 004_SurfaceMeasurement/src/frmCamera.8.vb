@@ -69,11 +69,12 @@ Partial Public Class frmCamera
         GratingCollection.Singleton.Save()
         ' The reference displacement is built from the reference phase and the fringe value just
         ' calibrated, expressed in mils.
-        MP10Reference.ReferenceData = New Displacement(myReferencePhase, CalibratedFringeValue.val_as(units.length.mil))
+        Dim reference As New Displacement(myReferencePhase, CalibratedFringeValue.val_as(units.length.mil))
         Dim mvga As New MovingAverage(31, 1, 1)
-        ' The filter runs on MP10Reference.ReferenceData before that data is wrapped and written,
-        ' so the file holds the filtered reference.
-        CType(mvga, IFilter).apply(MP10Reference.ReferenceData)
+        ' The filter runs on the reference before it is stored, wrapped and written, so the file
+        ' holds the filtered reference.
+        CType(mvga, IFilter).apply(reference)
+        MP10Reference.ReferenceData = reference
         Dim dmptct As New zenvetra_disp
         dmptct.disp = MP10Reference.ReferenceData
         Dim ReferenceFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Velmerel"
@@ -302,7 +303,7 @@ Partial Public Class frmCamera
             Return New Rectangle(myRegionOfInterest.Location.X, myRegionOfInterest.Location.Y, myRegionOfInterest.Size.Width, myRegionOfInterest.Size.Height)
         End Get
         Set(ByVal Value As System.Drawing.Rectangle)
-
+            myRegionOfInterest.Size = New SizeF(1, 1)
             myRegionOfInterest.Location = Value.Location
             myRegionOfInterest.Size = Value.Size
             ' Every assignment saves the user configuration at once, including those made from

@@ -223,7 +223,7 @@ Public Class frmImage
     Private Sub SaveImageContextMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
         SaveImage()
     End Sub
-    Private Sub OpenInSurfaceAnalysisContextMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OpenInSurfaceAnalysisContextMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OpenInSurfaceAnalysisToolStripMenuItem.Click
         OpenInSurfaceAnalysis()
     End Sub
     Private Sub PropertiesContextMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
@@ -308,6 +308,7 @@ Public Class frmImage
                     param = """" & System.IO.Path.GetDirectoryName(Application.ExecutablePath) & "\SurfaceAnalysis.exe"" -t """ & tempFileName & """"
                 Else
                     app = System.IO.Path.GetDirectoryName(Application.ExecutablePath) & "\SurfaceAnalysis.exe"
+                    param = "-t """ & tempFileName & """"
                 End If
             Else
                 app = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ProgramFiles) & "\Velmerel\Surface Analysis\keycheck.exe"

@@ -74,7 +74,8 @@ Namespace VelmeRel.Algorithms
         Protected Overridable Sub write(ByVal w As BinaryWriter)
             w.Write(Signature)
             w.Write(Version)
-            phase.write(w)
+            ' A file that holds only a displacement gets an empty phase.
+            Call If(phase, New PhaseByte(0, 0)).write(w)
             w.Write(If(intensity Is Nothing, -1, intensity.Count))
             If intensity IsNot Nothing Then
                 For Each f As IntensityByte In intensity
