@@ -1,0 +1,121 @@
+Imports System.Reflection
+Imports SurfaceMeasurement
+Imports VelmeRel.Algorithms
+Imports VelmeRel.Algorithms.Filters
+Imports VelmeRel.Algorithms.Gauges
+Imports VelmeRel.Engine
+Imports VelmeRel.Engine.Drivers
+Imports VelmeRel.Utility
+
+''' <summary>The measurement's own rules: the phase-stepped chain, the fringe-height calibration, smoothing and the step gauge.</summary>
+Public Class Measurement
+
+    ''' <summary>A part of 200 x 150 pixels whose fringe fraction at (x, y) is fraction(x, y), x / 40 unless given, as a phase file placed at offset in the camera field.</summary>
+    Friend Shared Function SourceFile(ByVal offset As Point, Optional ByVal name As String = "tilt", Optional ByVal fraction As Func(Of Integer, Integer, Double) = Nothing) As String
+        If fraction Is Nothing Then fraction = Function(x, y) x / 40.0
+        Dim frames As New List(Of IntensityByte)
+        For k As Integer = 0 To 3
+            Using bmp As New Bitmap(200, 150)
+                For x As Integer = 0 To 199
+                    For y As Integer = 0 To 149
+                        Dim v As Integer = CInt(120 + 100 * Math.Cos(2 * Math.PI * (fraction(x, y) + k / 4.0)))
+                        bmp.SetPixel(x, y, Color.FromArgb(v, v, v))
+                    Next
+                Next
+                frames.Add(New IntensityByte(bmp))
+            End Using
+        Next
+        Dim result As New zenvetra_disp
+        result.phase = New PhaseByte(frames, Nothing, 0)
+        result.phase.offset = offset
+        result.disp = New Displacement(result.phase, 1)
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath, name & ".zenvetra_disp")
+        result.save(file)
+        Return file
+    End Function
+
+    <Fact>
+    Public Sub SimulatedCamera_FileSetsTheRegion_AndTheAcquiredPhaseIsTheFilesPhase()
+        Dim main As frmMain = Program.Main
+        Dim results As SortedDictionary(Of String, zenvetra_disp) = Nothing
+        Dim onEnd As EventMgr.ANALYSIS_END_delegate = Sub(e) results = e.Results
+        AddHandler EventMgr.singleton.ANALYSIS_END, onEnd
+        UserConfiguration.Singleton.OnCameraFileLoadSetROI = True
+        Try
+            main.LoadSimulatedCameraImage(SourceFile(New Point(100, 50)), False)
+            Assert.Equal(New Rectangle(100, 50, 200, 150), Program.Camera.ROIbounds)
+            Program.Camera.Acquire()
+            Assert.True(Program.Pump(30000, Function() results IsNot Nothing AndAlso AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE))
+            Dim measured As PhaseByte = results.Values.First.phase
+            Assert.Equal(New Point(100, 50), measured.offset)
+            Using source As Bitmap = New zenvetra_disp(IO.Path.Combine(IO.Path.GetTempPath, "tilt.zenvetra_disp")).phase.make_bitmap, got As Bitmap = measured.make_bitmap
+                For Each x As Integer In New Integer() {5, 33, 77, 150, 190}
+                    Dim d As Integer = Math.Abs(CInt(source.GetPixel(x, 70).R) - got.GetPixel(x, 70).R)
+                    Assert.True(Math.Min(d, 255 - d) <= 2, "phase level at x=" & x & " differs by " & d)
+                Next
+            End Using
+        Finally
+            RemoveHandler EventMgr.singleton.ANALYSIS_END, onEnd
+            DriverMgr.singleton.drv_camera.global_properties(ICameraDriver.PropertyName.SourceFile).set("")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DaqFringeHeightCalibration_FindsTheHeightOfOneFringe_AndYesStoresIt()
+        Dim camera As frmCamera = Program.Camera
+        Dim grating As Grating = ConfigMgr.singleton.Grating
+        Dim item As ToolStripMenuItem = CType(Program.Field(camera, "CalibrateDAQFringeHeightToolStripMenuItem"), ToolStripMenuItem)
+        item.PerformClick()
+        Dim question As String = Nothing
+        Dim answer As IDisposable = Program.Answer(Of Form)(Sub(box)
+                                                                 question = String.Join(" ", box.Controls.Cast(Of Control).Select(Function(c) c.Text)) & box.Text
+                                                                 box.DialogResult = DialogResult.Yes
+                                                                 box.Close()
+                                                             End Sub)
+        Try
+            Dim before As String = CType(Program.Field(camera, "myGrating"), Grating).id
+            camera.Acquire()
+            Dim pitch As Single = grating.Pitch.val_as(units.length.mil)
+            Assert.True(Program.Pump(60000, Function() question IsNot Nothing AndAlso CType(Program.Field(camera, "StatusStrip1"), Control).Enabled))
+            Dim stored As Grating = CType(Program.Field(camera, "myGrating"), Grating)
+            Assert.NotEqual(before, stored.id)
+            Assert.InRange(stored.FringeHeight.val_as(units.length.mil), pitch * 0.98F, pitch * 1.02F)
+        Finally
+            answer.Dispose()
+            If item.Checked Then item.PerformClick()
+        End Try
+    End Sub
+
+    ''' <summary>A surface of one row with the given heights (NaN masked).</summary>
+    Private Shared Function Row(ByVal ParamArray heights() As Single) As Displacement
+        Dim d As New Displacement(heights.Length, 1)
+        GetType(MatrixFloat).GetField("data", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(d, heights)
+        Return d
+    End Function
+
+    Private Shared Function Values(ByVal d As Displacement) As Single()
+        Return CType(GetType(MatrixFloat).GetField("data", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(d), Single())
+    End Function
+
+    <Fact>
+    Public Sub MovingAverage_KeepsMaskedPixels_AndTreatsTheEdgeByItsMode()
+        Dim ends As Displacement = Row(1, Single.NaN, 3, 5, 7)
+        Call New MovingAverage(3, 1, 1).apply(ends)
+        Assert.Equal(New Single() {1, Single.NaN, 4, 5, 19 / 3.0F}, Values(ends))
+        Dim shrunk As Displacement = Row(1, Single.NaN, 3, 5, 7)
+        Dim filter As New MovingAverage(3, 1, 1)
+        filter.edgemode = EdgeMode_t.Minimum
+        filter.apply(shrunk)
+        Assert.Equal(6.0F, Values(shrunk)(4))
+    End Sub
+
+    <Fact>
+    Public Sub OffsetGauge_IsTheStepBandsMeanAboveTheFitBand()
+        Dim d As New Displacement(2, 4)
+        GetType(MatrixFloat).GetField("data", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(d, New Single() {0, 0, 1, -1, 2, Single.NaN, 2, 2})
+        Dim result As Single_w_unit = New Offset().calc(d, New Rectangle(0, 0, 2, 2), New Rectangle(0, 2, 2, 2))
+        Assert.Equal(2.0F, result.val)
+        Assert.Equal(units.length.mil.name, result.unit.name)
+    End Sub
+
+End Class

@@ -1,0 +1,323 @@
+Imports System.IO
+Imports Path = System.IO.Path
+Imports System.Reflection
+Imports SurfaceMeasurement
+Imports VelmeRel.Engine
+Imports VelmeRel.ThermalProfile
+Imports VelmeRel.Utility
+
+''' <summary>What a user answers in the dialogs a job opens: OK in the run set-up, Cancel in any file or message box.</summary>
+Friend Class DialogAnswers
+    Implements IDisposable
+
+    Private WithEvents mTimer As New Timer With {.Interval = 100}
+    Public Answered As New List(Of String)
+
+    Public Sub New()
+        mTimer.Start()
+    End Sub
+
+    Private Sub mTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles mTimer.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            If TypeOf f Is frmProfileSetup Then
+                Answered.Add(f.GetType.Name)
+                Program.Invoke(f, "OK_Button_Click", f, EventArgs.Empty)
+            ElseIf f.Modal AndAlso f.GetType.Namespace = "System.Windows.Forms" Then
+                Answered.Add(f.Text)
+                f.DialogResult = DialogResult.Cancel
+                f.Close()
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mTimer.Dispose()
+    End Sub
+End Class
+
+Public Class ThermalProfilerTests
+
+    ''' <summary>A field of the form; a WithEvents control is read through its property.</summary>
+    Friend Shared Function Field(ByVal target As Object, ByVal name As String) As Object
+        Const all As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+        Dim f As FieldInfo = target.GetType.GetField(name, all)
+        If f IsNot Nothing Then Return f.GetValue(target)
+        Return target.GetType.GetProperty(name, all).GetValue(target, Nothing)
+    End Function
+
+    ''' <summary>A profile as the profile editor saves it: a ramp with a measurement (Acquisition) at step 2.</summary>
+    Private Shared Function EditorProfile() As String
+        Dim profile As New InputProfile
+        profile.InputZoneProfiles.Add(New InputZoneProfile)
+        profile.InputZoneProfiles(0).Points.Add(New InputProfilePoint(0, New Single_w_temperature(25, units.temperature.celsius)))
+        profile.InputZoneProfiles(0).Points.Add(New InputProfilePoint(4, New Single_w_temperature(65, units.temperature.celsius)))
+        profile.InputZoneProfiles(0).Actions.Add(New InputProfileAction(2, InputProfileAction.ActionValue.Acquisition))
+        Dim file As String = Path.Combine(Path.GetTempPath, "Ramp.zenvetra_profile")
+        profile.Save(file)
+        Return file
+    End Function
+
+    <Fact>
+    Public Sub ProfileRun_StepsFillTableAndGraph_MeasurementFillsItsTab()
+        Program.Main()
+        Assert.True(Program.Pump(30000, Function() AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE))
+        Dim config As UserConfiguration = UserConfiguration.Singleton
+        config.RecentProfile = New List(Of String) From {EditorProfile()}
+        config.TimePerProfileStep = New Single_w_time(0.3, units.time.second)
+        config.ControlCriteria = ThermalProfiler.ControlCriteria_t.TIME
+        config.OutputPath = Path.GetTempPath
+        Using answers As New DialogAnswers
+            Dim profiler As New frmThermalProfiler
+            Try
+                Dim table As ListView = CType(Field(profiler, "lstTable"), ListView)
+                Assert.Equal(5, table.Items.Count)
+                Assert.Equal("StartMeasurement", table.Items(2).SubItems(3).Text)
+
+                profiler.StartProfile()
+                Assert.True(Program.Pump(5000, Function() ThermalProfiler.singleton.state = ThermalProfiler.State_t.ACTIVE))
+                Program.Invoke(profiler, "PauseResumeToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+                Assert.Equal(ThermalProfiler.State_t.PAUSED, ThermalProfiler.singleton.state)
+                Program.Invoke(profiler, "PauseResumeToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+                Assert.Equal(ThermalProfiler.State_t.ACTIVE, ThermalProfiler.singleton.state)
+
+                Dim tabs As TabControl = CType(Field(profiler, "TabControl1"), TabControl)
+                Assert.True(Program.Pump(60000, Function() ThermalProfiler.singleton.state = ThermalProfiler.State_t.COMPLETED AndAlso tabs.Enabled))
+                Assert.Contains("frmProfileSetup", answers.Answered)
+                Assert.Contains("Save Output Profile", answers.Answered)
+                Assert.Contains("Save Profile Graph", answers.Answered)
+
+                ' Each step's row shows its step number and the thermocouple; the graph has a point per step.
+                Assert.Equal("5", table.Items(4).SubItems(1).Text)
+                Assert.NotEqual("", table.Items(4).SubItems(5).Text)
+                Dim pane As ZedGraph.GraphPane = CType(Field(profiler, "myPane"), ZedGraph.GraphPane)
+                Assert.Equal(5, pane.CurveList("Process 1").Points.Count)
+
+                ' The measurement got one tab; its result was saved and is shown there once saved.
+                Assert.Equal(1, tabs.TabCount)
+                Assert.Equal(1, CInt(Field(profiler, "AcquisitionCounter")))
+                Dim resultFile As String = Path.Combine(CStr(Field(profiler, "TemporaryResultFolder")), "1.zenvetra_disp")
+                Dim shown As Object = Field(profiler, "DisplacementAndPhaseImageTabControl")
+                Assert.True(Program.Pump(20000, Function() tabs.TabPages(0).Controls.Contains(CType(shown, Control))))
+                Assert.True(File.Exists(resultFile))
+            Finally
+                ThermalProfiler.singleton.stop()
+                Program.Pump(1000, Function() Not ThermalProfiler.singleton.IsRunning)
+                profiler.CleanUp()
+                profiler.Dispose()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ProfileStop_EndsTheRunEarly()
+        Program.Main()
+        Assert.True(Program.Pump(30000, Function() AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE))
+        UserConfiguration.Singleton.RecentProfile = New List(Of String) From {EditorProfile()}
+        UserConfiguration.Singleton.TimePerProfileStep = New Single_w_time(0.3, units.time.second)
+        Using answers As New DialogAnswers
+            Dim profiler As New frmThermalProfiler
+            Try
+                Dim startStop As ToolStripMenuItem = CType(Field(profiler, "StartStopToolStripMenuItem"), ToolStripMenuItem)
+                Program.Invoke(profiler, "StartStopToolStripMenuItem_Click", startStop, EventArgs.Empty)
+                Assert.True(Program.Pump(5000, Function() ThermalProfiler.singleton.state = ThermalProfiler.State_t.ACTIVE))
+                Program.Invoke(profiler, "StartStopToolStripMenuItem_Click", startStop, EventArgs.Empty)
+                Assert.True(Program.Pump(20000, Function() answers.Answered.Contains("Save Profile Graph")))
+                Assert.Equal(ThermalProfiler.State_t.STOPPED, ThermalProfiler.singleton.state)
+                Assert.Contains("Save Output Profile", answers.Answered)
+                Dim table As ListView = CType(Field(profiler, "lstTable"), ListView)
+                Assert.Equal("", table.Items(4).SubItems(1).Text)
+            Finally
+                profiler.CleanUp()
+                profiler.Dispose()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ThermocoupleMonitor_ChartsEveryThermocouple()
+        Program.Main()
+        Dim charted As New List(Of Integer)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim monitor As frmThermocoupleMonitor = Application.OpenForms.OfType(Of frmThermocoupleMonitor).FirstOrDefault
+                               If monitor Is Nothing Then Return
+                               Dim pane As ZedGraph.GraphPane = CType(Field(monitor, "ZedGraphControl1"), ZedGraph.ZedGraphControl).GraphPane
+                               If pane.CurveList(0).Points.Count < 3 Then Return
+                               t.Stop()
+                               charted = pane.CurveList.Select(Function(c) c.Points.Count).ToList
+                               monitor.Close()
+                           End Sub
+        t.Start()
+        Using monitor As New frmThermocoupleMonitor
+            monitor.ShowDialog()
+        End Using
+        Assert.Equal(DriverMgr.singleton.drv_temperature_controller.tc_count, charted.Count)
+        Assert.True(charted.All(Function(n) n >= 3))
+    End Sub
+
+End Class
+
+Public Class MotionDicAndTrackingTests
+
+    <Fact>
+    Public Sub MotionControl_JogsBothStagesAndResetsToZero()
+        Dim main As frmMain = Program.Main
+        Dim down As New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)
+        For Each source As frmMotionControl.ControlSourceValue In {frmMotionControl.ControlSourceValue.FringeMotion, frmMotionControl.ControlSourceValue.PartMotion}
+            Dim stage As VelmeRel.Engine.Drivers.IMotionDriver = If(source = frmMotionControl.ControlSourceValue.PartMotion, DriverMgr.singleton.drv_part_motion, DriverMgr.singleton.drv_fringe_motion)
+            Dim frm As New frmMotionControl(True, source, False)
+            frm.MdiParent = main
+            CType(frm, IfrmMotionControl).Init()
+            frm.Show()
+            Try
+                Dim start As Single = stage.abs_pos.val_as(units.length.mil)
+                Program.Invoke(frm, "btnJogFar_MouseDown", frm.btnJogFar, down)
+                Threading.Thread.Sleep(300)
+                Program.Invoke(frm, "btnJogFar_MouseUp", frm.btnJogFar, down)
+                Assert.True(stage.abs_pos.val_as(units.length.mil) > start)
+
+                frm.rbtRelative.Checked = True
+                Program.Invoke(frm, "btnJogNear_MouseDown", frm.btnJogNear, down)
+                Threading.Thread.Sleep(300)
+                Program.Invoke(frm, "btnJogNear_MouseUp", frm.btnJogNear, down)
+                Assert.True(stage.rel_pos.val_as(units.length.mil) < 0)
+                frm.btnResetToZero.PerformClick()
+                Assert.Equal(0.0F, stage.rel_pos.val_as(units.length.mil))
+                Assert.True(Program.Pump(2000, Function() frm.lblCurrentPosition.Text = "0"), frm.lblCurrentPosition.Text)
+            Finally
+                frm.rbtAbsolute.Checked = True
+                frm.Dispose()
+            End Try
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub PartTracking_EnableTrackAndMeasure_OpensPartResults()
+        Dim main As frmMain = Program.Main
+        Program.Invoke(main, "PartTrackingToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Dim tracker As VelmeRel.PartTracking.frmPartTracker = Globals.Singleton.PartTrackingForm
+        tracker.PartTrackingEnabled = True
+        Dim answers As New DialogAnswers
+        Try
+            Assert.True(Program.Pump(30000, Function() AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE))
+            Dim status As ToolStripStatusLabel = CType(ThermalProfilerTests.Field(Program.Camera, "tsslPartTracking"), ToolStripStatusLabel)
+            Program.Camera.Acquire(frmCamera.SpecializedPartTrackingFunctionValue.TrackParts)
+            Assert.True(Program.Pump(30000, Function() status.Text.EndsWith("1 instances found")))
+            Assert.True(Program.Pump(30000, Function() AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE))
+            Program.Camera.Acquire()
+            Assert.True(Program.Pump(30000, Function() main.MdiChildren.OfType(Of Velmerel.StudioControls.frmMultiROIDIsplay).Any))
+        Finally
+            Program.Pump(30000, Function() AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE)
+            answers.Dispose()
+            tracker.PartTrackingEnabled = False
+            For Each f As Form In main.MdiChildren.OfType(Of Velmerel.StudioControls.frmMultiROIDIsplay).ToList
+                f.Close()
+            Next
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Dic_LiveAcquireAndSaveImagePair()
+        Dim main As frmMain = Program.Main
+        Dim engine As AnalysisEngine = AnalysisEngine.singleton
+        Dim cameraField As Reflection.FieldInfo = GetType(DriverMgr).GetField("mCamera", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Dim oneCamera As Object = cameraField.GetValue(DriverMgr.singleton)
+        Dim pair As New VelmeRel.Devices.SimulatedCamera(2)
+        Dim equipment As AnalysisEngine.Equipment_t = engine.Equipment
+        cameraField.SetValue(DriverMgr.singleton, pair)
+        engine.Equipment = AnalysisEngine.Equipment_t.AXP_DIC
+        Dim cameras As frmDICcameras = Nothing
+        Dim answers As New DialogAnswers
+        ' The single camera keeps filling the live images it was given; they stay referenced.
+        Dim liveImages() As Object = {Globals.Singleton.AtalasoftImage1, Globals.Singleton.AtalasoftImage2}
+        Try
+            Assert.True(Program.Pump(30000, Function() engine.state = AnalysisEngine.State_t.IDLE))
+            cameras = New frmDICcameras(False)
+            cameras.MdiParent = main
+            cameras.Show()
+            Assert.True(pair.GrabbingContinuously)
+            Program.Invoke(cameras, "Acquire")
+            Assert.True(Program.Pump(30000, Function() main.MdiChildren.OfType(Of frmDICimages).Any))
+            Dim root As String = Path.Combine(Path.GetTempPath, "DicPair")
+            main.MdiChildren.OfType(Of frmDICimages).First.Save(root & ".tif")
+            Assert.True(File.Exists(root & "_0.tif") AndAlso File.Exists(root & "_1.tif"))
+        Finally
+            Program.Pump(30000, Function() engine.state = AnalysisEngine.State_t.IDLE)
+            answers.Dispose()
+            pair.halt()
+            Program.Pump(500)
+            For Each f As Form In main.MdiChildren.OfType(Of frmDICimages).ToList
+                f.Dispose()
+            Next
+            If cameras IsNot Nothing Then cameras.Dispose()
+            cameraField.SetValue(DriverMgr.singleton, oneCamera)
+            engine.Equipment = equipment
+            Globals.Singleton.AtalasoftImage1 = CType(liveImages(0), Atalasoft.Imaging.AtalaImage)
+            Globals.Singleton.AtalasoftImage2 = CType(liveImages(1), Atalasoft.Imaging.AtalaImage)
+        End Try
+    End Sub
+
+End Class
+
+Public Class ThermalProfilerRules
+
+    ''' <summary>A step may be left under TIME always, else when the controlled temperature lies within the error band.</summary>
+    <Fact>
+    Public Sub StepIsLeftOnlyWithinTheErrorBandOfItsCriterion()
+        Dim profiler As ThermalProfiler = ThermalProfiler.singleton
+        Dim result As New OutputProfileStep
+        result.Setpoints.Add(New Single_w_temperature(100, units.temperature.celsius))
+        For Each t As Single In {90, 99, 120}
+            result.ProcessTemperatures.Add(New Single_w_temperature(t, units.temperature.celsius))
+        Next
+        Dim inBand As Func(Of ThermalProfiler.ControlCriteria_t, Single, Boolean) =
+            Function(criteria, band)
+                profiler.properties(ThermalProfiler.PropertyName.CONTROL_CRITERIA).set(criteria)
+                profiler.properties(ThermalProfiler.PropertyName.ERROR_BAND).set(New Single_w_temperature(band, units.temperature.celsius))
+                Return CBool(Program.Invoke(profiler, "in_band", result))
+            End Function
+        Assert.True(inBand(ThermalProfiler.ControlCriteria_t.TIME, 0))
+        Assert.False(inBand(ThermalProfiler.ControlCriteria_t.TEMPERATURE, 5))
+        Assert.True(inBand(ThermalProfiler.ControlCriteria_t.TEMPERATURE, 10))
+        Assert.False(inBand(ThermalProfiler.ControlCriteria_t.Max, 10))
+        Assert.True(inBand(ThermalProfiler.ControlCriteria_t.Average_Temp, 5))
+    End Sub
+
+    ''' <summary>The number typed into the time-per-step or error-band dialog counts when OK is clicked.</summary>
+    <Fact>
+    Public Sub NumericalInputDialog_TakesTheTypedNumberOnOk()
+        Dim dlg As New VelmeRel.Controls.frmNumericalInputDialog
+        dlg.Minimum = 1
+        dlg.Maximum = 5
+        dlg.Value = 1
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               CType(ThermalProfilerTests.Field(dlg, "nudValue"), NumericUpDown).Text = "3"
+                               CType(ThermalProfilerTests.Field(dlg, "OK_Button"), Button).PerformClick()
+                           End Sub
+        t.Start()
+        Assert.Equal(DialogResult.OK, CType(dlg, VelmeRel.Controls.IfrmNumericalInputDialog).ShowDialog())
+        Assert.Equal(3.0F, dlg.Value)
+    End Sub
+
+    ''' <summary>The output profile's text: a header, then one line per step from the first asked; 0 as the last step means the end.</summary>
+    <Fact>
+    Public Sub OutputProfileExport_WritesHeaderAndAskedSteps()
+        Dim output As New OutputProfile
+        For i As Integer = 0 To 2
+            Dim s As New OutputProfileStep With {.StepIndex = i, .ElapsedTime = New Single_w_time(i + 1, units.time.second)}
+            s.Setpoints.Add(New Single_w_temperature(25 + i, units.temperature.celsius))
+            s.ProcessTemperatures.Add(New Single_w_temperature(24 + i, units.temperature.celsius))
+            If i = 1 Then s.Actions.Add(InputProfileAction.ActionValue.StartMeasurement)
+            output.Steps.Add(s)
+        Next
+        Dim file As String = Path.GetTempFileName
+        output.Export(file, 1, 0)
+        Dim lines() As String = IO.File.ReadAllLines(file)
+        Assert.Equal(3, lines.Length)
+        Assert.Equal("Step" & vbTab & "Time (s)" & vbTab & "Setpoint (C)" & vbTab & "TC1 (C)" & vbTab & "Actions", lines(0))
+        Assert.Equal("1" & vbTab & "2.0" & vbTab & "26.0" & vbTab & "25.0" & vbTab & "StartMeasurement", lines(1))
+    End Sub
+
+End Class
