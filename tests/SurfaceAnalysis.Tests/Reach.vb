@@ -53,17 +53,28 @@ Friend Module Reach
     Public Function WithDialogs(ByVal action As Action, Optional ByVal answer As Action(Of Form) = Nothing) As List(Of String)
         Dim captions As New List(Of String)
         Dim failure As Exception = Nothing
+        Dim retries As Integer = 0
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
                                    Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
                                    If dialog Is Nothing Then Return
-                                   captions.Add(dialog.Text)
                                    Try
                                        If answer IsNot Nothing Then answer(dialog)
                                    Catch ex As Exception
+                                       ' A dialog still being built is answered on a later tick.
+                                       retries += 1
+                                       If retries < 40 Then Return
                                        failure = ex
                                    End Try
-                                   If dialog.Visible Then dialog.Close()
+                                   captions.Add(dialog.Text)
+                                   If dialog.Visible Then
+                                       ' A file dialog that could not be answered ends its modal loop only through its own buttons.
+                                       If failure IsNot Nothing AndAlso TypeOf dialog.CancelButton Is Button Then
+                                           CType(dialog.CancelButton, Button).PerformClick()
+                                       Else
+                                           dialog.Close()
+                                       End If
+                                   End If
                                End Sub
         timer.Start()
         Try
