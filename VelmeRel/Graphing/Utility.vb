@@ -61,6 +61,18 @@ Namespace VelmeRel.Graphing
             Return Nothing
         End Function
 
+        ''' <summary>Asks where a graph window saves a file, offering the formats of the given enum; Nothing when cancelled.</summary>
+        Friend Shared Function AskFile(ByVal owner As Form, ByVal title As String, ByVal formats As Type, ByVal format As Object, ByVal suffix As String) As String
+            Using dialog As New SaveFileDialog
+                dialog.Title = title
+                dialog.Filter = FileFilter(formats)
+                dialog.FilterIndex = CInt(format) + 1
+                dialog.FileName = owner.Text & suffix
+                If dialog.ShowDialog(owner) <> DialogResult.OK Then Return Nothing
+                Return dialog.FileName
+            End Using
+        End Function
+
     End Class
 
 End Namespace

@@ -484,19 +484,8 @@ Namespace VelmeRel.Graphing
             Populate()
         End Sub
 
-        Private Function AskFile(ByVal title As String, ByVal formats As Type, ByVal format As Object, ByVal suffix As String) As String
-            Using dialog As New SaveFileDialog
-                dialog.Title = title
-                dialog.Filter = Graphing.Utility.FileFilter(formats)
-                dialog.FilterIndex = CInt(format) + 1
-                dialog.FileName = Text & suffix
-                If dialog.ShowDialog(Me) <> DialogResult.OK Then Return Nothing
-                Return dialog.FileName
-            End Using
-        End Function
-
         Private Sub SaveImage_Click(ByVal sender As Object, ByVal e As EventArgs)
-            Dim file As String = AskFile("Save " & ImageDescription & " Image", GetType(Graphing.Utility.ImageFileFormatValue), ImageFileFormat, ImageFilenameSuffix)
+            Dim file As String = Graphing.Utility.AskFile(Me, "Save " & ImageDescription & " Image", GetType(Graphing.Utility.ImageFileFormatValue), ImageFileFormat, ImageFilenameSuffix)
             If file Is Nothing Then Exit Sub
             SaveImage(file)
             Dim format As Object = Graphing.Utility.FormatOfFile(GetType(Graphing.Utility.ImageFileFormatValue), file)
@@ -507,7 +496,7 @@ Namespace VelmeRel.Graphing
         End Sub
 
         Private Sub SaveData_Click(ByVal sender As Object, ByVal e As EventArgs)
-            Dim file As String = AskFile("Save Data", GetType(Graphing.Utility.SurfaceDataFileFormatValue), DataFileFormat, "")
+            Dim file As String = Graphing.Utility.AskFile(Me, "Save Data", GetType(Graphing.Utility.SurfaceDataFileFormatValue), DataFileFormat, "")
             If file Is Nothing Then Exit Sub
             SaveData(file)
             Dim format As Object = Graphing.Utility.FormatOfFile(GetType(Graphing.Utility.SurfaceDataFileFormatValue), file)
