@@ -202,7 +202,7 @@ Public Class MotionDicAndTrackingTests
             Assert.True(Program.Pump(30000, Function() AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE))
             Dim status As ToolStripStatusLabel = CType(ThermalProfilerTests.Field(Program.Camera, "tsslPartTracking"), ToolStripStatusLabel)
             Program.Camera.Acquire(frmCamera.SpecializedPartTrackingFunctionValue.TrackParts)
-            Assert.True(Program.Pump(30000, Function() status.Text.EndsWith("1 instances found")))
+            Assert.True(Program.Pump(30000, Function() status.Text.EndsWith("1 instances found")), status.Text)
             Assert.True(Program.Pump(30000, Function() AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE))
             Program.Camera.Acquire()
             Assert.True(Program.Pump(30000, Function() main.MdiChildren.OfType(Of Velmerel.StudioControls.frmMultiROIDIsplay).Any))
