@@ -1,17 +1,22 @@
+using System;
 using Xunit;
 
 namespace vtk.Tests
 {
     public class Vtk007Tests
     {
-        // The implicit-plane wrappers find themselves and their arguments through the wrapper that
-        // vtkObjectBase registered for each native object; an unregistered one throws.
+        // The widget finds its representation through the wrapper registered for the representation's
+        // native object; once another wrapper of that object (a plain vtkObject) takes its place, the
+        // widget refuses the representation.
         [Fact]
-        public void ImplicitPlaneWidget_TakesItsRepresentation()
+        public void ImplicitPlaneWidget_TakesOnlyTheRegisteredRepresentation()
         {
             var representation = new vtkImplicitPlaneRepresentation();
-            representation.SetOrigin(1, 2, 3);
-            new vtkImplicitPlaneWidget2().SetRepresentation(representation);
+            var widget = new vtkImplicitPlaneWidget2();
+            widget.SetRepresentation(representation);
+            var other = new vtkObject(representation.GetNativePointer(), false);
+            Assert.Throws<ApplicationException>(() => widget.SetRepresentation(representation));
+            GC.KeepAlive(other);
         }
     }
 }

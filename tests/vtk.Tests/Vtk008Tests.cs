@@ -1,20 +1,19 @@
+using System;
 using Xunit;
 
 namespace vtk.Tests
 {
     public class Vtk008Tests
     {
-        // Common: an array through the Module1 functions, a transform through the library's own externs.
+        // A wrapper made const hands out no mutable pointer, so the collection's downcast refuses a
+        // const wrapper of the very object it takes as it is.
         [Fact]
-        public void FloatArrayAndTransform_CallThroughTheNativeLayer()
+        public void PropCollection_RefusesAConstWrapper()
         {
-            var array = new vtkFloatArray();
-            array.SetNumberOfValues(2);
-            array.SetValue(0, 1.5f);
-            array.GetValue(0);
-            var transform = new vtkTransform();
-            transform.Identity();
-            transform.Translate(1, 2, 3);
+            var props = new vtkPropCollection();
+            vtkPropCollection.SafeDownCast(props);
+            var constProps = new vtkPropCollection(props.GetNativePointer(), true);
+            Assert.Throws<ApplicationException>(() => vtkPropCollection.SafeDownCast(constProps));
         }
     }
 }

@@ -1,17 +1,20 @@
+using System;
 using Xunit;
 
 namespace vtk.Tests
 {
     public class Vtk009Tests
     {
-        // Filtering: a poly data's cell arrays, and the cell data that the library's externs create.
+        // The octree checks the cursor it is handed before itself: its own cell cursor is taken, a
+        // const wrapper of that cursor is refused.
         [Fact]
-        public void PolyDataAndCellData_CallThroughTheNativeLayer()
+        public void HyperOctree_SubdividesOnlyAtAMutableCursor()
         {
-            var polyData = new vtkPolyData();
-            polyData.GetPolys();
-            var cellData = new vtkCellData();
-            cellData.NewInstance();
+            var octree = new vtkHyperOctree();
+            var cursor = octree.NewCellCursor();
+            octree.SubdivideLeaf(cursor);
+            var constCursor = new vtkHyperOctreeCursor(cursor.GetNativePointer(), true);
+            Assert.Throws<ApplicationException>(() => octree.SubdivideLeaf(constCursor));
         }
     }
 }

@@ -1,17 +1,20 @@
+using System;
 using Xunit;
 
 namespace vtk.Tests
 {
     public class Vtk010Tests
     {
-        // GenericFiltering: the cutter's contour values.
+        // The cutter checks the locator before itself: a locator is taken, a const wrapper of it is
+        // refused.
         [Fact]
-        public void GenericCutter_CallsThroughTheNativeLayer()
+        public void GenericCutter_RefusesAConstLocator()
         {
             var cutter = new vtkGenericCutter();
-            cutter.SetNumberOfContours(1);
-            cutter.SetValue(0, 0.5);
-            cutter.GetValue(0);
+            var locator = new vtkPointLocator();
+            cutter.SetLocator(locator);
+            var constLocator = new vtkPointLocator(locator.GetNativePointer(), true);
+            Assert.Throws<ApplicationException>(() => cutter.SetLocator(constLocator));
         }
     }
 }

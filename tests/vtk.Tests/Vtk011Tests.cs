@@ -1,16 +1,18 @@
+using System;
 using Xunit;
 
 namespace vtk.Tests
 {
     public class Vtk011Tests
     {
-        // Graphics: a filter whose functions the library imports from its native library.
+        // SafeDownCast rejects a zero argument pointer, which is what a const wrapper hands out.
         [Fact]
-        public void RearrangeFields_CallsThroughTheNativeLayer()
+        public void RearrangeFields_RefusesAConstWrapper()
         {
             var filter = new vtkRearrangeFields();
-            filter.AddOperation("COPY", "SCALARS", "DATA_OBJECT", "POINT_DATA");
-            filter.GetClassName();
+            vtkRearrangeFields.SafeDownCast(filter);
+            var constFilter = new vtkRearrangeFields(filter.GetNativePointer(), true);
+            Assert.Throws<ApplicationException>(() => vtkRearrangeFields.SafeDownCast(constFilter));
         }
     }
 }

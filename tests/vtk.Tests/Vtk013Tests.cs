@@ -1,16 +1,18 @@
+using System;
 using Xunit;
 
 namespace vtk.Tests
 {
     public class Vtk013Tests
     {
-        // Imaging: a gradient filter, created and copied.
+        // The smoothing filter checks its own mutable pointer: a const wrapper of it can't be set.
         [Fact]
-        public void ImageGradient_CallsThroughTheNativeLayer()
+        public void ImageGaussianSmooth_RefusesSettingsOnAConstWrapper()
         {
-            var gradient = new vtkImageGradient();
-            gradient.NewInstance();
-            gradient.GetClassName();
+            var smooth = new vtkImageGaussianSmooth();
+            smooth.SetStandardDeviations(1, 2);
+            var constSmooth = new vtkImageGaussianSmooth(smooth.GetNativePointer(), true);
+            Assert.Throws<ApplicationException>(() => constSmooth.SetStandardDeviations(1, 2));
         }
     }
 }

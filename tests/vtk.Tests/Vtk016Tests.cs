@@ -1,3 +1,4 @@
+using System;
 using Xunit;
 
 namespace vtk.Tests
@@ -6,7 +7,8 @@ namespace vtk.Tests
     {
         // The README's example: a source, a mapper, an actor, a renderer and a render window,
         // joined through the Rendering wrappers and run against the native stand-in (the actor's
-        // colour goes through vtkProperty's own native imports).
+        // colour goes through vtkProperty's own native imports). The window's renderer collection then
+        // refuses a const wrapper of the renderer, which hands out no mutable pointer.
         [Fact]
         public void ReadmeExample_RendersASphereThroughTheWrappers()
         {
@@ -22,6 +24,8 @@ namespace vtk.Tests
             var window = new vtkRenderWindow();
             renderer.SetRenderWindow(window);
             window.GetRenderers().Render();
+            var constRenderer = new vtkRenderer(renderer.GetNativePointer(), true);
+            Assert.Throws<ApplicationException>(() => window.GetRenderers().AddItem(constRenderer));
         }
     }
 }
