@@ -20,7 +20,7 @@ Namespace VelmeRel.Algorithms
         Public Property intensity() As List(Of IntensityByte)
         Public Property reference() As Displacement
         Public Property grating() As Grating
-        Private mFilename As String
+        Private mFilename As String = ""
 
         Protected Sub New()
         End Sub
@@ -42,7 +42,7 @@ Namespace VelmeRel.Algorithms
             mFilename = other.mFilename
         End Sub
 
-        ''' <summary>The file the data was read from or last saved to; Nothing for new data.</summary>
+        ''' <summary>The file the data was read from or last saved to; empty for new data.</summary>
         Public ReadOnly Property filename() As String
             Get
                 Return mFilename
@@ -50,7 +50,7 @@ Namespace VelmeRel.Algorithms
         End Property
 
         Public Sub clear_filename()
-            mFilename = Nothing
+            mFilename = ""
         End Sub
 
         Public Sub save(ByVal file As String)

@@ -440,6 +440,21 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Public Sub Duplicate_ThenFileOpen_OpensTheFile()
+        Dim main As frmMain = Start()
+        Try
+            Dim image As frmImage = OpenSample(main)
+            Dim file As String = image.FileName
+            Member(Of ToolStripMenuItem)(image, "DuplicateToolStripMenuItem").PerformClick()
+            image.CloseAndIgnoreChanges()
+            WithDialogs(Sub() Click(main, "OpenToolStripMenuItem_Click"), Sub(f) TypeFileName(f, file))
+            Assert.Equal(IO.Path.GetFileName(file), main.MdiChildren.OfType(Of frmImage).Last.Text)
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub OpenDialogAndRecentList_OpenTheChosenPhaseFile()
         Dim main As frmMain = Start()
         Try
