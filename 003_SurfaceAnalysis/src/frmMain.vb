@@ -722,8 +722,9 @@ Public Class frmMain
         Next
 
         ' End stops the process at once; no further form events, Dispose or Finally code run after
-        ' it.
+        ' it, so the temporary files that FormClosed deletes are deleted here first.
         If ClosingProgram Then
+            frmMain_FormClosed(Me, Nothing)
             End
         End If
     End Sub

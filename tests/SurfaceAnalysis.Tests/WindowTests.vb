@@ -339,17 +339,22 @@ Public Class WindowTests
         End Try
     End Sub
 
-    <Fact>
-    Public Sub TemporaryGraphFiles_AreDeletedWhenTheMainWindowCloses()
+    ''' <summary>The test assembly run as a program: Exit > Yes, which ends the process with End.</summary>
+    Public Shared Sub Main()
         Dim main As frmMain = Start()
-        Try
-            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath, Guid.NewGuid.ToString & ".zenvetra_3dConfig")
-            IO.File.WriteAllText(file, "")
-            Run(main, "frmMain_FormClosed", main, New FormClosedEventArgs(CloseReason.UserClosing))
-            Assert.False(IO.File.Exists(file))
-        Finally
-            main.Dispose()
-        End Try
+        WithDialogs(Sub() main.Close(), Sub(f) f.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Yes").PerformClick())
+    End Sub
+
+    <Fact>
+    Public Sub Exit_DeletesTheTemporaryGraphFiles()
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath, Guid.NewGuid.ToString & ".zenvetra_3dConfig")
+        IO.File.WriteAllText(file, "")
+        Using program As Process = Process.Start("mono", """" & GetType(WindowTests).Assembly.Location & """")
+            Dim ended As Boolean = program.WaitForExit(60000)
+            If Not ended Then program.Kill()
+            Assert.True(ended)
+        End Using
+        Assert.False(IO.File.Exists(file))
     End Sub
 
     <Fact>
