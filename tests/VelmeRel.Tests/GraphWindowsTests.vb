@@ -62,6 +62,21 @@ Public Class GraphWindowsTests
         IO.Directory.Delete(folder, True)
     End Sub
 
+    ''' <summary>The native layer is a stand-in that keeps nothing, so the scene is read from the calls that build it.</summary>
+    <Fact>
+    Public Sub SurfaceSceneGivesItsActorTheMapper()
+        Dim display As MethodInfo = GetType(Global.VelmeRel.Graphing.VTK.MainWindow).GetMethod("Display")
+        Dim il() As Byte = display.GetMethodBody.GetILAsByteArray
+        Dim called As New List(Of String)
+        For i As Integer = 0 To il.Length - 5
+            Try
+                If il(i) = &H28 OrElse il(i) = &H6F Then called.Add(display.Module.ResolveMethod(BitConverter.ToInt32(il, i + 1)).Name)
+            Catch ex As ArgumentException
+            End Try
+        Next
+        Assert.Contains("AddLODMapper", called)
+    End Sub
+
     <Fact>
     Public Sub SurfaceConfigurationRoundTripsAndItsStyleReachesDataSetLater()
         Dim file As String = IO.Path.GetTempFileName

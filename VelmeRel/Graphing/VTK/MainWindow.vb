@@ -11,7 +11,8 @@ Namespace VelmeRel.Graphing.VTK
 
         Private ReadOnly mRenderWindow As New vtkRenderWindow
         Private ReadOnly mRenderer As New vtkRenderer
-        Private mActor As vtkActor
+        ' The wrappers' vtkActor takes no mapper; vtkLODActor is the actor that does.
+        Private mActor As vtkLODActor
 
         Public Sub New()
             mRenderer.SetRenderWindow(mRenderWindow)
@@ -43,7 +44,8 @@ Namespace VelmeRel.Graphing.VTK
             mapper.SetInput(surface)
 
             If mActor IsNot Nothing Then mRenderer.RemoveActor(mActor)
-            mActor = New vtkActor
+            mActor = New vtkLODActor
+            mActor.AddLODMapper(mapper)
             If wireFrame Then
                 mActor.GetProperty.SetRepresentationToWireframe()
             Else
