@@ -95,8 +95,8 @@ Partial Public Class frmTextAlignment
 				Me.rbtMiddleRight.Checked = True
 			Case ContentAlignment.BottomLeft
 				Me.rbtBottomLeft.Checked = True
-			Case ContentAlignment.BottomCenter
-				Me.rbtBottomCenter.Checked = True
+			Case CType(0, ContentAlignment)
+				Me.rbtBottomLeft.Checked = True
 			Case ContentAlignment.BottomRight
 				Me.rbtBottomRight.Checked = True
 		End Select
