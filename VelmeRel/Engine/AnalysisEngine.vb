@@ -242,22 +242,22 @@ Namespace VelmeRel.Engine
             Return frames
         End Function
 
-        ''' <summary>Phase and displacement of one region, with its frames, grating and acquisition details.</summary>
+        ''' <summary>Phase and displacement of one region, with its frames, grating and acquisition details; a region with no modulated pixel (an unlit corner) has no displacement.</summary>
         Private Function analyze(ByVal fullField As List(Of IntensityByte), ByVal region As Rectangle, ByVal cfg As ConfigMgr, ByVal timestamp As String) As zenvetra_disp
             Dim frames As List(Of IntensityByte) = crop(fullField, region)
             Dim phase As New PhaseByte(frames, Nothing, cfg.Threshold)
             phase.offset = region.Location
             phase.metadata(AcquisitionInfo.PropertyName.AcquireTimestamp).set(timestamp)
             phase.metadata(AcquisitionInfo.PropertyName.GratingID).set(cfg.Grating.id)
-            Dim disp As New Displacement(phase, cfg.Grating.FringeValue.val_as(units.length.mil))
-            For Each f As IFilter In cfg.FilterList
-                f.apply(disp)
-            Next
             Dim result As New zenvetra_disp
             result.intensity = frames
             result.phase = phase
-            result.disp = disp
             result.grating = New Grating(cfg.Grating)
+            If Array.TrueForAll(phase.data, Function(level) level = phase.maskval) Then Return result
+            result.disp = New Displacement(phase, cfg.Grating.FringeValue.val_as(units.length.mil))
+            For Each f As IFilter In cfg.FilterList
+                f.apply(result.disp)
+            Next
             Return result
         End Function
 

@@ -197,6 +197,8 @@ Public Class MotionDicAndTrackingTests
         Program.Invoke(main, "PartTrackingToolStripMenuItem_Click", Nothing, EventArgs.Empty)
         Dim tracker As VelmeRel.PartTracking.frmPartTracker = Globals.Singleton.PartTrackingForm
         tracker.PartTrackingEnabled = True
+        ' The part lies at (100, 80); the frame around it, the corner included, is unlit.
+        main.LoadSimulatedCameraImage(Measurement.SourceFile(New Point(100, 80), "offset"), False)
         Dim answers As New DialogAnswers
         Try
             Assert.True(Program.Pump(30000, Function() AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE))
@@ -213,6 +215,7 @@ Public Class MotionDicAndTrackingTests
             For Each f As Form In main.MdiChildren.OfType(Of Velmerel.StudioControls.frmMultiROIDIsplay).ToList
                 f.Close()
             Next
+            DriverMgr.singleton.drv_camera.global_properties("SourceFile").set("")
         End Try
     End Sub
 
