@@ -249,12 +249,13 @@ Namespace VelmeRel.Engine
             phase.offset = region.Location
             phase.metadata(AcquisitionInfo.PropertyName.AcquireTimestamp).set(timestamp)
             phase.metadata(AcquisitionInfo.PropertyName.GratingID).set(cfg.Grating.id)
+            phase.fringevalue = cfg.Grating.FringeValue.val_as(phase.unit)
             Dim result As New zenvetra_disp
             result.intensity = frames
             result.phase = phase
             result.grating = New Grating(cfg.Grating)
             If Array.TrueForAll(phase.data, Function(level) level = phase.maskval) Then Return result
-            result.disp = New Displacement(phase, cfg.Grating.FringeValue.val_as(units.length.mil))
+            result.disp = New Displacement(phase)
             For Each f As IFilter In cfg.FilterList
                 f.apply(result.disp)
             Next

@@ -89,7 +89,9 @@ Public Class Jobs
         Assert.True(Program.Pump(30000, Function() phaseWindow() IsNot Nothing AndAlso AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE))
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath, "result.zenvetra_phase")
         phaseWindow().Save(file)
-        Assert.Equal(Program.Camera.ROIbounds.Size, New zenvetra_phase(file).phase.size)
+        Dim saved As PhaseByte = New zenvetra_phase(file).phase
+        Assert.Equal(Program.Camera.ROIbounds.Size, saved.size)
+        Assert.Equal(ConfigMgr.singleton.Grating.FringeValue.val_as(saved.unit), saved.fringevalue, 3)
     End Sub
 
     <Fact>

@@ -10,14 +10,15 @@ Imports VelmeRel.Utility
 ''' <summary>The measurement's own rules: the phase-stepped chain, the fringe-height calibration, smoothing and the step gauge.</summary>
 Public Class Measurement
 
-    ''' <summary>A part of 200 x 150 pixels whose fringe fraction at (x, y) is fraction(x, y), x / 40 unless given, as a phase file placed at offset in the camera field.</summary>
-    Friend Shared Function SourceFile(ByVal offset As Point, Optional ByVal name As String = "tilt", Optional ByVal fraction As Func(Of Integer, Integer, Double) = Nothing) As String
+    ''' <summary>A part of 200 x 150 pixels unless size is given, whose fringe fraction at (x, y) is fraction(x, y), x / 40 unless given, as a phase file placed at offset in the camera field.</summary>
+    Friend Shared Function SourceFile(ByVal offset As Point, Optional ByVal name As String = "tilt", Optional ByVal fraction As Func(Of Integer, Integer, Double) = Nothing, Optional ByVal size As Size = Nothing) As String
         If fraction Is Nothing Then fraction = Function(x, y) x / 40.0
+        If size.IsEmpty Then size = New Size(200, 150)
         Dim frames As New List(Of IntensityByte)
         For k As Integer = 0 To 3
-            Using bmp As New Bitmap(200, 150)
-                For x As Integer = 0 To 199
-                    For y As Integer = 0 To 149
+            Using bmp As New Bitmap(size.Width, size.Height)
+                For x As Integer = 0 To size.Width - 1
+                    For y As Integer = 0 To size.Height - 1
                         Dim v As Integer = CInt(120 + 100 * Math.Cos(2 * Math.PI * (fraction(x, y) + k / 4.0)))
                         bmp.SetPixel(x, y, Color.FromArgb(v, v, v))
                     Next
@@ -83,6 +84,45 @@ Public Class Measurement
         Finally
             answer.Dispose()
             If item.Checked Then item.PerformClick()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Mp10Calibration_AQuarterFringeStepOfThreeMilsGivesTwelveMilsPerFringe()
+        Dim main As frmMain = Program.Main
+        Dim camera As frmCamera = Program.Camera
+        Dim engine As AnalysisEngine = AnalysisEngine.singleton
+        Dim equipment As AnalysisEngine.Equipment_t = engine.Equipment
+        Dim all As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
+        ' The window was built for the licensed equipment: the MP10 wizard, the Calibrate item that
+        ' standard mode unchecks and an MP10 block height are given here.
+        Dim wizard As New frmMP10Calibration With {.MdiParent = main, .Tag = camera}
+        GetType(frmCamera).GetProperty("myMP10CalibrationWizard", all).SetValue(camera, wizard)
+        GetType(frmCamera).GetField("CalibrateMP10GratingToolStripMenuItem", all).SetValue(camera, New ToolStripMenuItem)
+        GetType(frmCamera).GetField("myBlockStepHeight", all).SetValue(camera, New Single_w_length(0.003, units.length.inch))
+        engine.Equipment = AnalysisEngine.Equipment_t.MP10
+        UserConfiguration.Singleton.OnCameraFileLoadSetROI = False
+        Dim button As Func(Of String, Button) = Function(name) CType(Program.Field(wizard, name), Button)
+        Try
+            wizard.Show()
+            camera.SetToAcquireMP10ReferencePlaneMode()
+            camera.Acquire()
+            Assert.True(Program.Pump(30000, Function() button("btnNext").Enabled AndAlso engine.state = AnalysisEngine.State_t.IDLE))
+            Using Program.Answer(Of frmBlockStepHeight)(Sub(dlg) CType(Program.Field(dlg, "OK_Button"), Button).PerformClick())
+                button("btnNext").PerformClick()
+            End Using
+            ' The block fills the frame; its lower half stands a quarter fringe higher.
+            main.LoadSimulatedCameraImage(SourceFile(Point.Empty, "mp10block", Function(x, y) If(y < 240, 0.3, 0.55), New Size(640, 480)), False)
+            camera.Acquire()
+            Assert.True(Program.Pump(30000, Function() button("btnFinish").Enabled))
+            Dim calibrated As Single_w_length = CType(Program.Field(camera, "CalibratedFringeValue"), Single_w_length)
+            Assert.InRange(calibrated.val_as(units.length.micron), 299, 311)
+        Finally
+            Program.Pump(30000, Function() engine.state = AnalysisEngine.State_t.IDLE)
+            button("btnCancel").PerformClick()
+            GetType(frmCamera).GetField("CalibrateMP10GratingToolStripMenuItem", all).SetValue(camera, Nothing)
+            engine.Equipment = equipment
+            DriverMgr.singleton.drv_camera.global_properties("SourceFile").set("")
         End Try
     End Sub
 
