@@ -79,33 +79,59 @@ Public Class StudioManagerTests
         End Using
     End Sub
 
+    ''' <summary>Ends the part of the program that showed a dialog, once the dialog is answered.</summary>
+    Private Class DialogAnswered
+        Inherits Exception
+    End Class
+
     ''' <summary>
-    ''' A shell script named like the program records the arguments it was started with.
+    ''' Runs a part of the program and answers the first dialog it shows once the dialog is on screen: takes its caption
+    ''' and text, closes it and leaves the part there, so that the program's End after its licence dialog does not end
+    ''' the test run. Returns Nothing when no dialog showed; a dialog not answered within ten seconds fails the test.
     ''' </summary>
-    Private Shared Function LaunchProfileGenerator(ByVal nextToBar As String) As String
+    Private Shared Function DialogShownBy(ByVal part As Action) As String
+        Dim shown As String = Nothing
+        Dim bound As DateTime = DateTime.Now.AddSeconds(10)
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
+                                   If dialog IsNot Nothing AndAlso dialog.Visible Then
+                                       Dim message As FieldInfo = dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                       shown = dialog.Text & ": " & If(message IsNot Nothing, CStr(message.GetValue(dialog)), String.Join(" ", dialog.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
+                                   ElseIf DateTime.Now < bound Then
+                                       ' A dialog still being built is answered on a later tick.
+                                       Return
+                                   End If
+                                   timer.Stop()
+                                   dialog?.Close()
+                                   Throw New DialogAnswered()
+                               End Sub
+        Try
+            timer.Start()
+            part()
+        Catch answered As DialogAnswered
+            Assert.True(shown IsNot Nothing, "no dialog could be answered within ten seconds")
+        Finally
+            timer.Dispose()
+        End Try
+        Return shown
+    End Function
+
+    ''' <summary>
+    ''' A launch button of the bar, as its tests reach it behind the licence check; a shell script named like the
+    ''' program it starts records the arguments it was started with.
+    ''' </summary>
+    Private Shared Function Launch(ByVal button As String, ByVal nextToBar As String) As String
         Dim folder As String = IO.Path.GetDirectoryName(Application.ExecutablePath)
         Dim script As String = IO.Path.Combine(folder, nextToBar)
         Dim record As String = IO.Path.Combine(folder, "launched.txt")
         IO.File.Delete(record)
         IO.File.WriteAllText(script, "#!/bin/sh" & vbLf & "echo ""$0|$*"" > """ & record & """" & vbLf)
         Process.Start("chmod", "+x """ & script & """").WaitForExit()
-        ' A message box (the program not found) is closed by the timer and fails the launch.
-        Dim shown As String = Nothing
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                       Dim text As FieldInfo = open.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                       shown = open.Text & ": " & CStr(text?.GetValue(open))
-                                       open.Close()
-                                   Next
-                               End Sub
         Try
             Dim bar As Object = FormatterServices.GetUninitializedObject(GetType(StudioManager.Form1))
             GC.SuppressFinalize(bar)
-            timer.Start()
-            GetType(StudioManager.Form1).GetMethod("btnProfileGenerator_Click", BindingFlags.NonPublic Or BindingFlags.Instance) _
-                .Invoke(bar, New Object() {Nothing, EventArgs.Empty})
-            timer.Stop()
+            Dim shown As String = DialogShownBy(Sub() GetType(StudioManager.Form1).GetMethod(button, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(bar, New Object() {Nothing, EventArgs.Empty}))
             Assert.True(shown Is Nothing, "the launch showed " & shown)
             Dim waited As Integer = 0
             While Not IO.File.Exists(record) AndAlso waited < 100
@@ -115,21 +141,30 @@ Public Class StudioManagerTests
             Threading.Thread.Sleep(100)
             Return IO.File.ReadAllText(record).Trim()
         Finally
-            timer.Dispose()
             IO.File.Delete(script)
             IO.File.Delete(record)
         End Try
     End Function
 
+    ''' <summary>The folder the build installs the programs in, side by side.</summary>
+    Private Shared ReadOnly InstallFolder As String = GetType(StudioManagerTests).Assembly.GetCustomAttributes(Of AssemblyMetadataAttribute)().First(Function(a) a.Key = "InstallFolder").Value
+
     <Fact>
     Public Sub LaunchGoesThroughKeycheckNextToTheBarElseStartsTheProgramThere()
         Dim folder As String = IO.Path.GetDirectoryName(Application.ExecutablePath)
 
-        Dim launched As String = LaunchProfileGenerator("keycheck.exe")
+        Dim launched As String = Launch("btnProfileGenerator_Click", "keycheck.exe")
         Assert.Equal(IO.Path.Combine(folder, "keycheck.exe") & "|" & folder & "\ProfileGenerator.exe", launched)
 
-        launched = LaunchProfileGenerator("ProfileGenerator.exe")
+        launched = Launch("btnProfileGenerator_Click", "ProfileGenerator.exe")
         Assert.Equal(IO.Path.Combine(folder, "ProfileGenerator.exe") & "|", launched)
+        launched = Launch("btnSurfaceAnalysis_Click", "SurfaceAnalysis.exe")
+        Assert.Equal(IO.Path.Combine(folder, "SurfaceAnalysis.exe") & "|", launched)
+
+        ' The build installs the bar beside the programs its buttons start.
+        For Each program As String In {"StudioManager.exe", "ProfileGenerator.exe", "SurfaceAnalysis.exe", "SurfaceMeasurement.exe"}
+            Assert.True(IO.File.Exists(IO.Path.Combine(InstallFolder, program)), program & " is not in " & InstallFolder)
+        Next
     End Sub
 
     <Fact>
