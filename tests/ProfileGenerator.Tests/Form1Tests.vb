@@ -227,12 +227,13 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub AboutShowsTitleAndVersion()
+    Public Sub AboutShowsTitleVersionAndCopyright()
         Using form As Form1 = Open()
             Dim splash As IfrmSplash = Nothing
             WithDialog(Sub() Click(form, "AboutToolStripMenuItem_Click"), Sub(dialog) splash = CType(dialog, IfrmSplash))
-            Assert.Equal("ProfileGenerator", splash.Application)
+            Assert.Equal("Profile Generator", splash.Application)
             Assert.StartsWith("Version ", splash.Version)
+            Assert.Equal("Copyright © VelmeRel", splash.Copyright)
         End Using
     End Sub
 

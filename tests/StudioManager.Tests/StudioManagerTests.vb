@@ -167,27 +167,17 @@ Public Class StudioManagerTests
         Next
     End Sub
 
+    ''' <summary>The program's start, Form1.New, refuses at the licence check and shows the refusal in its dialog.</summary>
     <Fact>
     Public Sub RefusedLicenceShowsTheRefusalInTheDialog()
+        Dim bar As StudioManager.Form1 = Nothing
         Try
-            VelmeRel.License.LicenseCheck.check_license()
-            Assert.True(False, "the licence check passed")
-        Catch x As VelmeRel.License.ExLicenseViolation
-            Using dialog As New LicenseRequiredDialog()
-                Dim shown As ILicenseRequiredDialog = dialog
-                shown.ApplicationName = "Studio Manager"
-                shown.ApplicationVersion = New Version(1, 2, 3, 4)
-                shown.ErrorCode = x.error_code
-                shown.ErrorMessage = x.error_message
-                shown.ExpirationDate = VelmeRel.License.LicenseCheck.expiration_date
-                shown.Expired = x.expired
-                shown.Stage = x.stage
-                dialog.Show()
-                Dim text As String = dialog.Controls(0).Text
-                Assert.Contains("Studio Manager 1.2.3.4", text)
-                Assert.Contains(x.error_message, text)
-                Assert.Contains("Error " & x.error_code, text)
-            End Using
+            Dim shown As String = DialogShownBy(Sub() bar = New StudioManager.Form1())
+            Assert.True(shown IsNot Nothing, "the start showed no licence dialog")
+            Assert.StartsWith("License Required: ", shown)
+            Assert.Contains("Studio Manager " & GetType(StudioManager.Form1).Assembly.GetName().Version.ToString() & " requires a valid license.", shown)
+        Finally
+            bar?.Dispose()
         End Try
     End Sub
 
