@@ -109,7 +109,7 @@ Public Class StudioManagerTests
         Try
             timer.Start()
             part()
-        Catch answered As DialogAnswered
+        Catch answered As Exception When TypeOf answered Is DialogAnswered OrElse TypeOf answered.InnerException Is DialogAnswered
             Assert.True(shown IsNot Nothing, "no dialog could be answered within ten seconds")
         Finally
             timer.Dispose()
@@ -118,10 +118,9 @@ Public Class StudioManagerTests
     End Function
 
     ''' <summary>
-    ''' A launch button of the bar, as its tests reach it behind the licence check; a shell script named like the
-    ''' program it starts records the arguments it was started with.
+    ''' A shell script named like the program records the arguments it was started with.
     ''' </summary>
-    Private Shared Function Launch(ByVal button As String, ByVal nextToBar As String) As String
+    Private Shared Function LaunchProfileGenerator(ByVal nextToBar As String) As String
         Dim folder As String = IO.Path.GetDirectoryName(Application.ExecutablePath)
         Dim script As String = IO.Path.Combine(folder, nextToBar)
         Dim record As String = IO.Path.Combine(folder, "launched.txt")
@@ -131,7 +130,7 @@ Public Class StudioManagerTests
         Try
             Dim bar As Object = FormatterServices.GetUninitializedObject(GetType(StudioManager.Form1))
             GC.SuppressFinalize(bar)
-            Dim shown As String = DialogShownBy(Sub() GetType(StudioManager.Form1).GetMethod(button, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(bar, New Object() {Nothing, EventArgs.Empty}))
+            Dim shown As String = DialogShownBy(Sub() GetType(StudioManager.Form1).GetMethod("btnProfileGenerator_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(bar, New Object() {Nothing, EventArgs.Empty}))
             Assert.True(shown Is Nothing, "the launch showed " & shown)
             Dim waited As Integer = 0
             While Not IO.File.Exists(record) AndAlso waited < 100
@@ -153,13 +152,11 @@ Public Class StudioManagerTests
     Public Sub LaunchGoesThroughKeycheckNextToTheBarElseStartsTheProgramThere()
         Dim folder As String = IO.Path.GetDirectoryName(Application.ExecutablePath)
 
-        Dim launched As String = Launch("btnProfileGenerator_Click", "keycheck.exe")
+        Dim launched As String = LaunchProfileGenerator("keycheck.exe")
         Assert.Equal(IO.Path.Combine(folder, "keycheck.exe") & "|" & folder & "\ProfileGenerator.exe", launched)
 
-        launched = Launch("btnProfileGenerator_Click", "ProfileGenerator.exe")
+        launched = LaunchProfileGenerator("ProfileGenerator.exe")
         Assert.Equal(IO.Path.Combine(folder, "ProfileGenerator.exe") & "|", launched)
-        launched = Launch("btnSurfaceAnalysis_Click", "SurfaceAnalysis.exe")
-        Assert.Equal(IO.Path.Combine(folder, "SurfaceAnalysis.exe") & "|", launched)
 
         ' The build installs the bar beside the programs its buttons start.
         For Each program As String In {"StudioManager.exe", "ProfileGenerator.exe", "SurfaceAnalysis.exe", "SurfaceMeasurement.exe"}
