@@ -1,6 +1,7 @@
 using System;
 using System.Collections.Generic;
 using System.IO;
+using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
 using Xunit;
@@ -10,28 +11,45 @@ namespace LicenseUtility.Tests
     public class Form1Tests
     {
         // Runs one of Form1's handlers while a timer answers the modal windows it opens:
-        // a file dialog gets `fileName` and OK, any other window (a message box) is closed.
-        // Returns the captions and texts of the windows that were answered.
+        // a file dialog gets `fileName` and its accept button, any other window (a message box) is closed.
+        // A dialog still being built is answered on a later tick; after 400 ticks with a dialog open, a file
+        // dialog is cancelled and the test fails. Returns the captions and texts of the windows that were answered.
         static List<string> Click(Form1 form, string handler, string fileName = null)
         {
             var seen = new List<string>();
+            Form last = null;
+            int ticks = 0;
+            bool posted = false;
+            Exception error = null;
             var timer = new Timer { Interval = 50 };
             timer.Tick += (s, e) =>
             {
-                foreach (Form open in new List<Form>(Application.OpenForms.Cast()))
+                // An exception must not leave the tick: Mono would not fire this timer again.
+                try
                 {
-                    if (open == form) continue;
-                    seen.Add(open.GetType().FullName + "|" + open.Text + "|" + string.Join("|", Texts(open)) + "|" + string.Join("|", Strings(open)));
-                    if (fileName != null && open.GetType().FullName.Contains("DialogForm"))
+                    Form dialog = null;
+                    foreach (Form open in Application.OpenForms)
+                        if (open.Modal && open.Visible) dialog = open;
+                    if (dialog == null || posted) return;
+                    if (dialog != last)
+                        seen.Add(dialog.GetType().FullName + "|" + dialog.Text + "|" + string.Join("|", Texts(dialog)) + "|" + string.Join("|", Strings(dialog)));
+                    last = dialog;
+                    bool fileDialog = dialog.GetType().FullName.Contains("DialogForm");
+                    if (fileDialog && fileName != null && ++ticks <= 400)
                     {
-                        // Type the name into the dialog's file-name box and press its accept button.
-                        foreach (var box in All<ComboBox>(open))
-                            if (box.DropDownStyle == ComboBoxStyle.DropDown) box.Text = fileName;
-                        foreach (var button in All<Button>(open))
-                            if (button.Text == "Open" || button.Text == "Save") button.PerformClick();
+                        // Type the name into the dialog's file-name box and press its accept button, once both
+                        // are there. The press runs after this tick, so a message box it opens is answered too.
+                        var box = All<ComboBox>(dialog).FirstOrDefault(c => c.Visible && c.DropDownStyle == ComboBoxStyle.DropDown);
+                        if (box == null || !(dialog.AcceptButton is Button accept) || !accept.CanSelect) return;
+                        box.Text = fileName;
+                        posted = true;
+                        dialog.BeginInvoke(new Action(() => { posted = false; accept.PerformClick(); }));
                     }
-                    else open.Close();
+                    // A file dialog ends its modal loop only through its own buttons.
+                    else if (fileDialog && dialog.CancelButton is Button cancel) cancel.PerformClick();
+                    else dialog.Close();
                 }
+                catch (Exception ex) { error = ex; }
             };
             timer.Start();
             try
@@ -40,7 +58,8 @@ namespace LicenseUtility.Tests
                     .Invoke(form, new object[] { form, EventArgs.Empty });
                 Application.DoEvents();
             }
-            finally { timer.Stop(); }
+            finally { timer.Dispose(); }
+            if (ticks > 400) throw new Exception("A dialog of " + handler + " was not answered.", error);
             return seen;
         }
 
@@ -132,21 +151,17 @@ namespace LicenseUtility.Tests
             Directory.CreateDirectory(dir);
             string source = Path.Combine(dir, "in.key"), target = Path.Combine(dir, "out.key");
             File.WriteAllText(source, "KEY-TEXT");
-            using (var form = Open())
+            try
             {
-                Click(form, "btnLoadLicense_Click", source);
-                Assert.Equal("KEY-TEXT", Field<TextBox>(form, "edtKey").Text);
-                Click(form, "btnSaveLicense_Click", target);
-                Assert.Equal("KEY-TEXT", File.ReadAllText(target));
+                using (var form = Open())
+                {
+                    Click(form, "btnLoadLicense_Click", source);
+                    Assert.Equal("KEY-TEXT", Field<TextBox>(form, "edtKey").Text);
+                    Click(form, "btnSaveLicense_Click", target);
+                    Assert.Equal("KEY-TEXT", File.ReadAllText(target));
+                }
             }
-        }
-    }
-
-    static class FormCollectionExtensions
-    {
-        public static IEnumerable<Form> Cast(this FormCollection forms)
-        {
-            foreach (Form f in forms) yield return f;
+            finally { Directory.Delete(dir, true); }
         }
     }
 }
