@@ -328,17 +328,24 @@ namespace LicenseUtility
 
 		private void btnEncode_Click(object sender, System.EventArgs e)
 		{
-			// If neither option is checked, nothing is encoded and the password field keeps its
-			// old value.
-			if (radioSNLessThan50.Checked == true)
+			try
 			{
-				edtPassword.Text = watlicvall.SNToPassword(edtSN.Text);
-				edtSNToNormal(edtPassword.Text);
+				// If neither option is checked, nothing is encoded and the password field keeps its
+				// old value.
+				if (radioSNLessThan50.Checked == true)
+				{
+					edtPassword.Text = watlicvall.SNToPassword(edtSN.Text);
+					edtSNToNormal(edtPassword.Text);
+				}
+				else if (radioSNBetterThan50.Checked == true)
+				{
+					edtPassword.Text = watlicvall.GenerateSNKey(edtSN.Text);
+					edtSNToNormal(edtPassword.Text);
+				}
 			}
-			else if (radioSNBetterThan50.Checked == true)
+			catch (Exception ex)
 			{
-				edtPassword.Text = watlicvall.GenerateSNKey(edtSN.Text);
-				edtSNToNormal(edtPassword.Text);
+				MessageBox.Show("Exception : " + ex.Message);
 			}
 		}
 

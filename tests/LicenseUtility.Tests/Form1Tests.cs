@@ -126,6 +126,17 @@ namespace LicenseUtility.Tests
         }
 
         [Fact]
+        public void EncodeShowsTheRefusalAndTheFormStays()
+        {
+            using (var form = Open())
+            {
+                var shown = Click(form, "btnEncode_Click");
+                Assert.Contains("Exception : The licence library is not available", Assert.Single(shown));
+                Assert.True(form.Visible);
+            }
+        }
+
+        [Fact]
         public void ValidateButtonsReportNotLicensed()
         {
             using (var form = Open())
