@@ -6,9 +6,53 @@ Imports VelmeRel.Utility
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-''' <summary>The program as a user drives it: one main window, opened once, with the simulated camera.</summary>
+''' <summary>
+''' The program as a user drives it: one main window, opened once, with the simulated camera. The run keeps its files and
+''' settings in its own temporary folder, starts without the machine-wide gratings and MP10 reference (CommonApplicationData)
+''' and what it and its file dialogs write into the home folder, and puts back at its end what stood there before.
+''' </summary>
 Public Class Program
     Private Shared mMain As frmMain
+    Public Shared ReadOnly Temp As String = Redirect()
+
+    Private Shared Function Redirect() As String
+        Dim folder As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath, "SurfaceMeasurement.Tests." & Process.GetCurrentProcess.Id)).FullName
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", folder)
+        Dim home As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
+        ' Mono's file dialogs keep their settings in memory and write them to the home folder (.mono/mwf_config) as the run ends: not the tests' settings.
+        GC.SuppressFinalize(GetType(Form).Assembly.GetType("System.Windows.Forms.MWFConfig").GetField("Instance", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing))
+        Dim restore As EventHandler = CType([Delegate].Combine(Keep(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "Velmerel")),
+                                                               Keep(IO.Path.Combine(home, "Velmerel", "Thermal Profiler"))), EventHandler)
+        AddHandler AppDomain.CurrentDomain.DomainUnload, restore
+        AddHandler AppDomain.CurrentDomain.ProcessExit, restore
+        Return folder
+    End Function
+
+    ''' <summary>Takes the folder away; the handler puts back its files and folders as they were, and no parent folder that wasn't there.</summary>
+    Private Shared Function Keep(ByVal folder As String) As EventHandler
+        Dim top As String = folder
+        While Not IO.Directory.Exists(IO.Path.GetDirectoryName(top))
+            top = IO.Path.GetDirectoryName(top)
+        End While
+        Dim folders() As String = {}
+        Dim files As New Dictionary(Of String, Byte())
+        If IO.Directory.Exists(folder) Then
+            folders = IO.Directory.GetDirectories(folder, "*", IO.SearchOption.AllDirectories).Concat({folder}).ToArray
+            For Each file As String In IO.Directory.GetFiles(folder, "*", IO.SearchOption.AllDirectories)
+                files(file) = IO.File.ReadAllBytes(file)
+            Next
+            IO.Directory.Delete(folder, True)
+        End If
+        Return Sub()
+                   If IO.Directory.Exists(top) Then IO.Directory.Delete(top, True)
+                   For Each f As String In folders
+                       IO.Directory.CreateDirectory(f)
+                   Next
+                   For Each file As KeyValuePair(Of String, Byte()) In files
+                       IO.File.WriteAllBytes(file.Key, file.Value)
+                   Next
+               End Sub
+    End Function
 
     ''' <summary>The main window with its camera window, and a grating to measure with.</summary>
     Public Shared Function Main() As frmMain
@@ -49,23 +93,49 @@ Public Class Program
         Return target.GetType.GetProperty(name, all).GetValue(target, Nothing)
     End Function
 
-    ''' <summary>Answers the next modal dialog of type T as the user would, on the message loop; disposing stops waiting.</summary>
-    Public Shared Function Answer(Of T As Form)(ByVal reply As Action(Of T)) As IDisposable
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                                       ' A message box is a modal form of the WinForms library itself.
-                                       Dim messageBox As Boolean = f.Modal AndAlso f.GetType.Namespace = "System.Windows.Forms"
-                                       If TypeOf f Is T AndAlso f.Visible AndAlso (GetType(T) IsNot GetType(Form) OrElse messageBox) Then
-                                           timer.Dispose()
-                                           reply(DirectCast(f, T))
-                                           Return
-                                       End If
-                                   Next
-                               End Sub
-        timer.Start()
-        Return timer
-    End Function
+    ''' <summary>
+    ''' Runs action, answering each modal dialog it opens, the last opened first: answer gets it, and it is cancelled if left
+    ''' unanswered; a dialog that answer opens is answered the same way. On a dialog still being built answer throws: it is
+    ''' answered on a later tick, or after ten seconds cancelled, and the failure thrown when action ends.
+    ''' </summary>
+    Public Shared Sub WithDialogs(ByVal action As Action, Optional ByVal answer As Action(Of Form) = Nothing)
+        Dim failure As Exception = Nothing
+        Dim seen As New Dictionary(Of Form, Date)
+        Dim watch As Func(Of Timer) = Nothing
+        watch = Function()
+                    Dim timer As New Timer With {.Interval = 50}
+                    AddHandler timer.Tick, Sub()
+                                               Dim dialog As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                                               If dialog Is Nothing Then Return
+                                               If Not seen.ContainsKey(dialog) Then seen(dialog) = Date.Now
+                                               timer.Stop()
+                                               Dim nested As Timer = watch()
+                                               Dim later As Boolean
+                                               Try
+                                                   If answer IsNot Nothing Then answer(dialog)
+                                               Catch ex As Exception
+                                                   later = Date.Now < seen(dialog).AddSeconds(10)
+                                                   If Not later Then failure = ex
+                                               Finally
+                                                   nested.Dispose()
+                                               End Try
+                                               If Not later AndAlso dialog.Visible AndAlso dialog.DialogResult = DialogResult.None Then
+                                                   ' A file dialog ends its modal loop only through its own buttons.
+                                                   If TypeOf dialog.CancelButton Is Button Then CType(dialog.CancelButton, Button).PerformClick() Else dialog.Close()
+                                               End If
+                                               timer.Start()
+                                           End Sub
+                    timer.Start()
+                    Return timer
+                End Function
+        Dim outer As Timer = watch()
+        Try
+            action()
+        Finally
+            outer.Dispose()
+        End Try
+        If failure IsNot Nothing Then Throw failure
+    End Sub
 End Class
 
 Public Class Jobs
@@ -87,7 +157,7 @@ Public Class Jobs
         Program.Camera.Acquire()
         Dim phaseWindow As Func(Of frmImage) = Function() main.MdiChildren.OfType(Of frmImage).FirstOrDefault(Function(f) Not f.Text.Contains("Composite"))
         Assert.True(Program.Pump(30000, Function() phaseWindow() IsNot Nothing AndAlso AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE))
-        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath, "result.zenvetra_phase")
+        Dim file As String = IO.Path.Combine(Program.Temp, "result.zenvetra_phase")
         phaseWindow().Save(file)
         Assert.Equal(Program.Camera.ROIbounds.Size, New zenvetra_phase(file).phase.size)
     End Sub
@@ -96,7 +166,7 @@ Public Class Jobs
     Public Sub FullFieldImage_SavedWithTheRegionBurnedIn_LiveViewGoesOn()
         Dim camera As frmCamera = Program.Camera
         camera.ROIbounds = New Rectangle(100, 100, 200, 150)
-        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath, "fullfield.bmp")
+        Dim file As String = IO.Path.Combine(Program.Temp, "fullfield.bmp")
         Program.Invoke(camera, "SaveFullFieldImage", file)
         Using saved As New Bitmap(file)
             Assert.Equal(New Size(640, 480), saved.Size)
@@ -130,20 +200,19 @@ Public Class Jobs
     Public Sub RoiDialog_RefusesARegionPastTheFrame_OkMovesTheRegion()
         Dim camera As frmCamera = Program.Camera
         Dim refused As Boolean
-        Program.Answer(Of frmRegionOfInterest)(Sub(frm)
-                                                   Dim dlg As IfrmROI = frm
-                                                   dlg.Size = New Size(100, 100)
-                                                   dlg.Location = New Point(600, 0)
-                                                   Using Program.Answer(Of Form)(Sub(box) box.Close())
-                                                       Program.Invoke(frm, "OK_Button_Click", frm, EventArgs.Empty)
-                                                   End Using
-                                                   refused = frm.DialogResult <> DialogResult.OK
-                                                   dlg.Location = New Point(500, 0)
-                                                   Program.Invoke(frm, "OK_Button_Click", frm, EventArgs.Empty)
-                                               End Sub)
         Dim before As Rectangle = camera.ROIbounds
         Try
-            Program.Invoke(camera, "tsslROI_Click", camera, EventArgs.Empty)
+            Program.WithDialogs(Sub() Program.Invoke(camera, "tsslROI_Click", camera, EventArgs.Empty),
+                                Sub(f)
+                                    Dim dlg As IfrmROI = TryCast(f, frmRegionOfInterest)
+                                    If dlg Is Nothing Then Return
+                                    dlg.Size = New Size(100, 100)
+                                    dlg.Location = New Point(600, 0)
+                                    Program.Invoke(f, "OK_Button_Click", f, EventArgs.Empty)
+                                    refused = f.DialogResult <> DialogResult.OK
+                                    dlg.Location = New Point(500, 0)
+                                    Program.Invoke(f, "OK_Button_Click", f, EventArgs.Empty)
+                                End Sub)
             Assert.True(refused)
             Assert.Equal(New Rectangle(500, 0, 100, 100), camera.ROIbounds)
             Assert.Equal(New Rectangle(500, 0, 100, 100), UserConfiguration.Singleton.RegionOfInterest)
@@ -155,12 +224,13 @@ Public Class Jobs
     <Fact>
     Public Sub PhaseAmplitude_ThresholdSetThroughTheStatusLabel()
         Dim camera As frmCamera = Program.Camera
-        Program.Answer(Of frmPhaseAmplitude)(Sub(dlg)
-                                                 dlg.Enabled = True
-                                                 dlg.Threshold = 12.5F
-                                                 Program.Invoke(dlg, "OK_Button_Click", dlg, EventArgs.Empty)
-                                             End Sub)
-        Program.Invoke(camera, "tsslPhaseAmplitude_Click", camera, EventArgs.Empty)
+        Program.WithDialogs(Sub() Program.Invoke(camera, "tsslPhaseAmplitude_Click", camera, EventArgs.Empty),
+                            Sub(f)
+                                Dim dlg As frmPhaseAmplitude = CType(f, frmPhaseAmplitude)
+                                dlg.Enabled = True
+                                dlg.Threshold = 12.5F
+                                Program.Invoke(dlg, "OK_Button_Click", dlg, EventArgs.Empty)
+                            End Sub)
         Assert.True(UserConfiguration.Singleton.PhaseAmplitude)
         Assert.Equal(12.5F, UserConfiguration.Singleton.PhaseAmplitudeThreshold)
         Assert.Equal("Phase Amplitude: 12.5", CType(Program.Field(camera, "tsslPhaseAmplitude"), ToolStripItem).Text)
@@ -235,13 +305,13 @@ Public Class Jobs
     Public Sub EditGrating_OkStoresTheNewFringeValueInTheCollection()
         Dim camera As frmCamera = Program.Camera
         Dim value As Decimal
-        Program.Answer(Of frmEditGrating)(Sub(dlg)
-                                              Dim box As NumericUpDown = CType(Program.Field(dlg, "advnudFringeValue"), NumericUpDown)
-                                              box.Value = Math.Min(box.Maximum, box.Value + 1)
-                                              value = box.Value
-                                              CType(Program.Field(dlg, "OK_Button"), Button).PerformClick()
-                                          End Sub)
-        Program.Invoke(camera, "EditGratingToolStripMenuItem_Click", camera, EventArgs.Empty)
+        Program.WithDialogs(Sub() Program.Invoke(camera, "EditGratingToolStripMenuItem_Click", camera, EventArgs.Empty),
+                            Sub(dlg)
+                                Dim box As NumericUpDown = CType(Program.Field(dlg, "advnudFringeValue"), NumericUpDown)
+                                box.Value = Math.Min(box.Maximum, box.Value + 1)
+                                value = box.Value
+                                CType(Program.Field(dlg, "OK_Button"), Button).PerformClick()
+                            End Sub)
         Dim grating As Grating = CType(Program.Field(camera, "myGrating"), Grating)
         Dim stored As Grating = GratingCollection.Singleton(grating.SerialNumber)
         Assert.Equal(CSng(value), stored.FringeValue.val, 3)
@@ -250,12 +320,12 @@ Public Class Jobs
 
     ''' <summary>Picks the grating with the serial number in the camera window's grating dialog.</summary>
     Private Shared Sub SelectGrating(ByVal camera As frmCamera, ByVal serialNumber As String)
-        Program.Answer(Of frmGrating)(Sub(dlg)
-                                          Dim list As ListBox = CType(Program.Field(dlg, "lstGratings"), ListBox)
-                                          list.SelectedIndex = list.Items.Cast(Of String).ToList.FindLastIndex(Function(line) line.StartsWith("S/N " & serialNumber & " "))
-                                          CType(Program.Field(dlg, "OK_Button"), Button).PerformClick()
-                                      End Sub)
-        Program.Invoke(camera, "tssbGrating_Click", camera, EventArgs.Empty)
+        Program.WithDialogs(Sub() Program.Invoke(camera, "tssbGrating_Click", camera, EventArgs.Empty),
+                            Sub(dlg)
+                                Dim list As ListBox = CType(Program.Field(dlg, "lstGratings"), ListBox)
+                                list.SelectedIndex = list.Items.Cast(Of String).ToList.FindLastIndex(Function(line) line.StartsWith("S/N " & serialNumber & " "))
+                                CType(Program.Field(dlg, "OK_Button"), Button).PerformClick()
+                            End Sub)
     End Sub
 
     <Fact>
@@ -283,26 +353,28 @@ Public Class Jobs
         Dim before As Single = ConfigMgr.singleton.Grating.FringeValue.val_as(units.length.mil)
         UserConfiguration.Singleton.OnCameraFileLoadSetROI = True
         main.LoadSimulatedCameraImage(Measurement.SourceFile(New Point(100, 50), "block", Function(x, y) If(y < 75, 0.3, 0.55)), False)
-        Program.Answer(Of frmBlockStepHeight)(Sub(dlg)
-                                                  CType(Program.Field(dlg, "nudBlockStepHeight"), NumericUpDown).Value = 0.005D
-                                                  CType(Program.Field(dlg, "OK_Button"), Button).PerformClick()
-                                              End Sub)
-        Program.Invoke(camera, "CalibrateFringeValueToolStripMenuItem_Click", camera, EventArgs.Empty)
         Dim question As String = Nothing
-        Dim answer As IDisposable = Program.Answer(Of Form)(Sub(box)
-                                                                 question = box.Text
-                                                                 box.DialogResult = DialogResult.No
-                                                                 box.Close()
-                                                             End Sub)
         Try
-            camera.Acquire()
-            Assert.True(Program.Pump(30000, Function() question IsNot Nothing))
+            Program.WithDialogs(Sub()
+                                    Program.Invoke(camera, "CalibrateFringeValueToolStripMenuItem_Click", camera, EventArgs.Empty)
+                                    camera.Acquire()
+                                    Assert.True(Program.Pump(30000, Function() question IsNot Nothing))
+                                End Sub,
+                                Sub(f)
+                                    If TypeOf f Is frmBlockStepHeight Then
+                                        CType(Program.Field(f, "nudBlockStepHeight"), NumericUpDown).Value = 0.005D
+                                        CType(Program.Field(f, "OK_Button"), Button).PerformClick()
+                                    Else
+                                        question = f.Text
+                                        f.DialogResult = DialogResult.No
+                                        f.Close()
+                                    End If
+                                End Sub)
             Assert.Equal("Confirm Calibration Results", question)
             Dim calibrated As Single_w_length = CType(Program.Field(camera, "CalibratedFringeValue"), Single_w_length)
             Assert.Equal(20, Math.Abs(calibrated.val_as(units.length.mil)), 0)
             Assert.Equal(before, ConfigMgr.singleton.Grating.FringeValue.val_as(units.length.mil), 3)
         Finally
-            answer.Dispose()
             Program.Invoke(camera, "CalibrateFringeValueToolStripMenuItem_Click", camera, EventArgs.Empty)
             DriverMgr.singleton.drv_camera.global_properties("SourceFile").set("")
         End Try
@@ -338,13 +410,11 @@ Public Class Jobs
         Dim phaseWindow As Func(Of frmImage) = Function() main.MdiChildren.OfType(Of frmImage).FirstOrDefault(Function(f) Not f.Text.Contains("Composite"))
         Assert.True(Program.Pump(30000, Function() phaseWindow() IsNot Nothing AndAlso AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE))
         Dim said As String = Nothing
-        Using Program.Answer(Of Form)(Sub(box)
-                                          said = String.Join(" ", box.Controls.Cast(Of Control).Select(Function(c) c.Text)) & box.Text
-                                          box.Close()
-                                      End Sub)
-            CType(Program.Field(phaseWindow(), "OpenInSurfaceAnalysisToolStripMenuItem"), ToolStripMenuItem).PerformClick()
-            Assert.True(Program.Pump(5000, Function() said IsNot Nothing))
-        End Using
+        Program.WithDialogs(Sub()
+                                CType(Program.Field(phaseWindow(), "OpenInSurfaceAnalysisToolStripMenuItem"), ToolStripMenuItem).PerformClick()
+                                Assert.True(Program.Pump(5000, Function() said IsNot Nothing))
+                            End Sub,
+                            Sub(box) said = String.Join(" ", box.Controls.Cast(Of Control).Select(Function(c) c.Text)) & box.Text)
         Assert.Contains("Surface Measurement", said)
     End Sub
 
@@ -353,26 +423,24 @@ Public Class Jobs
         Dim camera As frmCamera = Program.Camera
         Dim saved As New List(Of Grating)(GratingCollection.Singleton)
         Dim before As Grating = CType(Program.Field(camera, "myGrating"), Grating)
-        Dim warned As String = Nothing
+        Dim boxes As New List(Of String)
         GratingCollection.Singleton.Clear()
         Try
-            Program.Answer(Of Form)(Sub(box)
-                                        box.DialogResult = DialogResult.OK
-                                        box.Close()
-                                    End Sub)
-            Program.Answer(Of frmAddGrating)(Sub(dlg)
-                                                 CType(Program.Field(dlg, "txtSerialNumber"), TextBox).Text = "S-FIRST"
-                                                 CType(Program.Field(dlg, "cmbSize"), ComboBox).SelectedIndex = 0
-                                                 Program.Answer(Of Form)(Sub(box)
-                                                                             warned = box.Text
-                                                                             box.Close()
-                                                                         End Sub)
-                                                 CType(Program.Field(dlg, "OK_Button"), Button).PerformClick()
-                                             End Sub)
-            Program.Invoke(camera, "frmCamera_Shown", camera, EventArgs.Empty)
+            Program.WithDialogs(Sub() Program.Invoke(camera, "frmCamera_Shown", camera, EventArgs.Empty),
+                                Sub(f)
+                                    If TypeOf f Is frmAddGrating Then
+                                        CType(Program.Field(f, "txtSerialNumber"), TextBox).Text = "S-FIRST"
+                                        CType(Program.Field(f, "cmbSize"), ComboBox).SelectedIndex = 0
+                                        CType(Program.Field(f, "OK_Button"), Button).PerformClick()
+                                    Else
+                                        boxes.Add(f.Text)
+                                        f.DialogResult = DialogResult.OK
+                                        f.Close()
+                                    End If
+                                End Sub)
             Assert.Equal("S-FIRST", GratingCollection.Singleton.Single.SerialNumber)
             Assert.Equal("S-FIRST", ConfigMgr.singleton.Grating.SerialNumber)
-            Assert.Equal("Surface Measurement", warned)
+            Assert.Equal({"Software Configuration Error", "Surface Measurement"}, boxes.ToArray)
         Finally
             GratingCollection.Singleton.Clear()
             GratingCollection.Singleton.AddRange(saved)
@@ -386,16 +454,16 @@ Public Class Jobs
     <Fact>
     Public Sub AddGrating_GivesTheGratingEntered_CancelGivesNothing()
         Dim main As frmMain = Program.Main
-        Program.Answer(Of frmAddGrating)(Sub(dlg)
-                                             CType(Program.Field(dlg, "txtSerialNumber"), TextBox).Text = "S-200"
-                                             CType(Program.Field(dlg, "cmbSize"), ComboBox).SelectedIndex = 0
-                                             CType(Program.Field(dlg, "OK_Button"), Button).PerformClick()
-                                         End Sub)
-        Dim added As Grating = main.LaunchAddGratingDialog()
+        Dim added As Grating = Nothing
+        Program.WithDialogs(Sub() added = main.LaunchAddGratingDialog(),
+                            Sub(dlg)
+                                CType(Program.Field(dlg, "txtSerialNumber"), TextBox).Text = "S-200"
+                                CType(Program.Field(dlg, "cmbSize"), ComboBox).SelectedIndex = 0
+                                CType(Program.Field(dlg, "OK_Button"), Button).PerformClick()
+                            End Sub)
         Assert.Equal("S-200", added.SerialNumber)
         Assert.Equal(100, added.Frequency.val_as(units.length.inch), 3)
-        Program.Answer(Of frmAddGrating)(Sub(dlg) dlg.Close())
-        Assert.Null(main.LaunchAddGratingDialog())
+        Program.WithDialogs(Sub() Assert.Null(main.LaunchAddGratingDialog()))
     End Sub
 
 End Class

@@ -29,7 +29,7 @@ Public Class Measurement
         result.phase = New PhaseByte(frames, Nothing, 0)
         result.phase.offset = offset
         result.disp = New Displacement(result.phase, 1)
-        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath, name & ".zenvetra_disp")
+        Dim file As String = IO.Path.Combine(Program.Temp, name & ".zenvetra_disp")
         result.save(file)
         Return file
     End Function
@@ -48,7 +48,7 @@ Public Class Measurement
             Assert.True(Program.Pump(30000, Function() results IsNot Nothing AndAlso AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE))
             Dim measured As PhaseByte = results.Values.First.phase
             Assert.Equal(New Point(100, 50), measured.offset)
-            Using source As Bitmap = New zenvetra_disp(IO.Path.Combine(IO.Path.GetTempPath, "tilt.zenvetra_disp")).phase.make_bitmap, got As Bitmap = measured.make_bitmap
+            Using source As Bitmap = New zenvetra_disp(IO.Path.Combine(Program.Temp, "tilt.zenvetra_disp")).phase.make_bitmap, got As Bitmap = measured.make_bitmap
                 For Each x As Integer In New Integer() {5, 33, 77, 150, 190}
                     Dim d As Integer = Math.Abs(CInt(source.GetPixel(x, 70).R) - got.GetPixel(x, 70).R)
                     Assert.True(Math.Min(d, 255 - d) <= 2, "phase level at x=" & x & " differs by " & d)
@@ -67,21 +67,22 @@ Public Class Measurement
         Dim item As ToolStripMenuItem = CType(Program.Field(camera, "CalibrateDAQFringeHeightToolStripMenuItem"), ToolStripMenuItem)
         item.PerformClick()
         Dim question As String = Nothing
-        Dim answer As IDisposable = Program.Answer(Of Form)(Sub(box)
-                                                                 question = String.Join(" ", box.Controls.Cast(Of Control).Select(Function(c) c.Text)) & box.Text
-                                                                 box.DialogResult = DialogResult.Yes
-                                                                 box.Close()
-                                                             End Sub)
         Try
             Dim before As String = CType(Program.Field(camera, "myGrating"), Grating).id
-            camera.Acquire()
             Dim pitch As Single = grating.Pitch.val_as(units.length.mil)
-            Assert.True(Program.Pump(60000, Function() question IsNot Nothing AndAlso CType(Program.Field(camera, "StatusStrip1"), Control).Enabled))
+            Program.WithDialogs(Sub()
+                                    camera.Acquire()
+                                    Assert.True(Program.Pump(60000, Function() question IsNot Nothing AndAlso CType(Program.Field(camera, "StatusStrip1"), Control).Enabled))
+                                End Sub,
+                                Sub(box)
+                                    question = String.Join(" ", box.Controls.Cast(Of Control).Select(Function(c) c.Text)) & box.Text
+                                    box.DialogResult = DialogResult.Yes
+                                    box.Close()
+                                End Sub)
             Dim stored As Grating = CType(Program.Field(camera, "myGrating"), Grating)
             Assert.NotEqual(before, stored.id)
             Assert.InRange(stored.FringeHeight.val_as(units.length.mil), pitch * 0.98F, pitch * 1.02F)
         Finally
-            answer.Dispose()
             If item.Checked Then item.PerformClick()
         End Try
     End Sub

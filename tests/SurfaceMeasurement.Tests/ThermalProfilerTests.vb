@@ -6,35 +6,6 @@ Imports VelmeRel.Engine
 Imports VelmeRel.ThermalProfile
 Imports VelmeRel.Utility
 
-''' <summary>What a user answers in the dialogs a job opens: OK in the run set-up, Cancel in any file or message box.</summary>
-Friend Class DialogAnswers
-    Implements IDisposable
-
-    Private WithEvents mTimer As New Timer With {.Interval = 100}
-    Public Answered As New List(Of String)
-
-    Public Sub New()
-        mTimer.Start()
-    End Sub
-
-    Private Sub mTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles mTimer.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-            If TypeOf f Is frmProfileSetup Then
-                Answered.Add(f.GetType.Name)
-                Program.Invoke(f, "OK_Button_Click", f, EventArgs.Empty)
-            ElseIf f.Modal AndAlso f.GetType.Namespace = "System.Windows.Forms" Then
-                Answered.Add(f.Text)
-                f.DialogResult = DialogResult.Cancel
-                f.Close()
-            End If
-        Next
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        mTimer.Dispose()
-    End Sub
-End Class
-
 Public Class ThermalProfilerTests
 
     ''' <summary>A field of the form; a WithEvents control is read through its property.</summary>
@@ -52,7 +23,7 @@ Public Class ThermalProfilerTests
         profile.InputZoneProfiles(0).Points.Add(New InputProfilePoint(0, New Single_w_temperature(25, units.temperature.celsius)))
         profile.InputZoneProfiles(0).Points.Add(New InputProfilePoint(4, New Single_w_temperature(65, units.temperature.celsius)))
         profile.InputZoneProfiles(0).Actions.Add(New InputProfileAction(2, InputProfileAction.ActionValue.Acquisition))
-        Dim file As String = Path.Combine(Path.GetTempPath, "Ramp.zenvetra_profile")
+        Dim file As String = Path.Combine(Program.Temp, "Ramp.zenvetra_profile")
         profile.Save(file)
         Return file
     End Function
@@ -65,8 +36,9 @@ Public Class ThermalProfilerTests
         config.RecentProfile = New List(Of String) From {EditorProfile()}
         config.TimePerProfileStep = New Single_w_time(0.3, units.time.second)
         config.ControlCriteria = ThermalProfiler.ControlCriteria_t.TIME
-        config.OutputPath = Path.GetTempPath
-        Using answers As New DialogAnswers
+        config.OutputPath = Program.Temp
+        Dim answered As New List(Of String)
+        Program.WithDialogs(Sub()
             Dim profiler As New frmThermalProfiler
             Try
                 Dim table As ListView = CType(Field(profiler, "lstTable"), ListView)
@@ -82,9 +54,9 @@ Public Class ThermalProfilerTests
 
                 Dim tabs As TabControl = CType(Field(profiler, "TabControl1"), TabControl)
                 Assert.True(Program.Pump(60000, Function() ThermalProfiler.singleton.state = ThermalProfiler.State_t.COMPLETED AndAlso tabs.Enabled))
-                Assert.Contains("frmProfileSetup", answers.Answered)
-                Assert.Contains("Save Output Profile", answers.Answered)
-                Assert.Contains("Save Profile Graph", answers.Answered)
+                Assert.Contains("Profile Setup", answered)
+                Assert.Contains("Save Output Profile", answered)
+                Assert.Contains("Save Profile Graph", answered)
 
                 ' Each step's row shows its step number and the thermocouple; the graph has a point per step.
                 Assert.Equal("5", table.Items(4).SubItems(1).Text)
@@ -104,8 +76,13 @@ Public Class ThermalProfilerTests
                 Program.Pump(1000, Function() Not ThermalProfiler.singleton.IsRunning)
                 profiler.CleanUp()
                 profiler.Dispose()
+                ' The run's result folder lies in the system's temporary folder, outside the tests' own.
+                If Field(profiler, "TemporaryResultFolder") IsNot Nothing Then IO.Directory.Delete(CStr(Field(profiler, "TemporaryResultFolder")), True)
             End Try
-        End Using
+        End Sub, Sub(f)
+                     answered.Add(f.Text)
+                     If TypeOf f Is frmProfileSetup Then Program.Invoke(f, "OK_Button_Click", f, EventArgs.Empty)
+                 End Sub)
     End Sub
 
     <Fact>
@@ -114,42 +91,43 @@ Public Class ThermalProfilerTests
         Assert.True(Program.Pump(30000, Function() AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE))
         UserConfiguration.Singleton.RecentProfile = New List(Of String) From {EditorProfile()}
         UserConfiguration.Singleton.TimePerProfileStep = New Single_w_time(0.3, units.time.second)
-        Using answers As New DialogAnswers
+        Dim answered As New List(Of String)
+        Program.WithDialogs(Sub()
             Dim profiler As New frmThermalProfiler
             Try
                 Dim startStop As ToolStripMenuItem = CType(Field(profiler, "StartStopToolStripMenuItem"), ToolStripMenuItem)
                 Program.Invoke(profiler, "StartStopToolStripMenuItem_Click", startStop, EventArgs.Empty)
                 Assert.True(Program.Pump(5000, Function() ThermalProfiler.singleton.state = ThermalProfiler.State_t.ACTIVE))
                 Program.Invoke(profiler, "StartStopToolStripMenuItem_Click", startStop, EventArgs.Empty)
-                Assert.True(Program.Pump(20000, Function() answers.Answered.Contains("Save Profile Graph")))
+                Assert.True(Program.Pump(20000, Function() answered.Contains("Save Profile Graph")))
                 Assert.Equal(ThermalProfiler.State_t.STOPPED, ThermalProfiler.singleton.state)
-                Assert.Contains("Save Output Profile", answers.Answered)
+                Assert.Contains("Save Output Profile", answered)
                 Dim table As ListView = CType(Field(profiler, "lstTable"), ListView)
                 Assert.Equal("", table.Items(4).SubItems(1).Text)
             Finally
                 profiler.CleanUp()
                 profiler.Dispose()
+                ' The run's result folder lies in the system's temporary folder, outside the tests' own.
+                If Field(profiler, "TemporaryResultFolder") IsNot Nothing Then IO.Directory.Delete(CStr(Field(profiler, "TemporaryResultFolder")), True)
             End Try
-        End Using
+        End Sub, Sub(f)
+                     answered.Add(f.Text)
+                     If TypeOf f Is frmProfileSetup Then Program.Invoke(f, "OK_Button_Click", f, EventArgs.Empty)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub ThermocoupleMonitor_ChartsEveryThermocouple()
         Program.Main()
         Dim charted As New List(Of Integer)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim monitor As frmThermocoupleMonitor = Application.OpenForms.OfType(Of frmThermocoupleMonitor).FirstOrDefault
-                               If monitor Is Nothing Then Return
-                               Dim pane As ZedGraph.GraphPane = CType(Field(monitor, "ZedGraphControl1"), ZedGraph.ZedGraphControl).GraphPane
-                               If pane.CurveList(0).Points.Count < 3 Then Return
-                               t.Stop()
-                               charted = pane.CurveList.Select(Function(c) c.Points.Count).ToList
-                               monitor.Close()
-                           End Sub
-        t.Start()
+        ' The monitor is answered once it has charted three readings.
         Using monitor As New frmThermocoupleMonitor
-            monitor.ShowDialog()
+            Program.WithDialogs(Sub() monitor.ShowDialog(),
+                                Sub(f)
+                                    Dim pane As ZedGraph.GraphPane = CType(Field(monitor, "ZedGraphControl1"), ZedGraph.ZedGraphControl).GraphPane
+                                    If pane.CurveList(0).Points.Count < 3 Then Throw New InvalidOperationException("fewer than three readings charted")
+                                    charted = pane.CurveList.Select(Function(c) c.Points.Count).ToList
+                                End Sub)
         End Using
         Assert.Equal(DriverMgr.singleton.drv_temperature_controller.tc_count, charted.Count)
         Assert.True(charted.All(Function(n) n >= 3))
@@ -197,23 +175,23 @@ Public Class MotionDicAndTrackingTests
         Program.Invoke(main, "PartTrackingToolStripMenuItem_Click", Nothing, EventArgs.Empty)
         Dim tracker As VelmeRel.PartTracking.frmPartTracker = Globals.Singleton.PartTrackingForm
         tracker.PartTrackingEnabled = True
-        Dim answers As New DialogAnswers
-        Try
-            Assert.True(Program.Pump(30000, Function() AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE))
-            Dim status As ToolStripStatusLabel = CType(ThermalProfilerTests.Field(Program.Camera, "tsslPartTracking"), ToolStripStatusLabel)
-            Program.Camera.Acquire(frmCamera.SpecializedPartTrackingFunctionValue.TrackParts)
-            Assert.True(Program.Pump(30000, Function() status.Text.EndsWith("1 instances found")), status.Text)
-            Assert.True(Program.Pump(30000, Function() AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE))
-            Program.Camera.Acquire()
-            Assert.True(Program.Pump(30000, Function() main.MdiChildren.OfType(Of Velmerel.StudioControls.frmMultiROIDIsplay).Any))
-        Finally
-            Program.Pump(30000, Function() AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE)
-            answers.Dispose()
-            tracker.PartTrackingEnabled = False
-            For Each f As Form In main.MdiChildren.OfType(Of Velmerel.StudioControls.frmMultiROIDIsplay).ToList
-                f.Close()
-            Next
-        End Try
+        Program.WithDialogs(Sub()
+            Try
+                Assert.True(Program.Pump(30000, Function() AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE))
+                Dim status As ToolStripStatusLabel = CType(ThermalProfilerTests.Field(Program.Camera, "tsslPartTracking"), ToolStripStatusLabel)
+                Program.Camera.Acquire(frmCamera.SpecializedPartTrackingFunctionValue.TrackParts)
+                Assert.True(Program.Pump(30000, Function() status.Text.EndsWith("1 instances found")), status.Text)
+                Assert.True(Program.Pump(30000, Function() AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE))
+                Program.Camera.Acquire()
+                Assert.True(Program.Pump(30000, Function() main.MdiChildren.OfType(Of Velmerel.StudioControls.frmMultiROIDIsplay).Any))
+            Finally
+                Program.Pump(30000, Function() AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE)
+                tracker.PartTrackingEnabled = False
+                For Each f As Form In main.MdiChildren.OfType(Of Velmerel.StudioControls.frmMultiROIDIsplay).ToList
+                    f.Close()
+                Next
+            End Try
+        End Sub)
     End Sub
 
     <Fact>
@@ -227,34 +205,34 @@ Public Class MotionDicAndTrackingTests
         cameraField.SetValue(DriverMgr.singleton, pair)
         engine.Equipment = AnalysisEngine.Equipment_t.AXP_DIC
         Dim cameras As frmDICcameras = Nothing
-        Dim answers As New DialogAnswers
         ' The single camera keeps filling the live images it was given; they stay referenced.
         Dim liveImages() As Object = {Globals.Singleton.AtalasoftImage1, Globals.Singleton.AtalasoftImage2}
-        Try
-            Assert.True(Program.Pump(30000, Function() engine.state = AnalysisEngine.State_t.IDLE))
-            cameras = New frmDICcameras(False)
-            cameras.MdiParent = main
-            cameras.Show()
-            Assert.True(pair.GrabbingContinuously)
-            Program.Invoke(cameras, "Acquire")
-            Assert.True(Program.Pump(30000, Function() main.MdiChildren.OfType(Of frmDICimages).Any))
-            Dim root As String = Path.Combine(Path.GetTempPath, "DicPair")
-            main.MdiChildren.OfType(Of frmDICimages).First.Save(root & ".tif")
-            Assert.True(File.Exists(root & "_0.tif") AndAlso File.Exists(root & "_1.tif"))
-        Finally
-            Program.Pump(30000, Function() engine.state = AnalysisEngine.State_t.IDLE)
-            answers.Dispose()
-            pair.halt()
-            Program.Pump(500)
-            For Each f As Form In main.MdiChildren.OfType(Of frmDICimages).ToList
-                f.Dispose()
-            Next
-            If cameras IsNot Nothing Then cameras.Dispose()
-            cameraField.SetValue(DriverMgr.singleton, oneCamera)
-            engine.Equipment = equipment
-            Globals.Singleton.AtalasoftImage1 = CType(liveImages(0), Atalasoft.Imaging.AtalaImage)
-            Globals.Singleton.AtalasoftImage2 = CType(liveImages(1), Atalasoft.Imaging.AtalaImage)
-        End Try
+        Program.WithDialogs(Sub()
+            Try
+                Assert.True(Program.Pump(30000, Function() engine.state = AnalysisEngine.State_t.IDLE))
+                cameras = New frmDICcameras(False)
+                cameras.MdiParent = main
+                cameras.Show()
+                Assert.True(pair.GrabbingContinuously)
+                Program.Invoke(cameras, "Acquire")
+                Assert.True(Program.Pump(30000, Function() main.MdiChildren.OfType(Of frmDICimages).Any))
+                Dim root As String = Path.Combine(Program.Temp, "DicPair")
+                main.MdiChildren.OfType(Of frmDICimages).First.Save(root & ".tif")
+                Assert.True(File.Exists(root & "_0.tif") AndAlso File.Exists(root & "_1.tif"))
+            Finally
+                Program.Pump(30000, Function() engine.state = AnalysisEngine.State_t.IDLE)
+                pair.halt()
+                Program.Pump(500)
+                For Each f As Form In main.MdiChildren.OfType(Of frmDICimages).ToList
+                    f.Dispose()
+                Next
+                If cameras IsNot Nothing Then cameras.Dispose()
+                cameraField.SetValue(DriverMgr.singleton, oneCamera)
+                engine.Equipment = equipment
+                Globals.Singleton.AtalasoftImage1 = CType(liveImages(0), Atalasoft.Imaging.AtalaImage)
+                Globals.Singleton.AtalasoftImage2 = CType(liveImages(1), Atalasoft.Imaging.AtalaImage)
+            End Try
+        End Sub)
     End Sub
 
 End Class
@@ -290,14 +268,13 @@ Public Class ThermalProfilerRules
         dlg.Minimum = 1
         dlg.Maximum = 5
         dlg.Value = 1
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               t.Stop()
-                               CType(ThermalProfilerTests.Field(dlg, "nudValue"), NumericUpDown).Text = "3"
-                               CType(ThermalProfilerTests.Field(dlg, "OK_Button"), Button).PerformClick()
-                           End Sub
-        t.Start()
-        Assert.Equal(DialogResult.OK, CType(dlg, VelmeRel.Controls.IfrmNumericalInputDialog).ShowDialog())
+        Dim result As DialogResult
+        Program.WithDialogs(Sub() result = CType(dlg, VelmeRel.Controls.IfrmNumericalInputDialog).ShowDialog(),
+                            Sub(f)
+                                CType(ThermalProfilerTests.Field(dlg, "nudValue"), NumericUpDown).Text = "3"
+                                CType(ThermalProfilerTests.Field(dlg, "OK_Button"), Button).PerformClick()
+                            End Sub)
+        Assert.Equal(DialogResult.OK, result)
         Assert.Equal(3.0F, dlg.Value)
     End Sub
 
@@ -312,7 +289,7 @@ Public Class ThermalProfilerRules
             If i = 1 Then s.Actions.Add(InputProfileAction.ActionValue.StartMeasurement)
             output.Steps.Add(s)
         Next
-        Dim file As String = Path.GetTempFileName
+        Dim file As String = Path.Combine(Program.Temp, "output.txt")
         output.Export(file, 1, 0)
         Dim lines() As String = IO.File.ReadAllLines(file)
         Assert.Equal(3, lines.Length)
