@@ -14,6 +14,8 @@ Imports VelmeRel.Utility
 Public Class Program
     Private Shared mMain As frmMain
     Public Shared ReadOnly Temp As String = Redirect()
+    ''' <summary>Puts back the files the run took away, as they were.</summary>
+    Public Shared PutBack As Action
 
     Private Shared Function Redirect() As String
         Dim folder As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath, "SurfaceMeasurement.Tests." & Process.GetCurrentProcess.Id)).FullName
@@ -21,15 +23,13 @@ Public Class Program
         Dim home As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
         ' Mono's file dialogs keep their settings in memory and write them to the home folder (.mono/mwf_config) as the run ends: not the tests' settings.
         GC.SuppressFinalize(GetType(Form).Assembly.GetType("System.Windows.Forms.MWFConfig").GetField("Instance", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing))
-        Dim restore As EventHandler = CType([Delegate].Combine(Keep(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "Velmerel")),
-                                                               Keep(IO.Path.Combine(home, "Velmerel", "Thermal Profiler"))), EventHandler)
-        AddHandler AppDomain.CurrentDomain.DomainUnload, restore
-        AddHandler AppDomain.CurrentDomain.ProcessExit, restore
+        PutBack = CType([Delegate].Combine(Keep(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "Velmerel")),
+                                           Keep(IO.Path.Combine(home, "Velmerel", "Thermal Profiler"))), Action)
         Return folder
     End Function
 
-    ''' <summary>Takes the folder away; the handler puts back its files and folders as they were, and no parent folder that wasn't there.</summary>
-    Private Shared Function Keep(ByVal folder As String) As EventHandler
+    ''' <summary>Takes the folder away; the action puts back its files and folders as they were, and no parent folder that wasn't there.</summary>
+    Private Shared Function Keep(ByVal folder As String) As Action
         Dim top As String = folder
         While Not IO.Directory.Exists(IO.Path.GetDirectoryName(top))
             top = IO.Path.GetDirectoryName(top)
@@ -138,6 +138,17 @@ Public Class Program
     End Sub
 End Class
 
+''' <summary>The tests drive one program, so they form one collection; after the last of them the files kept are put back.</summary>
+<CollectionDefinition("Program")>
+Public Class ProgramRun
+    Implements ICollectionFixture(Of ProgramRun), IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Program.PutBack()
+    End Sub
+End Class
+
+<Collection("Program")>
 Public Class Jobs
 
     <Fact>

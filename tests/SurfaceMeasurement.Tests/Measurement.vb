@@ -8,6 +8,7 @@ Imports VelmeRel.Engine.Drivers
 Imports VelmeRel.Utility
 
 ''' <summary>The measurement's own rules: the phase-stepped chain, the fringe-height calibration, smoothing and the step gauge.</summary>
+<Collection("Program")>
 Public Class Measurement
 
     ''' <summary>A part of 200 x 150 pixels whose fringe fraction at (x, y) is fraction(x, y), x / 40 unless given, as a phase file placed at offset in the camera field.</summary>

@@ -6,6 +6,7 @@ Imports VelmeRel.Engine
 Imports VelmeRel.ThermalProfile
 Imports VelmeRel.Utility
 
+<Collection("Program")>
 Public Class ThermalProfilerTests
 
     ''' <summary>A field of the form; a WithEvents control is read through its property.</summary>
@@ -135,6 +136,7 @@ Public Class ThermalProfilerTests
 
 End Class
 
+<Collection("Program")>
 Public Class MotionDicAndTrackingTests
 
     <Fact>
@@ -237,6 +239,7 @@ Public Class MotionDicAndTrackingTests
 
 End Class
 
+<Collection("Program")>
 Public Class ThermalProfilerRules
 
     ''' <summary>A step may be left under TIME always, else when the controlled temperature lies within the error band.</summary>
