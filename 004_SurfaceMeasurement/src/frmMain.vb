@@ -19,16 +19,26 @@ Public Class frmMain
     Private mThermalMode As Boolean
 
     Public Sub New()
+        Me.New(Environment.GetCommandLineArgs)
+    End Sub
+
+    ''' <summary>The main window for the given command line, the program's path first.</summary>
+    Public Sub New(ByVal commandLine() As String)
         InitializeComponent()
         Dim args As New List(Of String)
-        For Each arg As String In Environment.GetCommandLineArgs
+        For Each arg As String In commandLine
             args.Add(arg.ToLower)
         Next
-        ' The equipment is the licensed one unless the command line names another mode.
+        ' The equipment is the licensed one unless the command line names another mode that the
+        ' licence grants: MP10 and DIC are licensed options.
         Dim engine As AnalysisEngine = AnalysisEngine.singleton
         engine.Equipment = AnalysisEngine.Licensed_Equipment(0).Equipment
-        If args.Contains("-mp10") Then engine.Equipment = AnalysisEngine.Equipment_t.MP10
-        If args.Contains("-dic") Then engine.Equipment = AnalysisEngine.Equipment_t.AXP_DIC
+        If args.Contains("-mp10") Then
+            If VelmeRel.License.LicenseCheck.MP10_License Then engine.Equipment = AnalysisEngine.Equipment_t.MP10 Else RefuseMode("MP10")
+        End If
+        If args.Contains("-dic") Then
+            If VelmeRel.License.LicenseCheck.DIC_License Then engine.Equipment = AnalysisEngine.Equipment_t.AXP_DIC Else RefuseMode("DIC")
+        End If
         mThermalMode = args.Contains("-temp")
         If mThermalMode Then engine.BasePlatform = "TherMoire"
         Select Case engine.Equipment
@@ -47,6 +57,18 @@ Public Class frmMain
             Directory.CreateDirectory(Path.GetDirectoryName(file))
             UserConfiguration.Singleton.Save(file)
         End If
+    End Sub
+
+    ''' <summary>Says, in the licence dialog, that the mode needs a licence option that the licence doesn't grant.</summary>
+    Private Sub RefuseMode(ByVal mode As String)
+        Using frm As New VelmeRel.Controls.LicenseRequiredDialog
+            Dim dlg As VelmeRel.Controls.ILicenseRequiredDialog = frm
+            dlg.ApplicationName = mode & " Surface Measurement"
+            dlg.ApplicationVersion = Reflection.Assembly.GetExecutingAssembly.GetName.Version
+            dlg.ErrorMessage = "The " & mode & " mode is not licensed. Surface Measurement starts in the licensed mode."
+            dlg.ExpirationDate = VelmeRel.License.LicenseCheck.expiration_date
+            dlg.ShowDialog()
+        End Using
     End Sub
 
     ''' <summary>One configuration file per mode, in the user's application data.</summary>

@@ -293,6 +293,21 @@ Public Class Jobs
     End Sub
 
     <Fact>
+    Public Sub ModeFlags_TheLicenceRefusesThem_SayItAndKeepTheLicensedEquipment()
+        Program.Main()
+        For Each flag As String In {"-mp10", "-dic"}
+            Dim said As String = Nothing
+            Dim main As frmMain = Nothing
+            Program.WithDialogs(Sub() main = New frmMain({"SurfaceMeasurement.exe", flag}),
+                                Sub(f) said = String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)))
+            main.Dispose()
+            Assert.Contains("mode is not licensed", said)
+            Assert.Equal(AnalysisEngine.Licensed_Equipment(0).Equipment, AnalysisEngine.singleton.Equipment)
+            Assert.Equal("Surface Measurement", main.Text)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub SimulationSettings_ChoosingARecentFileMakesItTheCameraSourceAndMovesItFirst()
         Program.Main()
         Dim first As String = Measurement.SourceFile(New Point(0, 0), "first")
