@@ -8,6 +8,7 @@ Imports VelmeRel.Engine.Drivers
 Imports VelmeRel.Utility
 
 ''' <summary>The measurement's own rules: the phase-stepped chain, the fringe-height calibration, smoothing and the step gauge.</summary>
+<Collection("Program")>
 Public Class Measurement
 
     ''' <summary>A part of 200 x 150 pixels unless size is given, whose fringe fraction at (x, y) is fraction(x, y), x / 40 unless given, as a phase file placed at offset in the camera field.</summary>
@@ -30,7 +31,7 @@ Public Class Measurement
         result.phase = New PhaseByte(frames, Nothing, 0)
         result.phase.offset = offset
         result.disp = New Displacement(result.phase, 1)
-        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath, name & ".zenvetra_disp")
+        Dim file As String = IO.Path.Combine(Program.Temp, name & ".zenvetra_disp")
         result.save(file)
         Return file
     End Function
@@ -49,7 +50,7 @@ Public Class Measurement
             Assert.True(Program.Pump(30000, Function() results IsNot Nothing AndAlso AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE))
             Dim measured As PhaseByte = results.Values.First.phase
             Assert.Equal(New Point(100, 50), measured.offset)
-            Using source As Bitmap = New zenvetra_disp(IO.Path.Combine(IO.Path.GetTempPath, "tilt.zenvetra_disp")).phase.make_bitmap, got As Bitmap = measured.make_bitmap
+            Using source As Bitmap = New zenvetra_disp(IO.Path.Combine(Program.Temp, "tilt.zenvetra_disp")).phase.make_bitmap, got As Bitmap = measured.make_bitmap
                 For Each x As Integer In New Integer() {5, 33, 77, 150, 190}
                     Dim d As Integer = Math.Abs(CInt(source.GetPixel(x, 70).R) - got.GetPixel(x, 70).R)
                     Assert.True(Math.Min(d, 255 - d) <= 2, "phase level at x=" & x & " differs by " & d)
@@ -68,21 +69,22 @@ Public Class Measurement
         Dim item As ToolStripMenuItem = CType(Program.Field(camera, "CalibrateDAQFringeHeightToolStripMenuItem"), ToolStripMenuItem)
         item.PerformClick()
         Dim question As String = Nothing
-        Dim answer As IDisposable = Program.Answer(Of Form)(Sub(box)
-                                                                 question = String.Join(" ", box.Controls.Cast(Of Control).Select(Function(c) c.Text)) & box.Text
-                                                                 box.DialogResult = DialogResult.Yes
-                                                                 box.Close()
-                                                             End Sub)
         Try
             Dim before As String = CType(Program.Field(camera, "myGrating"), Grating).id
-            camera.Acquire()
             Dim pitch As Single = grating.Pitch.val_as(units.length.mil)
-            Assert.True(Program.Pump(60000, Function() question IsNot Nothing AndAlso CType(Program.Field(camera, "StatusStrip1"), Control).Enabled))
+            Program.WithDialogs(Sub()
+                                    camera.Acquire()
+                                    Assert.True(Program.Pump(60000, Function() question IsNot Nothing AndAlso CType(Program.Field(camera, "StatusStrip1"), Control).Enabled))
+                                End Sub,
+                                Sub(box)
+                                    question = String.Join(" ", box.Controls.Cast(Of Control).Select(Function(c) c.Text)) & box.Text
+                                    box.DialogResult = DialogResult.Yes
+                                    box.Close()
+                                End Sub)
             Dim stored As Grating = CType(Program.Field(camera, "myGrating"), Grating)
             Assert.NotEqual(before, stored.id)
             Assert.InRange(stored.FringeHeight.val_as(units.length.mil), pitch * 0.98F, pitch * 1.02F)
         Finally
-            answer.Dispose()
             If item.Checked Then item.PerformClick()
         End Try
     End Sub
@@ -108,9 +110,8 @@ Public Class Measurement
             camera.SetToAcquireMP10ReferencePlaneMode()
             camera.Acquire()
             Assert.True(Program.Pump(30000, Function() button("btnNext").Enabled AndAlso engine.state = AnalysisEngine.State_t.IDLE))
-            Using Program.Answer(Of frmBlockStepHeight)(Sub(dlg) CType(Program.Field(dlg, "OK_Button"), Button).PerformClick())
-                button("btnNext").PerformClick()
-            End Using
+            Program.WithDialogs(Sub() button("btnNext").PerformClick(),
+                                Sub(dlg) CType(Program.Field(dlg, "OK_Button"), Button).PerformClick())
             ' The block fills the frame; its lower half stands a quarter fringe higher.
             main.LoadSimulatedCameraImage(SourceFile(Point.Empty, "mp10block", Function(x, y) If(y < 240, 0.3, 0.55), New Size(640, 480)), False)
             camera.Acquire()
