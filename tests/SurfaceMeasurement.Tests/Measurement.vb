@@ -101,6 +101,7 @@ Public Class Measurement
         Dim wizard As New frmMP10Calibration With {.MdiParent = main, .Tag = camera}
         GetType(frmCamera).GetProperty("myMP10CalibrationWizard", all).SetValue(camera, wizard)
         GetType(frmCamera).GetField("CalibrateMP10GratingToolStripMenuItem", all).SetValue(camera, New ToolStripMenuItem)
+        Dim height As Object = GetType(frmCamera).GetField("myBlockStepHeight", all).GetValue(camera)
         GetType(frmCamera).GetField("myBlockStepHeight", all).SetValue(camera, New Single_w_length(0.003, units.length.inch))
         engine.Equipment = AnalysisEngine.Equipment_t.MP10
         UserConfiguration.Singleton.OnCameraFileLoadSetROI = False
@@ -122,6 +123,7 @@ Public Class Measurement
             Program.Pump(30000, Function() engine.state = AnalysisEngine.State_t.IDLE)
             button("btnCancel").PerformClick()
             GetType(frmCamera).GetField("CalibrateMP10GratingToolStripMenuItem", all).SetValue(camera, Nothing)
+            GetType(frmCamera).GetField("myBlockStepHeight", all).SetValue(camera, height)
             engine.Equipment = equipment
             DriverMgr.singleton.drv_camera.global_properties("SourceFile").set("")
         End Try
