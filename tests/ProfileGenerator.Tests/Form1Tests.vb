@@ -12,7 +12,7 @@ Imports VelmeRel.Utility
 Public Class Form1Tests
 
     Private Shared Function Open() As Form1
-        Dim form As New Form1
+        Dim form As Form1 = Watched(Function() New Form1)
         form.Show()
         Application.DoEvents()
         Return form

@@ -28,46 +28,120 @@ Friend Module Reach
     End Sub
 
     ''' <summary>A folder of this test run's own, so that runs side by side share no files.</summary>
-    Public ReadOnly TempFolder As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "ProfileGenerator.Tests." & Diagnostics.Process.GetCurrentProcess().Id)).FullName
+    Public ReadOnly TempFolder As String = OwnFolder()
+
+    ''' <summary>
+    ''' Makes the run's folder. It goes when the run ends, and so do the folders that Form1 makes under My Documents
+    ''' (Velmerel\Profiles) when they were not there before and are still empty.
+    ''' </summary>
+    Private Function OwnFolder() As String
+        Dim folder As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "ProfileGenerator.Tests." & Diagnostics.Process.GetCurrentProcess().Id)).FullName
+        Dim velmerel As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Velmerel")
+        Dim made As String() = {IO.Path.Combine(velmerel, "Profiles"), velmerel}.Where(Function(f) Not IO.Directory.Exists(f)).ToArray()
+        Dim cleanUp As EventHandler = Sub()
+                                          If IO.Directory.Exists(folder) Then IO.Directory.Delete(folder, True)
+                                          For Each f As String In made
+                                              If IO.Directory.Exists(f) AndAlso Not IO.Directory.EnumerateFileSystemEntries(f).Any() Then IO.Directory.Delete(f)
+                                          Next
+                                      End Sub
+        AddHandler AppDomain.CurrentDomain.DomainUnload, cleanUp
+        AddHandler AppDomain.CurrentDomain.ProcessExit, cleanUp
+        Return folder
+    End Function
 
     ''' <summary>The text of the last message box WithDialog answered.</summary>
     Public LastMessage As String
 
+    ' The dialogs of the window test that is running: whether a WithDialog call is under way, its answer, the dialog it
+    ' got and that dialog's caption, and the first failure, thrown when the call ends or else when the form closes.
+    Private Expecting As Boolean
+    Private Answer As Action(Of Form)
+    Private Answered As Boolean
+    Private Answering As Boolean
+    Private Tries As Integer
+    Private Current As Form
+    Private Caption As String
+    Private Failure As Exception
+
     ''' <summary>
-    ''' Runs action; the modal dialog it opens goes to answer (a message box is just closed). Returns the dialog's caption,
-    ''' or Nothing when none opened. A second dialog fails the call.
+    ''' Makes a form (after this module has noted the folders that were there) and watches for modal dialogs while it is
+    ''' open: the one a WithDialog call expects goes to its answer, any other fails the test. Each is closed, on later
+    ''' ticks again while it stays open, so no test waits on a dialog.
+    ''' </summary>
+    Public Function Watched(Of T As Form)(ByVal make As Func(Of T)) As T
+        Dim form As T = make()
+        ' Two timers: a timer waits while its tick runs an answer, and the other one sees a dialog that the answer opens.
+        For Each timer As Timer In {New Timer With {.Interval = 50}, New Timer With {.Interval = 50}}
+            AddHandler timer.Tick, AddressOf Tick
+            AddHandler form.Disposed, Sub() timer.Dispose()
+            timer.Start()
+        Next
+        AddHandler form.Disposed, Sub() ThrowFailure()
+        Return form
+    End Function
+
+    Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
+        Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+        If dialog Is Nothing Then Return
+        Dim text As FieldInfo = dialog.GetType().GetField("msgbox_text", Flags)
+        If dialog IsNot Current Then
+            If Not Expecting OrElse Current IsNot Nothing Then
+                Failure = If(Failure, New Exception("Unexpected dialog: " & dialog.Text & " " & CStr(text?.GetValue(dialog))))
+                Close(dialog)
+                Return
+            End If
+            Current = dialog
+            Caption = dialog.Text
+            If text IsNot Nothing Then LastMessage = CStr(text.GetValue(dialog))
+            Answered = Answer Is Nothing
+            Tries = 0
+        End If
+        If Answering Then Return
+        If Not Answered Then
+            Answering = True
+            Try
+                Answer(dialog)
+            Catch ex As Exception
+                ' A dialog still being built is answered on a later tick.
+                Tries += 1
+                If Tries < 40 Then Return
+                Failure = If(Failure, ex)
+            Finally
+                Answering = False
+            End Try
+            Answered = True
+        End If
+        Close(dialog)
+    End Sub
+
+    Private Sub Close(ByVal dialog As Form)
+        If dialog.Visible Then dialog.Close()
+        ' Close does nothing while the dialog is disabled or another modal window is active; a result ends its loop all the same.
+        If dialog.Visible AndAlso dialog.DialogResult = DialogResult.None Then dialog.DialogResult = DialogResult.Cancel
+    End Sub
+
+    Private Sub ThrowFailure()
+        Dim ex As Exception = Failure
+        Failure = Nothing
+        If ex IsNot Nothing Then Throw ex
+    End Sub
+
+    ''' <summary>
+    ''' Runs action on a watched form; the modal dialog it opens goes to answer (a message box is just closed). Returns
+    ''' the dialog's caption, or Nothing when none opened. A second dialog fails the call.
     ''' </summary>
     Public Function WithDialog(ByVal action As Action, Optional ByVal answer As Action(Of Form) = Nothing) As String
-        Dim caption As String = Nothing
-        Dim failure As Exception = Nothing
-        Dim seen As New List(Of Form)
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not seen.Contains(f))
-                                   If dialog Is Nothing Then Return
-                                   seen.Add(dialog)
-                                   Dim text As Reflection.FieldInfo = dialog.GetType().GetField("msgbox_text", Flags)
-                                   If seen.Count > 1 Then
-                                       failure = If(failure, New Exception("Unexpected dialog: " & dialog.Text & " " & CStr(text?.GetValue(dialog))))
-                                   Else
-                                       caption = dialog.Text
-                                       If text IsNot Nothing Then LastMessage = CStr(text.GetValue(dialog))
-                                       Try
-                                           If answer IsNot Nothing Then answer(dialog)
-                                       Catch ex As Exception
-                                           failure = ex
-                                       End Try
-                                   End If
-                                   If dialog.Visible Then dialog.Close()
-                               End Sub
-        timer.Start()
+        Current = Nothing
+        Caption = Nothing
+        Reach.Answer = answer
+        Expecting = True
         Try
             action()
         Finally
-            timer.Dispose()
+            Expecting = False
         End Try
-        If failure IsNot Nothing Then Throw failure
-        Return caption
+        ThrowFailure()
+        Return Caption
     End Function
 
 End Module
