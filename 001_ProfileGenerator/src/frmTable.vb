@@ -217,7 +217,6 @@ Public Class frmTable
         ' The context menu is detached while a cell is edited and reattached here.
         lstvwProfile.ContextMenuStrip = ContextMenuStrip1
         If e.SubItemIndex = 2 Then
-            Dim item As VelmeRel.Controls.AdvancedCombobox.AdvancedComboBoxItem = DirectCast(myActionEditor.SelectedItem, VelmeRel.Controls.AdvancedCombobox.AdvancedComboBoxItem)
             lstvwProfile.Items(e.Item.Index).ImageIndex = System.Enum.Parse(GetType(Form1.ProfileTool), VelmeRel.Utility._String.ToCamelCase(e.Item.SubItems(2).Text))
         End If
         ' Every finished edit raises ProfileChanged with the captured rows.
