@@ -27,25 +27,12 @@ Friend Module Reach
         Run(o, name, o, EventArgs.Empty)
     End Sub
 
-    ''' <summary>A folder of this test run's own, so that runs side by side share no files.</summary>
+    ''' <summary>A folder of this test run's own, so that runs side by side share no files; it goes when the run ends.</summary>
     Public ReadOnly TempFolder As String = OwnFolder()
 
-    ''' <summary>
-    ''' Makes the run's folder. It goes when the run ends, and so do the folders that Form1 makes under My Documents
-    ''' (Velmerel\Profiles) when they were not there before and are still empty.
-    ''' </summary>
     Private Function OwnFolder() As String
         Dim folder As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "ProfileGenerator.Tests." & Diagnostics.Process.GetCurrentProcess().Id)).FullName
-        Dim velmerel As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Velmerel")
-        Dim made As String() = {IO.Path.Combine(velmerel, "Profiles"), velmerel}.Where(Function(f) Not IO.Directory.Exists(f)).ToArray()
-        Dim cleanUp As EventHandler = Sub()
-                                          If IO.Directory.Exists(folder) Then IO.Directory.Delete(folder, True)
-                                          For Each f As String In made
-                                              If IO.Directory.Exists(f) AndAlso Not IO.Directory.EnumerateFileSystemEntries(f).Any() Then IO.Directory.Delete(f)
-                                          Next
-                                      End Sub
-        AddHandler AppDomain.CurrentDomain.DomainUnload, cleanUp
-        AddHandler AppDomain.CurrentDomain.ProcessExit, cleanUp
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() IO.Directory.Delete(folder, True)
         Return folder
     End Function
 
@@ -64,9 +51,8 @@ Friend Module Reach
     Private Failure As Exception
 
     ''' <summary>
-    ''' Makes a form (after this module has noted the folders that were there) and watches for modal dialogs while it is
-    ''' open: the one a WithDialog call expects goes to its answer, any other fails the test. Each is closed, on later
-    ''' ticks again while it stays open, so no test waits on a dialog.
+    ''' Makes a form and watches for modal dialogs while it is open: the one a WithDialog call expects goes to its answer,
+    ''' any other fails the test. Each is closed, on later ticks again while it stays open, so no test waits on a dialog.
     ''' </summary>
     Public Function Watched(Of T As Form)(ByVal make As Func(Of T)) As T
         Dim form As T = make()

@@ -9,7 +9,7 @@ Imports VelmeRel.Utility
 ''' <summary>
 ''' The program as a user drives it: one main window, opened once, with the simulated camera. The run keeps its files and
 ''' settings in its own temporary folder, starts without the machine-wide gratings and MP10 reference (CommonApplicationData)
-''' and what it and its file dialogs write into the home folder, and puts back at its end what stood there before.
+''' and the thermal profiler's folder in the home folder, and puts back at its end what stood there before.
 ''' </summary>
 Public Class Program
     Private Shared mMain As frmMain
@@ -20,11 +20,8 @@ Public Class Program
     Private Shared Function Redirect() As String
         Dim folder As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath, "SurfaceMeasurement.Tests." & Process.GetCurrentProcess.Id)).FullName
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", folder)
-        Dim home As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
-        ' Mono's file dialogs keep their settings in memory and write them to the home folder (.mono/mwf_config) as the run ends: not the tests' settings.
-        GC.SuppressFinalize(GetType(Form).Assembly.GetType("System.Windows.Forms.MWFConfig").GetField("Instance", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing))
         PutBack = CType([Delegate].Combine(Keep(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "Velmerel")),
-                                           Keep(IO.Path.Combine(home, "Velmerel", "Thermal Profiler"))), Action)
+                                           Keep(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "Velmerel", "Thermal Profiler"))), Action)
         Return folder
     End Function
 
