@@ -9,12 +9,19 @@ Imports VelmeRel.Utility
 <Collection("Program")>
 Public Class ThermalProfilerTests
 
-    ''' <summary>A field of the form; a WithEvents control is read through its property.</summary>
-    Friend Shared Function Field(ByVal target As Object, ByVal name As String) As Object
-        Const all As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
-        Dim f As FieldInfo = target.GetType.GetField(name, all)
-        If f IsNot Nothing Then Return f.GetValue(target)
-        Return target.GetType.GetProperty(name, all).GetValue(target, Nothing)
+    ''' <summary>Ends the profiler window and deletes the run's result folder, which it leaves in the temporary folder.</summary>
+    Private Shared Sub Close(ByVal profiler As frmThermalProfiler)
+        profiler.CleanUp()
+        profiler.Dispose()
+        If Program.Field(profiler, "TemporaryResultFolder") IsNot Nothing Then IO.Directory.Delete(CStr(Program.Field(profiler, "TemporaryResultFolder")), True)
+    End Sub
+
+    ''' <summary>Notes each dialog's caption in answered and accepts the profile setup.</summary>
+    Private Shared Function Answer(ByVal answered As List(Of String)) As Action(Of Form)
+        Return Sub(f)
+                   answered.Add(f.Text)
+                   If TypeOf f Is frmProfileSetup Then Program.Invoke(f, "OK_Button_Click", f, EventArgs.Empty)
+               End Sub
     End Function
 
     ''' <summary>A profile as the profile editor saves it: a ramp with a measurement (Acquisition) at step 2.</summary>
@@ -42,7 +49,7 @@ Public Class ThermalProfilerTests
         Program.WithDialogs(Sub()
             Dim profiler As New frmThermalProfiler
             Try
-                Dim table As ListView = CType(Field(profiler, "lstTable"), ListView)
+                Dim table As ListView = CType(Program.Field(profiler, "lstTable"), ListView)
                 Assert.Equal(5, table.Items.Count)
                 Assert.Equal("StartMeasurement", table.Items(2).SubItems(3).Text)
 
@@ -53,7 +60,7 @@ Public Class ThermalProfilerTests
                 Program.Invoke(profiler, "PauseResumeToolStripMenuItem_Click", Nothing, EventArgs.Empty)
                 Assert.Equal(ThermalProfiler.State_t.ACTIVE, ThermalProfiler.singleton.state)
 
-                Dim tabs As TabControl = CType(Field(profiler, "TabControl1"), TabControl)
+                Dim tabs As TabControl = CType(Program.Field(profiler, "TabControl1"), TabControl)
                 Assert.True(Program.Pump(60000, Function() ThermalProfiler.singleton.state = ThermalProfiler.State_t.COMPLETED AndAlso tabs.Enabled))
                 Assert.Contains("Profile Setup", answered)
                 Assert.Contains("Save Output Profile", answered)
@@ -62,28 +69,22 @@ Public Class ThermalProfilerTests
                 ' Each step's row shows its step number and the thermocouple; the graph has a point per step.
                 Assert.Equal("5", table.Items(4).SubItems(1).Text)
                 Assert.NotEqual("", table.Items(4).SubItems(5).Text)
-                Dim pane As ZedGraph.GraphPane = CType(Field(profiler, "myPane"), ZedGraph.GraphPane)
+                Dim pane As ZedGraph.GraphPane = CType(Program.Field(profiler, "myPane"), ZedGraph.GraphPane)
                 Assert.Equal(5, pane.CurveList("Process 1").Points.Count)
 
                 ' The measurement got one tab; its result was saved and is shown there once saved.
                 Assert.Equal(1, tabs.TabCount)
-                Assert.Equal(1, CInt(Field(profiler, "AcquisitionCounter")))
-                Dim resultFile As String = Path.Combine(CStr(Field(profiler, "TemporaryResultFolder")), "1.zenvetra_disp")
-                Dim shown As Object = Field(profiler, "DisplacementAndPhaseImageTabControl")
+                Assert.Equal(1, CInt(Program.Field(profiler, "AcquisitionCounter")))
+                Dim resultFile As String = Path.Combine(CStr(Program.Field(profiler, "TemporaryResultFolder")), "1.zenvetra_disp")
+                Dim shown As Object = Program.Field(profiler, "DisplacementAndPhaseImageTabControl")
                 Assert.True(Program.Pump(20000, Function() tabs.TabPages(0).Controls.Contains(CType(shown, Control))))
                 Assert.True(File.Exists(resultFile))
             Finally
                 ThermalProfiler.singleton.stop()
                 Program.Pump(1000, Function() Not ThermalProfiler.singleton.IsRunning)
-                profiler.CleanUp()
-                profiler.Dispose()
-                ' The run's result folder lies in the system's temporary folder, outside the tests' own.
-                If Field(profiler, "TemporaryResultFolder") IsNot Nothing Then IO.Directory.Delete(CStr(Field(profiler, "TemporaryResultFolder")), True)
+                Close(profiler)
             End Try
-        End Sub, Sub(f)
-                     answered.Add(f.Text)
-                     If TypeOf f Is frmProfileSetup Then Program.Invoke(f, "OK_Button_Click", f, EventArgs.Empty)
-                 End Sub)
+        End Sub, Answer(answered))
     End Sub
 
     <Fact>
@@ -96,25 +97,19 @@ Public Class ThermalProfilerTests
         Program.WithDialogs(Sub()
             Dim profiler As New frmThermalProfiler
             Try
-                Dim startStop As ToolStripMenuItem = CType(Field(profiler, "StartStopToolStripMenuItem"), ToolStripMenuItem)
+                Dim startStop As ToolStripMenuItem = CType(Program.Field(profiler, "StartStopToolStripMenuItem"), ToolStripMenuItem)
                 Program.Invoke(profiler, "StartStopToolStripMenuItem_Click", startStop, EventArgs.Empty)
                 Assert.True(Program.Pump(5000, Function() ThermalProfiler.singleton.state = ThermalProfiler.State_t.ACTIVE))
                 Program.Invoke(profiler, "StartStopToolStripMenuItem_Click", startStop, EventArgs.Empty)
                 Assert.True(Program.Pump(20000, Function() answered.Contains("Save Profile Graph")))
                 Assert.Equal(ThermalProfiler.State_t.STOPPED, ThermalProfiler.singleton.state)
                 Assert.Contains("Save Output Profile", answered)
-                Dim table As ListView = CType(Field(profiler, "lstTable"), ListView)
+                Dim table As ListView = CType(Program.Field(profiler, "lstTable"), ListView)
                 Assert.Equal("", table.Items(4).SubItems(1).Text)
             Finally
-                profiler.CleanUp()
-                profiler.Dispose()
-                ' The run's result folder lies in the system's temporary folder, outside the tests' own.
-                If Field(profiler, "TemporaryResultFolder") IsNot Nothing Then IO.Directory.Delete(CStr(Field(profiler, "TemporaryResultFolder")), True)
+                Close(profiler)
             End Try
-        End Sub, Sub(f)
-                     answered.Add(f.Text)
-                     If TypeOf f Is frmProfileSetup Then Program.Invoke(f, "OK_Button_Click", f, EventArgs.Empty)
-                 End Sub)
+        End Sub, Answer(answered))
     End Sub
 
     <Fact>
@@ -125,7 +120,7 @@ Public Class ThermalProfilerTests
         Using monitor As New frmThermocoupleMonitor
             Program.WithDialogs(Sub() monitor.ShowDialog(),
                                 Sub(f)
-                                    Dim pane As ZedGraph.GraphPane = CType(Field(monitor, "ZedGraphControl1"), ZedGraph.ZedGraphControl).GraphPane
+                                    Dim pane As ZedGraph.GraphPane = CType(Program.Field(monitor, "ZedGraphControl1"), ZedGraph.ZedGraphControl).GraphPane
                                     If pane.CurveList(0).Points.Count < 3 Then Throw New InvalidOperationException("fewer than three readings charted")
                                     charted = pane.CurveList.Select(Function(c) c.Points.Count).ToList
                                 End Sub)
@@ -182,7 +177,7 @@ Public Class MotionDicAndTrackingTests
         Program.WithDialogs(Sub()
             Try
                 Assert.True(Program.Pump(30000, Function() AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE))
-                Dim status As ToolStripStatusLabel = CType(ThermalProfilerTests.Field(Program.Camera, "tsslPartTracking"), ToolStripStatusLabel)
+                Dim status As ToolStripStatusLabel = CType(Program.Field(Program.Camera, "tsslPartTracking"), ToolStripStatusLabel)
                 Program.Camera.Acquire(frmCamera.SpecializedPartTrackingFunctionValue.TrackParts)
                 Assert.True(Program.Pump(30000, Function() status.Text.EndsWith("1 instances found")), status.Text)
                 Assert.True(Program.Pump(30000, Function() AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE))
@@ -277,8 +272,8 @@ Public Class ThermalProfilerRules
         Dim result As DialogResult
         Program.WithDialogs(Sub() result = CType(dlg, VelmeRel.Controls.IfrmNumericalInputDialog).ShowDialog(),
                             Sub(f)
-                                CType(ThermalProfilerTests.Field(dlg, "nudValue"), NumericUpDown).Text = "3"
-                                CType(ThermalProfilerTests.Field(dlg, "OK_Button"), Button).PerformClick()
+                                CType(Program.Field(dlg, "nudValue"), NumericUpDown).Text = "3"
+                                CType(Program.Field(dlg, "OK_Button"), Button).PerformClick()
                             End Sub)
         Assert.Equal(DialogResult.OK, result)
         Assert.Equal(3.0F, dlg.Value)
