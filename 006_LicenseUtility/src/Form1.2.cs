@@ -455,12 +455,16 @@ namespace LicenseUtility
 				((System.Windows.Forms.Control)this).BackColor = backColor;
 				backColor = SystemColors.Control;
 				statusStrip1.BackColor = backColor;
-				// The worker is started before the modal dialog is shown. The completion handler
+				// The worker is started once the modal dialog is shown. The completion handler
 				// closes _prog_dlg, so the dialog must be assigned before any completion event is
 				// processed on the UI thread.
-				bgWorker1.RunWorkerAsync();
+				if (bgWorker1.IsBusy)
+				{
+					return;
+				}
 				Application.DoEvents();
 				_impl._prog_dlg = new ScanningKeysDialog();
+				_impl._prog_dlg.Shown += delegate { bgWorker1.RunWorkerAsync(); };
 				System.Drawing.Size size = Size;
 				System.Drawing.Size size2 = _impl._prog_dlg.Size;
 				System.Drawing.Point location = Location;
