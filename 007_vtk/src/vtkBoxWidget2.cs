@@ -50,8 +50,8 @@ namespace vtk
         }
 
         /// <summary>
-        /// A null o throws NullReferenceException. A failed check throws ApplicationException, so a
-        /// successful call always returns a new non-null wrapper.
+        /// A null o throws NullReferenceException. A failed vtkObject check throws
+        /// ApplicationException; a failed cast to this class returns null.
         /// </summary>
         public static unsafe vtkBoxWidget2 SafeDownCast(vtkObject o)
         {
@@ -67,6 +67,10 @@ namespace vtk
                 throw new ApplicationException("Could not downcast pointer to native class.");
             }
             global::vtkBoxWidget2* ptr4 = Module1.po((global::vtkObjectBase*)obj);
+            if (ptr4 == null)
+            {
+                return null;
+            }
             ptr = (IntPtr)(void*)ptr4;
             result = new vtkBoxWidget2(ptr, false);
             return result;
