@@ -37,6 +37,7 @@ namespace vtk
       IntPtr o0 = vtkObject_SafeDownCast_02(o.GetNativePointer());
       if (o0 == IntPtr.Zero) throw new ApplicationException("Could not downcast pointer to native class.");
       IntPtr retVal = vtkCenteredSliderWidget_MC_Downcast_0(o0);
+      if (retVal == IntPtr.Zero) return null;
       vtkCenteredSliderWidget retObject = new vtkCenteredSliderWidget(retVal, false);
       return retObject;
     }
