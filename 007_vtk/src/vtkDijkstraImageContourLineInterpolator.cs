@@ -44,6 +44,8 @@ namespace vtk{
       if (!((nint)tempInput != 0))
         throw new ApplicationException("Could not downcast pointer to native class.");
       global::vtkDijkstraImageContourLineInterpolator *tempReturn = vtkDijkstraImageContourLineInterpolator_SafeDownCast((global::vtkObjectBase*)tempInput);
+      if (!((nint)tempReturn != 0))
+        return null;
       IntPtr tempReturnObj = new IntPtr(tempReturn);
       return new vtkDijkstraImageContourLineInterpolator(tempReturnObj, false);
     }
