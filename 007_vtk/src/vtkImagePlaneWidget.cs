@@ -43,8 +43,11 @@ public unsafe class vtkImagePlaneWidget : vtkPolyDataSourceWidget {
   if(temp == (global::vtkObject*) 0)
      throw new System.ApplicationException("Could not downcast pointer to native class.");
 
-    // Only the vtkObject step is checked. The class-specific cast result is wrapped as returned.
-    IntPtr mangledString = new IntPtr(Module1.root_vtkImagePlaneWidget(temp));
+    // A zero class-specific cast result returns null. Any other result is wrapped as returned.
+    global::vtkImagePlaneWidget* temp1 = Module1.root_vtkImagePlaneWidget(temp);
+    if(temp1 == (global::vtkImagePlaneWidget*) 0)
+      return null;
+    IntPtr mangledString = new IntPtr(temp1);
     return new vtkImagePlaneWidget(mangledString, false);
   }
 

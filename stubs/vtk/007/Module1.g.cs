@@ -339,7 +339,7 @@ internal unsafe partial class Module1
     internal static unsafe global::vtkSliderRepresentation* rf(global::vtkObjectBase* a0) { return (global::vtkSliderRepresentation*)VtkStandIn.Ptr(); }
     internal static unsafe global::vtkContourLineInterpolator* ro(global::vtkObjectBase* a0) { return (global::vtkContourLineInterpolator*)VtkStandIn.Ptr(); }
     internal static unsafe global::vtkAbstractPropPicker* root_vtkAbstractPropPicker(void* a0) { return (global::vtkAbstractPropPicker*)VtkStandIn.Ptr(); }
-    internal static unsafe void* root_vtkImagePlaneWidget(global::vtkObject* a0) { return VtkStandIn.Ptr(); }
+    internal static unsafe global::vtkImagePlaneWidget* root_vtkImagePlaneWidget(global::vtkObject* a0) { return (global::vtkImagePlaneWidget*)VtkStandIn.Ptr(); }
     internal static unsafe global::vtkImagePlaneWidget* root_vtkImagePlaneWidget(void* a0) { return (global::vtkImagePlaneWidget*)VtkStandIn.Ptr(); }
     internal static unsafe double* root_vtkImagePlaneWidget_GetCenter(global::vtkImagePlaneWidget* a0) { return (double*)VtkStandIn.Ptr(); }
     internal static unsafe void* root_vtkImagePlaneWidget_GetClassName(global::vtkImagePlaneWidget* a0) { return VtkStandIn.Ptr(); }
