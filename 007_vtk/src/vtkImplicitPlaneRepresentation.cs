@@ -108,8 +108,13 @@ namespace vtk
     throw new ApplicationException("Could not downcast pointer to native class.");
     }
 
-    // The native cast alone decides the result, which is wrapped directly as this type.
+    // The native cast alone decides the result, which is null when the cast fails and is otherwise
+    // wrapped directly as this type.
     tempReturn = vtkImplicitPlaneRepresentation_SafeDownCast(refo.GetNativePointer());
+    if (tempReturn == IntPtr.Zero)
+    {
+    return null;
+    }
     return new vtkImplicitPlaneRepresentation(tempReturn, false);
     }
 
