@@ -84,8 +84,12 @@ namespace vtk
     throw new ApplicationException("Could not downcast pointer to native class.");
     }
 
-    // Whatever the native cast returns is wrapped as this type.
+    // A non-null result of the native cast is wrapped as this type; a null result gives null.
     tempReturn = vtkImplicitPlaneWidget_SafeDownCast(refo.GetNativePointer());
+    if (IntPtr.Zero == tempReturn)
+    {
+    return null;
+    }
     return new vtkImplicitPlaneWidget(tempReturn, false);
     }
 
