@@ -48,8 +48,8 @@ namespace vtk {
         
         /// <summary>
         /// This method is static, so it reads the argument's pointer rather than this instance's. A
-        /// null o throws NullReferenceException at GetNativePointer. A failed cast throws
-        /// ApplicationException instead of returning null.
+        /// null o throws NullReferenceException at GetNativePointer. A failed vtkObject cast throws
+        /// ApplicationException; a failed cast to this class returns null.
         /// </summary>
         public static new unsafe vtkLineWidget SafeDownCast(vtkObject o) {
             
@@ -63,6 +63,9 @@ namespace vtk {
                 throw new global::System.ApplicationException("Could not downcast pointer to native class.");
             }
             global::vtkLineWidget* result = Module1.zn(((global::vtkObjectBase*)(op)));
+            if ((((IntPtr)(result)) == IntPtr.Zero)) {
+                return null;
+            }
             IntPtr result_cast = new IntPtr(((void*)(result)));
             return new vtkLineWidget(result_cast, false);
         }
