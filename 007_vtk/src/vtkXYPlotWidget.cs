@@ -45,6 +45,10 @@ namespace vtk {
             }
             
             global::vtkXYPlotWidget* retVal = global::Module1.anc((global::vtkObjectBase*)o_cxxSelf);
+            if(retVal == null)
+            {
+                return null;
+            }
             global::System.IntPtr retValPtrLocal=new global::System.IntPtr((void*) retVal);
             return new vtkXYPlotWidget(retValPtrLocal, false);
         }
