@@ -75,9 +75,14 @@ unsafe public class vtkAmoebaMinimizer : vtk.vtkObject
       throw new ApplicationException("Could not downcast pointer to native class.");
     }
 
-    // A null result from this second cast is not checked, so a mismatched type yields a wrapper
-    // holding a zero pointer rather than an exception.
+    // A null result from this second cast means a mismatched type, which yields null rather than
+    // an exception.
     native = Module1.xd((global::vtkObjectBase*) native_o);
+
+    if (IntPtr.Zero == ((IntPtr) native))
+    {
+      return null;
+    }
 
     retTemp = (IntPtr) native;
     ret = new vtkAmoebaMinimizer(retTemp, false);
