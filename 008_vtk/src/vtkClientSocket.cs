@@ -61,6 +61,8 @@ public class vtkClientSocket : vtkSocket {
     if (tmp == IntPtr.Zero)
       throw new System.ApplicationException("Could not downcast pointer to native class.");
     Ret = vtkClientSocket_Cast(tmp);
+    if (Ret == IntPtr.Zero)
+      return null;
     return new vtkClientSocket(Ret, false);
   }
 
