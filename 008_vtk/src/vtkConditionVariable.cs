@@ -70,6 +70,8 @@ public class vtkConditionVariable : vtkObject {
     if (tmp == IntPtr.Zero)
       throw new System.ApplicationException("Could not downcast pointer to native class.");
     Ret = vtkConditionVariable_Cast(tmp);
+    if (Ret == IntPtr.Zero)
+      return null;
     return new vtkConditionVariable(Ret, false);
   }
 
