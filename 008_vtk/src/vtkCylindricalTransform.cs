@@ -74,11 +74,14 @@ namespace vtk {
                 temp00 = o.GetNativePointer();
                 tempReturn0 = vtkObjectCSharpWrapper.SWIGDowncast(((global::vtkObjectBase*)temp00.ToPointer()));
                 // Only a failed vtkObject downcast throws. A failed cast to
-                // vtkCylindricalTransform is still wrapped and is not null-checked.
+                // vtkCylindricalTransform returns null.
                 if ((null == tempReturn0)) {
                     throw new global::System.ApplicationException("Could not downcast pointer to native class.");
                 }
                 tempReturn1 = vtkCylindricalTransformCSharpWrapper.SWIGDowncast(((global::vtkObjectBase*)tempReturn0));
+                if ((null == tempReturn1)) {
+                    return null;
+                }
                 tempReturn2 = new global::System.IntPtr(((void*)tempReturn1));
                 tempReturn3 = new vtkCylindricalTransform(tempReturn2, false);
                 return tempReturn3;
