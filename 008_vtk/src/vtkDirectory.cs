@@ -50,17 +50,18 @@ public partial class vtkDirectory : vtkObject {
   }
   /// <summary>
   /// The native call fills the unmanaged copy of buf, at most len bytes; that copy is read back and
-  /// freed before the returned pointer is read.
+  /// freed after the returned pointer is read.
   /// </summary>
   public static string GetCurrentWorkingDirectory(string buf, uint len) {
-    IntPtr native_buf = Marshal.StringToHGlobalAnsi(buf);
+    IntPtr native_buf = Marshal.StringToHGlobalAnsi(buf.PadRight((int)len));
     IntPtr cppResult =  vtkDirectory_GetCurrentWorkingDirectory_20(native_buf, len);
     // Strings are immutable, so Remove and Insert build new strings and leave buf unchanged; only
     // the return value carries the result.
     buf.Remove(0, buf.Length);
     buf.Insert(0, Marshal.PtrToStringAnsi(native_buf));
+    string result = Marshal.PtrToStringAnsi(cppResult);
     Marshal.FreeHGlobal(native_buf);
-    return Marshal.PtrToStringAnsi(cppResult);
+    return result;
   }
   public static int MakeDirectory(string dir) {
     IntPtr native_dir = Marshal.StringToHGlobalAnsi(dir);
