@@ -47,6 +47,10 @@ namespace vtk
                 throw new System.ApplicationException ( "Could not downcast pointer to native class." );
             }
             global::vtkFunctionParser* __ret = Module1.ajo ( (global::vtkObjectBase*) value );
+            if (__ret == null)
+            {
+                return null;
+            }
             __intPtr = new global::System.IntPtr ( (void*) __ret );
             return new global::vtk.vtkFunctionParser ( __intPtr, false );
         }
