@@ -55,8 +55,11 @@ public partial class vtkSphericalTransform : vtkWarpTransform
         "Could not downcast pointer to native class.");
       }
     IntPtr _richTmp_ = vtkSphericalTransform_SafeDownCast_63(_o_);
-    // The downcast result is wrapped without a zero check, so a mismatched o gives a wrapper
-    // around a zero pointer.
+    // A zero downcast result means o is not a spherical transform, and null is returned.
+    if (_richTmp_ == IntPtr.Zero)
+      {
+      return null;
+      }
     return new vtkSphericalTransform(_richTmp_, false);
   }
 
