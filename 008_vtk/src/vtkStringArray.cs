@@ -77,10 +77,14 @@ namespace vtk
                 throw new ApplicationException("Could not downcast pointer to native class.");
             }
             global::vtkStringArray * temp;
-            // The second cast narrows the vtkObject to vtkStringArray, and its result is wrapped
-            // as it comes back.
+            // The second cast narrows the vtkObject to vtkStringArray; null is returned when it
+            // fails, otherwise its result is wrapped.
             temp = global::vtkStringArrayC.vtkStringArray_SafeDownCast(oo);
             global::System.IntPtr pTemp = (global::System.IntPtr)temp;
+            if (IntPtr.Zero == pTemp)
+            {
+                return null;
+            }
             return new vtkStringArray(pTemp, false);
         } //SafeDownCast()
         /// <summary>
