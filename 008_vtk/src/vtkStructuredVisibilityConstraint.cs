@@ -47,16 +47,16 @@ public class vtkStructuredVisibilityConstraint : vtkObject {
     } while (false);
   }
   /// <summary>
-  /// A type mismatch throws instead of returning null, so callers cannot test the result against
-  /// null. A null o throws NullReferenceException when its pointer is read.
+  /// A type mismatch returns null. A null o throws NullReferenceException when its pointer is
+  /// read.
   /// </summary>
   public static unsafe vtkStructuredVisibilityConstraint SafeDownCast(vtkObject o) {
     global::vtkObject* __result0;
      nint __intPtr0;
     vtkStructuredVisibilityConstraint __result1;
     do {
-      // The object is first checked as a vtkObject and then as this type; either check failing
-      // throws.
+      // The object is first checked as a vtkObject, which throws on failure, and then as this
+      // type, which returns null on failure.
       IntPtr __1 = o.GetNativePointer();
       __result0 = global::Module1.
       xc((global::vtkObjectBase*)__1.ToPointer());
@@ -65,6 +65,8 @@ public class vtkStructuredVisibilityConstraint : vtkObject {
       global::vtkStructuredVisibilityConstraint* __ret = 
       Module1.
       blq((global::vtkObjectBase*)__result0);
+      if ((IntPtr) __ret == IntPtr.Zero)
+          return null;
       __intPtr0 = new IntPtr(__ret);
       __result1 = new vtkStructuredVisibilityConstraint(__intPtr0, false);
       return __result1;
