@@ -45,9 +45,9 @@ namespace vtk
              {
                  global::vtkObject* native_ret = Module1.xc((global::vtkObjectBase*)o.GetNativePointer().ToPointer());
                  if (native_ret == null) throw new ApplicationException("Could not downcast pointer to native class.");
-                 // Only the general object cast is null-checked; the typed cast result is wrapped
-                 // without a check.
+                 // The general object cast throws on null; a null typed cast result returns null.
                  global::vtkTypeInt32Array* _fixedret_ = Module1.bvr((global::vtkObjectBase*)native_ret);
+                 if (_fixedret_ == null) return null;
                  native = new IntPtr(_fixedret_);
              }
              return new vtkTypeInt32Array(native, false);
