@@ -46,10 +46,10 @@ namespace vtk
          {   IntPtr native;
              {
                  global::vtkObject* native_ret = Module1.xc((global::vtkObjectBase*)o.GetNativePointer().ToPointer());
-                 // Only the general object cast is null-checked; the typed cast result on the next
-                 // line is wrapped as is.
+                 // A failed general object cast throws; a failed typed cast yields null.
                  if (native_ret == null) throw new ApplicationException("Could not downcast pointer to native class.");
                  global::vtkUnsignedLongLongArray* _fixedret_ = Module1.buy((global::vtkObjectBase*)native_ret);
+                 if (_fixedret_ == null) return null;
                  native = new IntPtr(_fixedret_);
              }
              return new vtkUnsignedLongLongArray(native, false);
