@@ -51,8 +51,7 @@ namespace vtk {
         
         /// <summary>
         /// Only a null result from the first cast to the native object type throws. A failed cast
-        /// to the array type is not checked here, so the null pointer is wrapped as it is and the
-        /// caller gets a wrapper rather than null.
+        /// to the array type returns null rather than a wrapper.
         /// </summary>
         public static unsafe vtkUnsignedShortArray SafeDownCast(vtkObject o) {
             global::vtkObject* tempReturn8;
@@ -66,6 +65,9 @@ namespace vtk {
                 throw new ApplicationException("Could not downcast pointer to native class.");
             }
             tempReturn10 = Module1.DowncastToUnsignedShortArray(((global::vtkObjectBase*)(tempReturn8)));
+            if ((((IntPtr)tempReturn10) == ((IntPtr)0))) {
+                return null;
+            }
             tempReturn9 = ((System.IntPtr)(((void*)tempReturn10)));
             return new vtk.vtkUnsignedShortArray(tempReturn9, false);
         }
