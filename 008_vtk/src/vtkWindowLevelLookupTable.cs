@@ -45,8 +45,8 @@ namespace vtk {
         }
 
         /// <summary>
-        /// A null o throws NullReferenceException. A failed cast to the lookup table type is
-        /// unchecked and still yields a wrapper around a null pointer.
+        /// A null o throws NullReferenceException. A failed cast to the lookup table type
+        /// returns null.
         /// </summary>
         public static unsafe vtkWindowLevelLookupTable SafeDownCast(vtkObject o) {
             global::vtkObject* tempReturn8;
@@ -58,6 +58,9 @@ namespace vtk {
                 throw new ApplicationException("Could not downcast pointer to native class.");
             }
             tempReturn10 = Module1.DowncastToWindowLevelLookupTable(((global::vtkObjectBase*)(tempReturn8)));
+            if ((((IntPtr)tempReturn10) == ((IntPtr)0))) {
+                return null;
+            }
             tempReturn9 = ((System.IntPtr)(((void*)tempReturn10)));
             return new vtk.vtkWindowLevelLookupTable(tempReturn9, false);
         }
