@@ -65,9 +65,11 @@ namespace vtk {
       throw new System.ApplicationException("Could not downcast pointer to native class.");
       }
 
-        // The cast result is wrapped without a null check. When o is a vtkObject of another type,
-        // this returns a non-null wrapper rather than null or an exception.
+        // When o is a vtkObject of another type, the cast result is null and this returns null.
         global::vtkXMLDataElement* tmp = Module1.vtkXMLDataElement_Cast((global::vtkObjectBase*)o_);
+        if (null == tmp) {
+          return null;
+        }
         IntPtr __retCast = new IntPtr(tmp);
         
 
