@@ -45,8 +45,7 @@ namespace vtk {
         }
 
         /// <summary>
-        /// A null o throws NullReferenceException. A failed cast to this type is not checked and
-        /// still produces a wrapper around a null pointer.
+        /// A null o throws NullReferenceException. A failed cast to this type returns null.
         /// </summary>
         public static unsafe vtkXMLFileOutputWindow SafeDownCast(vtkObject o) {
             global::vtkObject* tempReturn8;
@@ -58,6 +57,9 @@ namespace vtk {
                 throw new ApplicationException("Could not downcast pointer to native class.");
             }
             tempReturn10 = Module1.DowncastToXMLFileOutputWindow(((global::vtkObjectBase*)(tempReturn8)));
+            if ((((IntPtr)tempReturn10) == ((IntPtr)0))) {
+                return null;
+            }
             tempReturn9 = ((System.IntPtr)(((void*)tempReturn10)));
             return new vtk.vtkXMLFileOutputWindow(tempReturn9, false);
         }
