@@ -52,6 +52,9 @@ namespace vtk {
             }
             ptr1 = NativeMethods.vtkCharArray_SafeDownCast(((global::vtkObjectBase*) (ptr0)));
             intPtr0 = ((IntPtr) (((void*) (ptr1))));
+            if ((IntPtr.Zero == intPtr0)) {
+                return null;
+            }
             return new global::vtk.vtkCharArray(intPtr0, false);
         }
         
