@@ -185,7 +185,7 @@ namespace vtk {
         public vtkInformationExecutivePortVectorKey() : base(false) {
         bool __overflow_check_skipped = false;
         try {
-            IntPtr __result0 = new IntPtr(vtkInformationExecutivePortKey_New());
+            IntPtr __result0 = new IntPtr(vtkInformationExecutivePortVectorKey_New());
             SetNativePointer(__result0);
             // Marks success. Until this line the finally block treats the wrapper as failed and
             // disposes it.

@@ -194,8 +194,8 @@ namespace vtk
 
     partial class vtkInformationExecutivePortVectorKey
     {
-        private static unsafe void* vtkInformationExecutivePortKey_New() { return VtkStandIn.Ptr(); }
         private static unsafe sbyte* vtkInformationExecutivePortVectorKey_GetClassName(global::vtkObjectBase* a0) { return (sbyte*)VtkStandIn.Ptr(); }
+        private static unsafe void* vtkInformationExecutivePortVectorKey_New() { return VtkStandIn.Ptr(); }
         private static unsafe global::vtkInformationExecutivePortVectorKey* vtkInformationExecutivePortVectorKey_NewInstance(global::vtkInformationExecutivePortVectorKey* a0)
             { return (global::vtkInformationExecutivePortVectorKey*)VtkStandIn.Ptr(); }
         private static unsafe global::vtkInformationExecutivePortVectorKey* vtkInformationExecutivePortVectorKey_SafeDownCast(global::vtkObjectBase* a0)
