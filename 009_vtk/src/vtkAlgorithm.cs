@@ -51,8 +51,8 @@ namespace vtk
     
     /// <summary>
     /// Two-step resolution: the argument is first checked as a native object, then cast to the
-    /// stage type. Only the first step throws on failure; a null from the second step is still
-    /// wrapped.
+    /// stage type. Only the first step throws on failure; a null from the second step yields a null
+    /// result.
     /// </summary>
     public static unsafe vtkAlgorithm SafeDownCast(vtkObject o)
     {      
@@ -65,6 +65,10 @@ namespace vtk
         throw new System.ApplicationException("Could not downcast pointer to native class.");
       }
       global::vtkAlgorithm* __retval = Module1.vtkAlgorithm0((global::vtkObjectBase*)_Ret);
+      if (__retval == null)
+      {
+        return null;
+      }
       return new vtkAlgorithm(new IntPtr(__retval), false);
     }
     
