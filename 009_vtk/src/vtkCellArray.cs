@@ -47,6 +47,8 @@ namespace vtk
       if (!(0 != (nint) vtkObject_o))
         throw new ApplicationException("Could not downcast pointer to native class.");
       ret = Module1.zv((global::vtkObjectBase *) vtkObject_o);
+      if (!(0 != (nint) ret))
+        return null;
       result = new IntPtr(ret);
       return new vtkCellArray(result, false);
     }
