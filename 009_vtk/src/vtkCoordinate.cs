@@ -50,7 +50,7 @@ namespace vtk
       }
     }
     /// <summary>
-    /// Two-step downcast; the second step is unchecked and can wrap a null pointer.
+    /// Two-step downcast; returns null when the object is not a coordinate.
     /// </summary>
     public static new vtkCoordinate SafeDownCast(vtkObject o)
     {
@@ -62,6 +62,10 @@ namespace vtk
           throw new System.ApplicationException("Could not downcast pointer to native class.");
         }
         global::vtkCoordinate* tempSKret = Module1.vtkCoordinateSKMeth((global::vtkObjectBase*)tempo);
+        if (IntPtr.Zero == ((IntPtr)(void*)tempSKret))
+        {
+          return null;
+        }
         IntPtr tempret = new IntPtr(tempSKret);
         return new vtkCoordinate(tempret, false);
       }
