@@ -37,14 +37,15 @@ namespace vtk
         }
 
         /// <summary>
-        /// A wrapper is built even if the object is not a cylinder, and its zero pointer makes the
-        /// first member call throw.
+        /// Returns null if the object is not a cylinder; otherwise a wrapper around the native
+        /// cylinder is returned.
         /// </summary>
         public static unsafe vtkCylinder SafeDownCast(vtkObject o)
         {
               global::vtkObject* tempThis0 = Module1.wj((global::vtkObjectBase*)o.GetNativePointer().ToPointer());
               if ((IntPtr)tempThis0 == IntPtr.Zero) { throw new ApplicationException("Could not downcast pointer to native class."); }
               global::vtkCylinder* temp0 = Module1.ahq((global::vtkObjectBase*)tempThis0);
+              if ((IntPtr)temp0 == IntPtr.Zero) { return null; }
               IntPtr intPtr0 = new IntPtr((void*)temp0);
               vtkCylinder cppReturn = new vtkCylinder(intPtr0, false);
               return cppReturn;
