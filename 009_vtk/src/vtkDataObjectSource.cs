@@ -100,14 +100,14 @@ public class vtkDataObjectSource : vtkSource {
 
   /// <summary>
   /// Same create-then-dispose-on-failure pattern as the base constructor. The native object comes
-  /// from vtkSourceNew.
+  /// from vtkDataObjectSourceNew.
   /// </summary>
   public unsafe vtkDataObjectSource() : base( false )
   {
       bool created = false;
       try {
         IntPtr local_raw;
-        local_raw = new IntPtr(Module1.vtkSourceNew());
+        local_raw = new IntPtr(Module1.vtkDataObjectSourceNew());
         SetNativePointer( local_raw );
         created = true;
       }

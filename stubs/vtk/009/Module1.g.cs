@@ -810,6 +810,7 @@ internal unsafe partial class Module1
     internal static unsafe global::vtkDataObjectSource* vtkDataObjectSourceDown(global::vtkObjectBase* a0) { return (global::vtkDataObjectSource*)VtkStandIn.Ptr(); }
     internal static unsafe global::vtkDataObject* vtkDataObjectSourceGetOutput(global::vtkDataObjectSource* a0) { return (global::vtkDataObject*)VtkStandIn.Ptr(); }
     internal static unsafe global::vtkDataObject* vtkDataObjectSourceGetOutput(global::vtkDataObjectSource* a0, int a1) { return (global::vtkDataObject*)VtkStandIn.Ptr(); }
+    internal static unsafe void* vtkDataObjectSourceNew() { return VtkStandIn.Ptr(); }
     internal static unsafe global::vtkDataObjectSource* vtkDataObjectSourceNewInstance(global::vtkDataObjectSource* a0) { return (global::vtkDataObjectSource*)VtkStandIn.Ptr(); }
     internal static unsafe void vtkDataObjectSourceSetOutput(global::vtkDataObjectSource* a0, global::vtkDataObject* a1) { }
     internal static unsafe global::vtkDataObjectTypes* vtkDataObjectTypesDown(global::vtkObjectBase* a0) { return (global::vtkDataObjectTypes*)VtkStandIn.Ptr(); }
