@@ -47,22 +47,25 @@ public class vtkDataSetAttributes : vtkFieldData {
   }
   /// <summary>
   /// A null o throws NullReferenceException at GetNativePointer before any native call. An object
-  /// that cannot be downcast throws ApplicationException; it is never returned as null.
+  /// that is no vtkObject throws ApplicationException; one of another class returns null.
   /// </summary>
   public static unsafe  vtkDataSetAttributes SafeDownCast(vtkObject o) {
     global::vtkObject* obj;
     IntPtr resultPtr;
     global::vtkDataSetAttributes* result;
     var objHandle = o.GetNativePointer();
-    // The argument is first narrowed to the base type, then narrowed again to this type. Only the
-    // first step is checked for zero.
+    // The argument is first narrowed to the base type, then narrowed again to this type. Each
+    // step is checked for zero.
     obj = global::Module1.wj((global::vtkObjectBase*)objHandle.ToPointer());
     if ((nint)obj == 0) {
         throw new System.ApplicationException("Could not downcast pointer to native class.");
     }
-    // The second downcast is not checked for zero, so a result wrapping a zero pointer can be
+    // The second downcast is checked for zero as well, so no result wrapping a zero pointer is
     // returned here.
     result = global::Module1.alm((global::vtkObjectBase*)obj);
+    if ((nint)result == 0) {
+        return null;
+    }
     resultPtr = new IntPtr(result);
     return new vtkDataSetAttributes(resultPtr, false);
   }
