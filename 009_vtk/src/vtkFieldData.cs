@@ -89,6 +89,10 @@ namespace vtk
 			IntPtr nativeObject = RequireNative(NativeObjectSafeDownCast(o.GetNativePointer()));
 			IntPtr result;
 			result = NativeFieldDataSafeDownCast(nativeObject);
+			if (result == IntPtr.Zero)
+			{
+				return null;
+			}
 			return new vtkFieldData(result, false);
 		}
 		
