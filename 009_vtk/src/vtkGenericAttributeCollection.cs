@@ -46,13 +46,16 @@ namespace vtk {
             // runs.
             nint ip = o.GetNativePointer();
             tmpp = global::Module1.wj((global::vtkObjectBase*)ip);
-            // A failed first cast throws here, and a null result from the second cast is never
-            // checked, so the returned wrapper can hold a zero pointer.
+            // A failed first cast throws here, and a null result from the second cast makes the
+            // method return null.
             if ((nint)tmpp == 0) {
                 throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             r = global::Module1.ast((global::vtkObjectBase*)tmpp);
             nat = (nint)r;
+            if (nat == 0) {
+                return null;
+            }
             return new vtkGenericAttributeCollection(nat, false);
         }
 
