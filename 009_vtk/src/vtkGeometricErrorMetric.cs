@@ -59,7 +59,7 @@ public class vtkGeometricErrorMetric : vtkGenericSubdivisionErrorMetric {
   }
 
   /// <summary>
-  /// Throws rather than returning null when either the vtkObject check or the final downcast fails.
+  /// Throws when the vtkObject check fails, and returns null when the final downcast fails.
   /// </summary>
   public static unsafe vtkGeometricErrorMetric SafeDownCast(vtkObject o) {
       global::vtkObject* cheese = Module1.wj(
@@ -69,6 +69,9 @@ public class vtkGeometricErrorMetric : vtkGenericSubdivisionErrorMetric {
       }
       global::vtkGeometricErrorMetric* result = Module1.awz(
         (global::vtkObjectBase*)cheese);
+      if(result == null) { 
+        return null; 
+      }
       IntPtr ret = new IntPtr(result);
       return new vtkGeometricErrorMetric(ret, false);
   }
