@@ -40,8 +40,7 @@ public class vtkImageData : vtkDataSet {
   }
 
   /// <summary>
-  /// Only the vtkObject downcast is checked. The image-data downcast result is wrapped even when it
-  /// is null.
+  /// Only the vtkObject downcast is checked. A null image-data downcast result yields null.
   /// </summary>
   public static vtkImageData SafeDownCast( vtkObject o )
   {
@@ -55,6 +54,9 @@ public class vtkImageData : vtkDataSet {
       }
       local2 = Module1.vtkImageDataDown((global::vtkObjectBase*)local1);
       local0 = (IntPtr)local2;
+    }
+    if (IntPtr.Zero == local0) {
+      return null;
     }
     return new vtkImageData(local0, false);
   }
