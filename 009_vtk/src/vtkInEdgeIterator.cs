@@ -47,6 +47,10 @@ namespace vtk
                 throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             IntPtr ret = vtkInEdgeIterator_SafeDownCast(ptr);
+            if (ret == IntPtr.Zero)
+            {
+                return null;
+            }
             return new vtkInEdgeIterator(ret, false);
         }
 
