@@ -52,8 +52,7 @@ namespace vtk
         {
             unsafe
             {
-                // Only the vtkObject check throws; a failed structured-points cast is wrapped as a
-                // null native pointer without a check.
+                // Only the vtkObject check throws; a failed structured-points cast returns null.
                 vtkObject_t* pointer = (vtkObject_t*)o.GetNativePointer();
                 vtkObject_t* vtkobj = vtkObject_downcast(pointer);
 
@@ -63,6 +62,10 @@ namespace vtk
                 }
 
                 vtkStructuredPoints_t* vtkSafeDownCastobj = vtkStructuredPoints_SafeDownCast(vtkobj);
+                if (vtkSafeDownCastobj == null)
+                {
+                    return null;
+                }
                 IntPtr newInstancePointer = new IntPtr(vtkSafeDownCastobj);
 
                 return new vtkStructuredPoints(newInstancePointer, false);
