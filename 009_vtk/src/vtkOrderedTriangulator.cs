@@ -26,7 +26,8 @@ public class vtkOrderedTriangulator : vtkObject {
     IntPtr ptr0 = Module1.vtkObjectDowncast(o.GetNativePointer());
     if (ptr0 == IntPtr.Zero) throw new System.ApplicationException("Could not downcast pointer to native class.");
     IntPtr ptr1 = Module1.vtkOrderedTriangulatorDowncast(ptr0);
-    // The second conversion is not checked, so the returned wrapper may hold a null pointer.
+    // A zero result from the second conversion means the object is not a triangulator, so null is returned.
+    if (ptr1 == IntPtr.Zero) return null;
     return new vtkOrderedTriangulator( ptr1, false);
   }
 
