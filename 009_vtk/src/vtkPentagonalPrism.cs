@@ -16,8 +16,8 @@ namespace vtk {
 
     public static new vtkPentagonalPrism SafeDownCast(vtkObject o) {
       IntPtr cPtr = vtkPentagonalPrism_SafeDownCast_14(vtkObject.getCPtr(o));
-      // A wrapper is returned even when the object is not a pentagonal prism.
-      return new vtkPentagonalPrism(cPtr, false);
+      // Null is returned when the object is not a pentagonal prism.
+      return (cPtr == IntPtr.Zero) ? null : new vtkPentagonalPrism(cPtr, false);
     }
 
     /// <summary>
