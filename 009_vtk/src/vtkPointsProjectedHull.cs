@@ -34,6 +34,9 @@ namespace vtk {
                 throw new ApplicationException("Could not downcast pointer to native class.");
             }
             global::vtkPointsProjectedHull* nPtr_ret = Module1.bqg((global::vtkObjectBase*)nPtr);
+            if (nPtr_ret == null) {
+                return null;
+            }
             IntPtr intPtr = new IntPtr(nPtr_ret);
             return new vtkPointsProjectedHull(intPtr, false);
         }
