@@ -60,9 +60,13 @@ namespace vtk
           {
               throw new System.ApplicationException("Could not downcast pointer to native class.");
           }
-          // The result of this second cast is not checked, so when the object is a vtkObject but
-          // not a vtkPolyData, the wrapper returned here holds a null native pointer.
+          // The result of this second cast is checked too, so when the object is a vtkObject but
+          // not a vtkPolyData, this returns null instead of a wrapper.
           global::vtkPolyData* __dcasted = global::Module1.vtkPolyData_SafeDownCast((global::vtkObjectBase*)nativeObject);
+          if (__dcasted == null)
+          {
+              return null;
+          }
           global::System.IntPtr __dcasted_nint = new global::System.IntPtr((void*)__dcasted);
           return new vtkPolyData(__dcasted_nint, false);
       }
