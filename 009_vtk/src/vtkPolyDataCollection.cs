@@ -90,7 +90,7 @@ namespace vtk {
             IntPtr __ptr = ((vtkObjectBase)o).GetNativePointer();
 
             // A null o throws NullReferenceException before any native call. Only this first
-            // conversion is tested for null; the brb result is wrapped as returned.
+            // conversion throws on null; a null brb result gives null.
             __native = global::Module1.wj((global::vtkObjectBase*)__ptr.ToPointer());
 
             if ((__native == null))
@@ -98,6 +98,10 @@ namespace vtk {
                 throw new ApplicationException("Could not downcast pointer to native class.");
 
             __result = global::Module1.brb((global::vtkObjectBase*)__native);
+
+            if ((__result == null))
+
+                return null;
 
             __intPtr = new IntPtr((void*)__result);
 
