@@ -29,6 +29,9 @@ namespace vtk {
                 throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             global::vtkSelectionNode* node = global::NativeMethods.vtkSelectionNode_SafeDownCast((global::vtkObjectBase*)obj);
+            if (node == null) {
+                return null;
+            }
             return new vtkSelectionNode(new System.IntPtr((void*)node), false);
         }
         /// <summary>
