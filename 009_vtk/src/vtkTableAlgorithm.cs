@@ -60,8 +60,12 @@ namespace vtk
                     throw new System.ApplicationException("Could not downcast pointer to native class.");
                 }
                 global::vtkTableAlgorithm* ret;
-                // The result of this downcast is wrapped without a null check.
+                // A null result from this downcast is returned as null.
                 ret = Module1.ces((global::vtkObjectBase*)(op));
+                if (ret == null)
+                {
+                    return null;
+                }
                 IntPtr ip = new IntPtr(ret);
                 return new vtkTableAlgorithm(ip, false);
             }
