@@ -59,8 +59,12 @@ namespace vtk
                     throw new System.ApplicationException("Could not downcast pointer to native class.");
                 }
                 global::vtkTemporalDataSet* ret;
-                // The downcast result is wrapped without a null check.
+                // The downcast result is wrapped only when it is not null.
                 ret = Module1.cfu((global::vtkObjectBase*)(op));
+                if (ret == null)
+                {
+                    return null;
+                }
                 IntPtr ip = new IntPtr(ret);
                 return new vtkTemporalDataSet(ip, false);
             }
