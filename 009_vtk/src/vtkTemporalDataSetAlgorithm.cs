@@ -59,8 +59,12 @@ namespace vtk
                     throw new System.ApplicationException("Could not downcast pointer to native class.");
                 }
                 global::vtkTemporalDataSetAlgorithm* ret;
-                // This second downcast is wrapped without a null check.
+                // A failed second downcast yields null.
                 ret = Module1.cfp((global::vtkObjectBase*)(op));
+                if (ret == null)
+                {
+                    return null;
+                }
                 IntPtr ip = new IntPtr(ret);
                 return new vtkTemporalDataSetAlgorithm(ip, false);
             }
