@@ -40,6 +40,8 @@ public class vtkViewDependentErrorMetric : vtkGenericSubdivisionErrorMetric {
       if (! (IntPtr.Zero != (IntPtr) ptr1))
         throw new ApplicationException("Could not downcast pointer to native class.");
       global::vtkViewDependentErrorMetric* ptr2 = Module1.ckq((global::vtkObjectBase*)ptr1);
+      if (IntPtr.Zero == (IntPtr) ptr2)
+        return null;
       IntPtr ptr3 = new IntPtr((void*) ptr2);
       return new vtkViewDependentErrorMetric(ptr3, false);
     }
