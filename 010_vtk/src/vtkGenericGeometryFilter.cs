@@ -48,6 +48,9 @@ namespace vtk {
                     throw new System.ApplicationException("Could not downcast pointer to native class.");
                 }
                 vtkGenericGeometryFilter_t* ret = vtkGenericGeometryFilter_SafeDownCast_39(((vtkObjectBase_t*)(obj)));
+                if ((ret == null)) {
+                    return null;
+                }
                 IntPtr retVal = new IntPtr(ret);
                 return new vtkGenericGeometryFilter(retVal, false);
             }
