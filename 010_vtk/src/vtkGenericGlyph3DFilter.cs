@@ -64,6 +64,9 @@ namespace vtk
       global::vtkGenericGlyph3DFilter* __ret = global::Module1.vtkGenericGlyph3DFilterCSharp__GetNativePointerCSharp(((global::vtkObjectBase*)__tempvtkObjectPtr));
       nint __retCast = new System.IntPtr(__ret);
 
+      if (__ret == null) {
+        return null;
+      }
       return new vtkGenericGlyph3DFilter(__retCast, false);
     }
 
