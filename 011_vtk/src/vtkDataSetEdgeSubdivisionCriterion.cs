@@ -44,6 +44,7 @@ public class vtkDataSetEdgeSubdivisionCriterion : vtkEdgeSubdivisionCriterion {
     if (n1 == null) throw new ApplicationException("Could not downcast pointer to native class.");
     global::System.IntPtr p2;
     n2 = global::Module1.aec((global::vtkObjectBase*)n1);
+    if (n2 == null) return null;
     p2 = new global::System.IntPtr((void*)n2);
     ret = new vtkDataSetEdgeSubdivisionCriterion(p2, false);
     return ret;
