@@ -42,13 +42,15 @@ public static vtkFeatureEdges SafeDownCast(vtkObject o)
 {
 IntPtr ptr0 = o.GetNativePointer();
   unsafe {
-      // A failed cast throws here instead of returning null, so callers cannot test the result for
-      // null. A null o fails earlier with NullReferenceException.
+      // A failed cast returns null here. A null o fails earlier with NullReferenceException.
       void* ptr1 = Module1.py((global::vtkObjectBase*)(ptr0.ToPointer()));
   if(ptr1 == null) {
     throw new System.ApplicationException("Could not downcast pointer to native class.");
   }
     void* ptr2 = Module1.ale((global::vtkObjectBase*)(ptr1));
+  if(ptr2 == null) {
+    return null;
+  }
     IntPtr ptr3 = new IntPtr(ptr2);
     return new vtkFeatureEdges(ptr3,false);
  }//unsafe
