@@ -34,6 +34,8 @@ public class vtkGridSynchronizedTemplates3D : vtkPolyDataAlgorithm {
   if (null == cppReturn) {
     throw new ApplicationException("Could not downcast pointer to native class."); }
   global::vtkGridSynchronizedTemplates3D* __retres1 = Module1.apn(((global::vtkObjectBase*)(cppReturn)));
+  if (null == __retres1) {
+    return null; }
    IntPtr __retres = new IntPtr(__retres1);
     return new vtkGridSynchronizedTemplates3D(__retres, false);
    } // unsafe
