@@ -68,8 +68,8 @@ namespace vtk
     }
 
     /// <summary>
-    /// A null o throws NullReferenceException and a failed cast throws ApplicationException; the
-    /// method never returns null.
+    /// A null o throws NullReferenceException and a failed vtkObject cast throws
+    /// ApplicationException; a failed cast to this class returns null.
     /// </summary>
     public new static vtkHyperOctreeSampleFunction SafeDownCast(vtkObject o)
     {
@@ -84,6 +84,9 @@ namespace vtk
             throw new System.ApplicationException("Could not downcast pointer to native class.");
         }
         __result2 = Module1.ath((vtkObjectBaseFake*) __result0);
+        if ((IntPtr)__result2 == IntPtr.Zero) {
+            return null;
+        }
         __result1 = new IntPtr(__result2);
         var __result3 = new vtkHyperOctreeSampleFunction(__result1,  false);
         return __result3;
