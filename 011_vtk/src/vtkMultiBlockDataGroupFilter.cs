@@ -18,10 +18,10 @@ public class vtkMultiBlockDataGroupFilter : vtkMultiBlockDataSetAlgorithm{
 
 
   /// <summary>
-  /// Only the cast of o is checked. The second cast's result is wrapped without a null check, so a
-  /// wrapper object is always returned.
+  /// Only a failed cast of o throws. A failed second cast returns null; otherwise its result is
+  /// wrapped.
   /// </summary>
-  public new static unsafe    vtkMultiBlockDataGroupFilter SafeDownCast(vtk.vtkObject o){           global::vtkObject* arg0; global::System.IntPtr ret; global::vtkMultiBlockDataGroupFilter* ret8748; global::System.IntPtr opVP = ((vtkObjectBase)o).GetNativePointer();arg0 = global::Module1.py((global::vtkObjectBase*)opVP.ToPointer()); if (arg0 == null) {throw new System.ApplicationException("Could not downcast pointer to native class.");}ret8748 = global::Module1.bjw((global::vtkObjectBase*)arg0); ret = new global::System.IntPtr((void*)ret8748);
+  public new static unsafe    vtkMultiBlockDataGroupFilter SafeDownCast(vtk.vtkObject o){           global::vtkObject* arg0; global::System.IntPtr ret; global::vtkMultiBlockDataGroupFilter* ret8748; global::System.IntPtr opVP = ((vtkObjectBase)o).GetNativePointer();arg0 = global::Module1.py((global::vtkObjectBase*)opVP.ToPointer()); if (arg0 == null) {throw new System.ApplicationException("Could not downcast pointer to native class.");}ret8748 = global::Module1.bjw((global::vtkObjectBase*)arg0); if (ret8748 == null) {return null;} ret = new global::System.IntPtr((void*)ret8748);
   return new vtkMultiBlockDataGroupFilter(ret,false);}
 
 
