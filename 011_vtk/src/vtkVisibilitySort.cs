@@ -14,7 +14,7 @@ public class vtkVisibilitySort : vtkObject
         unsafe
         {
             // The ANSI name pointer belongs to the native object; the managed string is a copy.
-            sbyte* tmp = Module1.vtkObjectBase_GetClassName((vtkObjectBase*)Module1.ToVisibilitySort(m_instance));
+            sbyte* tmp = Module1.vtkObjectBase_GetClassName((global::vtkObjectBase*)Module1.ToVisibilitySort(m_instance));
             ret = new System.IntPtr((void*) tmp);
         }
         return System.Runtime.InteropServices.Marshal.PtrToStringAnsi(ret);
@@ -25,7 +25,7 @@ public class vtkVisibilitySort : vtkObject
         IntPtr ret;
         unsafe
         {
-            vtkVisibilitySort* tmp = Module1.vtkVisibilitySort_NewInstance(Module1.ToVisibilitySort(m_instance));
+            void* tmp = Module1.vtkVisibilitySort_NewInstance(Module1.ToVisibilitySort(m_instance));
             ret = new System.IntPtr((void*) tmp);
         }
         // The new native instance is wrapped with bConst false.
