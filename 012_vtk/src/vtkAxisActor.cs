@@ -53,6 +53,9 @@ namespace vtk
           throw new System.ApplicationException("Could not downcast pointer to native class.");
         }
         IntPtr intptr = vtkAxisActor_SafeDownCast(native);
+        if (intptr == IntPtr.Zero) {
+          return null;
+        }
 
         return new vtkAxisActor(intptr, false);
       }
