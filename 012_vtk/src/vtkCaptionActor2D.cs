@@ -40,6 +40,9 @@ namespace vtk
           throw new System.ApplicationException("Could not downcast pointer to native class.");
         }
         IntPtr intptr = vtkCaptionActor2D_SafeDownCast(native);
+        if (intptr == IntPtr.Zero) {
+          return null;
+        }
 
         return new vtkCaptionActor2D(intptr, false);
       }
