@@ -52,6 +52,9 @@ namespace vtk {
                 throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             tmp2_return_tunnel = global::Module1.mk(((global::vtkObjectBase*) (ptr2)));
+            if ((0 == ((nint) (tmp2_return_tunnel)))) {
+                return null;
+            }
             tmp2_return = new IntPtr(tmp2_return_tunnel);
             return new vtkCubeAxesActor2D(tmp2_return, false);
         }
