@@ -53,6 +53,8 @@ namespace vtk
       if ((nint) nativeResult == 0)
         throw new System.ApplicationException("Could not downcast pointer to native class.");
       global::vtkDSPFilterDefinition* nativeValue = global::Module1.aiv((global::vtkObjectBase*) nativeResult);
+      if ((nint) nativeValue == 0)
+        return null;
       System.IntPtr resultOrThis = new System.IntPtr((void*) nativeValue);
       return new vtk.vtkDSPFilterDefinition(resultOrThis, false);
     }
