@@ -43,9 +43,8 @@ return new vtkExodusIIReader(__result0, false);
 }
 
 /// <summary>
-/// Narrows in two steps: first to vtkObject, then to this reader type. A null from either step
-/// throws ApplicationException, so a type mismatch is detected by catching that exception, not by
-/// testing the result for null. A null o fails earlier, with NullReferenceException, when
+/// Narrows in two steps: first to vtkObject, then to this reader type. A null from the first step
+/// throws ApplicationException; a null from the second, a type mismatch, returns null. A null o fails earlier, with NullReferenceException, when
 /// GetNativePointer is called on it.
 /// </summary>
 public static unsafe vtkExodusIIReader SafeDownCast(vtkObject o) {
@@ -55,6 +54,7 @@ System.IntPtr __0 = ((vtkObjectBase)o).GetNativePointer();
 global::vtkObject *__ret=Module1 .hi ((global::vtkObjectBase *)__0.ToPointer() );
   if (!(__ret!= null)) throw new System.ApplicationException ("Could not downcast pointer to native class." );
 global::vtkExodusIIReader *__ret1=Module1 .abf ((global::vtkObjectBase *)__ret );
+  if (!(__ret1!= null)) return null;
 System.IntPtr __result0 = new System.IntPtr(__ret1 );
 // A new wrapper is returned even when o already is a vtkExodusIIReader wrapper, so the result is
 // never reference-equal to o.
