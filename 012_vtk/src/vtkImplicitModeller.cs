@@ -56,11 +56,13 @@ namespace vtk
             // throws NullReferenceException before any native call.
             global::vtkObjectBase* cast = (global::vtkObjectBase*) o.GetNativePointer().ToPointer();
             // This check only shows the pointer is a native vtkObject; the cast to
-            // vtkImplicitModeller follows. A failed check throws instead of returning null.
+            // vtkImplicitModeller follows. A failed check returns null.
             global::vtkObject* ret = Module1.vtkObjectDotNetSafeDownCast(cast);
             if (ret == null)
               throw new ApplicationException("Could not downcast pointer to native class.");
             global::vtkImplicitModeller* v2 = Module1.vtkImplicitModellerDotNet((global::vtkObjectBase*) ret);
+            if (v2 == null)
+              return null;
             IntPtr v1 = new IntPtr(v2);
             return new vtkImplicitModeller(v1, false);
         }
