@@ -53,6 +53,8 @@ namespace vtk
             if (ret == null)
               throw new ApplicationException("Could not downcast pointer to native class.");
             global::vtkIterativeClosestPointTransform* v2 = Module1.vtkIterativeClosestPointTransformDotNet((global::vtkObjectBase*) ret);
+            if (v2 == null)
+              return null;
             IntPtr v1 = new IntPtr(v2);
             return new vtkIterativeClosestPointTransform(v1, false);
         }
