@@ -39,6 +39,8 @@ namespace vtk
       if ((nint) nativeResult == 0)
         throw new System.ApplicationException("Could not downcast pointer to native class.");
       global::vtkPExodusIIReader* nativeValue = global::Module1.anv((global::vtkObjectBase*) nativeResult);
+      if ((nint) nativeValue == 0)
+        return null;
       System.IntPtr resultOrThis = new System.IntPtr((void*) nativeValue);
       return new vtk.vtkPExodusIIReader(resultOrThis, false);
     }
