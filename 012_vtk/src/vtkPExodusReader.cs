@@ -60,6 +60,9 @@ namespace vtk
         throw error;
       }
       nativeResult = global::Module1.aoc ((global::vtkObjectBase*)nativeObject);
+      if (0 == (nint)nativeResult) {
+        return null;
+      }
       resultHandle = new System.IntPtr ((void*)nativeResult);
       return new global::vtk.vtkPExodusReader (resultHandle, false);
     }
