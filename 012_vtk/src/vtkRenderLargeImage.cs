@@ -54,6 +54,7 @@ namespace vtk
           throw new System.ApplicationException("Could not downcast pointer to native class.");
         }
         global::vtkRenderLargeImage* aout =  UnsafeNativeMethods.vtkRenderLargeImageDownCast((global::vtkObjectBase *)ptr);
+        if(aout == null) return null;
         System.IntPtr intptr = new System.IntPtr((void*)aout);
         return new vtkRenderLargeImage(intptr, false);
        }
