@@ -49,6 +49,10 @@ namespace vtk
           throw new System.ApplicationException("Could not downcast pointer to native class.");
         }
         global::vtkSpiderPlotActor* aout =  UnsafeNativeMethods.vtkSpiderPlotActorDownCast((global::vtkObjectBase *)ptr);
+        if(aout == null)
+        {
+          return null;
+        }
         System.IntPtr intptr = new System.IntPtr((void*)aout);
         return new vtkSpiderPlotActor(intptr, false);
        }
