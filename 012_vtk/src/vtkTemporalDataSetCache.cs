@@ -50,6 +50,10 @@ namespace vtk
           throw new System.ApplicationException("Could not downcast pointer to native class.");
         }
         global::vtkTemporalDataSetCache* aout =  UnsafeNativeMethods.vtkTemporalDataSetCacheDownCast((global::vtkObjectBase *)ptr);
+        if(aout == null)
+        {
+          return null;
+        }
         System.IntPtr intptr = new System.IntPtr((void*)aout);
         return new vtkTemporalDataSetCache(intptr, false);
        }
