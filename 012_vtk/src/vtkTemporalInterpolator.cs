@@ -55,6 +55,10 @@ namespace vtk
           throw new System.ApplicationException("Could not downcast pointer to native class.");
         }
         global::vtkTemporalInterpolator* aout =  UnsafeNativeMethods.vtkTemporalInterpolatorDownCast((global::vtkObjectBase *)ptr);
+        if(aout == null)
+        {
+          return null;
+        }
         System.IntPtr intptr = new System.IntPtr((void*)aout);
         return new vtkTemporalInterpolator(intptr, false);
        }
