@@ -81,6 +81,10 @@ namespace vtk
         {
             var obj = CheckDowncast(HL.vtkObject_SafeDownCast(o.GetNativePointer()));
             var native = HL.vtkXYPlotActor_SafeDownCast(obj);
+            if (native == IntPtr.Zero)
+            {
+                return null;
+            }
             var result = new vtkXYPlotActor(native,false);
             return result;
         }
