@@ -49,8 +49,10 @@ public unsafe class vtkImageCacheFilter : vtkImageAlgorithm
     if(nativeObject == IntPtr.Zero)
       throw new ApplicationException("Could not downcast pointer to native class.");
 
-    // Only the vtkObject cast is checked; this result is wrapped without a zero check.
+    // A zero result means the object is not this native type, so null is returned.
     IntPtr tempVal = Module1.vtkImageCacheFilter_SafeDownCast_03(nativeObject);
+    if(tempVal == IntPtr.Zero)
+      return null;
     return new vtkImageCacheFilter(tempVal, false);
   }
 
