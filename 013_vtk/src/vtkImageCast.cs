@@ -43,8 +43,8 @@ namespace vtk
       }
 
       /// <summary>
-      /// Throws if o's native pointer is not a vtkObject. A non-null vtkObject of another class is
-      /// not rejected here.
+      /// Throws if o's native pointer is not a vtkObject, and returns null if it is a vtkObject of
+      /// another class.
       /// </summary>
       public static new vtkImageCast SafeDownCast(vtkObject o)
       {
@@ -54,9 +54,12 @@ namespace vtk
         {
           throw new System.ApplicationException("Could not downcast pointer to native class.");
         }
-        // No null check follows this cast, so a mismatched type gives a wrapper around a null
-        // pointer that throws on first use.
+        // A mismatched type yields a null pointer here and returns null.
         global::vtkImageCast* tmp2 = Module1.vtkImageCast_SafeDownCast((global::vtkObjectBase*)tmp);
+        if(tmp2 == null)
+        {
+          return null;
+        }
         IntPtr tmp3 = new IntPtr(tmp2);
         vtkImageCast tmp4 = new vtkImageCast(tmp3, false);
         return tmp4;
