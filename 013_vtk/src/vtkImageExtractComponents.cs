@@ -47,6 +47,11 @@ namespace vtk
             }
 
             global::vtkImageExtractComponents* native = global::NativeMethods.vtkImageExtractComponents_SafeDownCast((global::vtkObjectBase*)nativeObject);
+            if (native == null)
+            {
+                return null;
+            }
+
             System.IntPtr nativePtr = new global::System.IntPtr((void*)native);
             return new vtk.vtkImageExtractComponents(nativePtr, false);
         }
