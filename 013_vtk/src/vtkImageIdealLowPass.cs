@@ -95,10 +95,14 @@ namespace vtk
                 {
                     throw new System.ApplicationException("Could not downcast pointer to native class.");
                 }
-                // This downcast to the low-pass class is not checked, so an object of another type
-                // yields a wrapper around a zero pointer instead of an exception.
+                // An object of another type makes this downcast to the low-pass class yield a zero
+                // pointer, and null is returned for it.
                 Module1.vtkImageIdealLowPass* pReturn = Module1.vtkImageIdealLowPass_SCOPED_DowncastFrom_vtkImageIdealLowPass_link(
                     (Module1.vtkImageIdealLowPass*)pNativeInput);
+                if ((IntPtr)(pReturn) == IntPtr.Zero)
+                {
+                    return null;
+                }
                 IntPtr pNew = new IntPtr(pReturn);
                 return new vtkImageIdealLowPass(pNew, false);
             }
