@@ -86,11 +86,15 @@ namespace vtk
                 {
                     throw new System.ApplicationException("Could not downcast pointer to native class.");
                 }
-                // The result of the vtkImageImport downcast is not checked, so an object of
-                // another type gives back a wrapper around a zero pointer.
+                // An object of another type gives back null rather than a wrapper around a zero
+                // pointer.
                 Module1.vtkImageImport* pReturn = Module1.vtkImageImport_SCOPED_DowncastFrom_vtkImageImport_link(
                     (Module1.vtkImageImport*)pNativeInput);
                 IntPtr pNew = new IntPtr(pReturn);
+                if (pNew == IntPtr.Zero)
+                {
+                    return null;
+                }
                 return new vtkImageImport(pNew, false);
             }
         }
