@@ -65,11 +65,14 @@ namespace vtk
                 {
                     throw new System.ApplicationException("Could not downcast pointer to native class.");
                 }
-                // Only the vtkObject downcast above is checked; this one can yield a wrapper
-                // around a zero pointer.
+                // An object of some other type yields a zero pointer here, and null is returned.
                 Module1.vtkImageLaplacian* pReturn = Module1.vtkImageLaplacian_SCOPED_DowncastFrom_vtkImageLaplacian_link(
                     (Module1.vtkImageLaplacian*)pNativeInput);
                 IntPtr pNew = new IntPtr(pReturn);
+                if (pNew == IntPtr.Zero)
+                {
+                    return null;
+                }
                 return new vtkImageLaplacian(pNew, false);
             }
         }
