@@ -67,10 +67,13 @@ namespace vtk
                 {
                     throw new System.ApplicationException("Could not downcast pointer to native class.");
                 }
-                // This second downcast is not checked, so an object of another type yields a
-                // wrapper around a zero pointer.
+                // This second downcast is checked, so an object of another type yields null.
                 Module1.vtkImageLogarithmicScale* pReturn = Module1.vtkImageLogarithmicScale_SCOPED_DowncastFrom_vtkImageLogarithmicScale_link(
                     (Module1.vtkImageLogarithmicScale*)pNativeInput);
+                if ((IntPtr)(pReturn) == IntPtr.Zero)
+                {
+                    return null;
+                }
                 IntPtr pNew = new IntPtr(pReturn);
                 return new vtkImageLogarithmicScale(pNew, false);
             }
