@@ -37,6 +37,8 @@ namespace vtk
             if (__obj == null)
                 throw new global::System.ApplicationException("Could not downcast pointer to native class.");
             var __ret = global::Module1.adu((global::vtkObjectBase*) __obj);
+            if (__ret == null)
+                return null;
             return new vtkImageResample(new IntPtr((void*) __ret), false);
         }
 
