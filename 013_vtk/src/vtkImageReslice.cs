@@ -52,6 +52,11 @@ namespace vtk
             }
 
             global::vtkImageReslice* native = global::NativeMethods.vtkImageReslice_SafeDownCast((global::vtkObjectBase*)nativeObject);
+            if (!(native != null))
+            {
+                return null;
+            }
+
             System.IntPtr nativePtr = new global::System.IntPtr((void*)native);
             return new vtk.vtkImageReslice(nativePtr, false);
         }
