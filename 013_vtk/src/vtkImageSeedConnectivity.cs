@@ -35,6 +35,8 @@ namespace vtk
             if (__obj == null)
                 throw new global::System.ApplicationException("Could not downcast pointer to native class.");
             var __ret = global::Module1.afd((global::vtkObjectBase*) __obj);
+            if (__ret == null)
+                return null;
             return new vtkImageSeedConnectivity(new IntPtr((void*) __ret), false);
         }
 
