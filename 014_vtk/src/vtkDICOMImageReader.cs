@@ -45,6 +45,7 @@ public class vtkDICOMImageReader : vtkImageReader2
       global::vtkObject* me = Module1.vtkObject_SafeDownCast((global::vtkObjectBase *) o.GetNativePointer().ToPointer());
       if(me == (global::vtkObject*)0) throw new System.ApplicationException("Could not downcast pointer to native class.");
       global::vtkDICOMImageReader* pointer2 = Module1.vtkDICOMImageReader_SafeDownCast((global::vtkObjectBase *)me);
+      if(pointer2 == (global::vtkDICOMImageReader*)0) return null;
       IntPtr pointer = new IntPtr((void*)pointer2);
       vtkDICOMImageReader ret = (vtkDICOMImageReader)(new vtkDICOMImageReader(pointer, false));
       return ret;
