@@ -39,11 +39,13 @@ public class vtkDataSetReader : vtkDataReader
     {
         unsafe {
         // A null argument fails with NullReferenceException. Only the cast to vtkObject is checked
-        // before the result is wrapped.
+        // before the next cast; a failed cast to this class returns null.
         global::vtkObject * tempthis0 = Module1.vtkObject_SafeDownCast_2((global::vtkObjectBase *)o.GetNativePointer().ToPointer());
         if (tempthis0 == (void *)0) 
             throw(new System.ApplicationException("Could not downcast pointer to native class."));
         global::vtkDataSetReader* method_result = Module1.vtkDataSetReader_SafeDownCast_2((global::vtkObjectBase *)tempthis0);
+        if (method_result == (void *)0)
+            return null;
         IntPtr result = new IntPtr(method_result);
         return new vtkDataSetReader(result, false);
         }
