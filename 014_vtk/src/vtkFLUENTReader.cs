@@ -47,7 +47,7 @@ namespace vtk
 
         /// <summary>
         /// A null o throws NullReferenceException at the cast. The typed native cast result is
-        /// wrapped without a test.
+        /// wrapped only when it is not null; otherwise null is returned.
         /// </summary>
         public static new vtkFLUENTReader SafeDownCast(vtkObject o) {
           IntPtr ptr = ((vtkObjectBase)o).GetNativePointer();
@@ -57,6 +57,8 @@ namespace vtk
             if (mscr != null)
               {
                 IntPtr tptr = new IntPtr( MangledVTKPInvoke.vtkFLUENTReader_SafeDownCast(mscr));
+                if (tptr == IntPtr.Zero)
+                  return null;
                 return new vtkFLUENTReader(tptr, false);
               }
             else
