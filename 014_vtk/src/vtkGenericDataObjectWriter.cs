@@ -39,6 +39,9 @@ namespace vtk {
                 throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             global::vtkGenericDataObjectWriter* tempReturn1507 = Module1.vtkGenericDataObjectWriter_SafeDownCast(((global::vtkObjectBase*)(tempReturn1506)));
+            if ((tempReturn1507 == null)) {
+                return null;
+            }
             IntPtr tempReturn1508 = new IntPtr(((void*)(tempReturn1507)));
             return new vtkGenericDataObjectWriter(tempReturn1508, false);
         }
