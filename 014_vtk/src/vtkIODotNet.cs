@@ -57,9 +57,11 @@ public new static unsafe vtkMaterialLibrary SafeDownCast(vtkObject o)
         throw new System.ApplicationException("Could not downcast pointer to native class.");
 
     __native1 = tmp1;
-    // This result is not checked, so an object of a different native type still yields a non-null
+    // This result is checked, so an object of a different native type yields null rather than a
     // wrapper whose pointer is zero.
     ret = Module1.vtkMaterialLibraryToPtr((global::vtkObjectBase*)__native1);
+    if ((System.IntPtr)ret == System.IntPtr.Zero)
+        return null;
     tmp1_ret = new System.IntPtr(ret);
     // The wrapper is created with bConst false.
     return new vtkMaterialLibrary(tmp1_ret, false);
