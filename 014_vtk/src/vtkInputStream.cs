@@ -39,8 +39,8 @@ return __result_vtk; }
 public unsafe uint Read(string data, uint length) {
 
   // data is copied into an unmanaged ANSI buffer, and the native read fills that buffer. Its size
-  // follows data rather than length, so data should hold at least length characters.
-  IntPtr intPtr_data = Marshal.StringToHGlobalAnsi(data);
+  // follows data, padded to length characters when data is shorter.
+  IntPtr intPtr_data = Marshal.StringToHGlobalAnsi(data.Length < length ? data.PadRight((int)length) : data);
 
 // The return value is the count actually read, which can be below length.
 sbyte* char_data = (sbyte*)intPtr_data.ToPointer(); uint __ret = vtkIODotNetPINVOKE.vtkInputStream_Read_1(ref m_instance, char_data, length);
