@@ -57,7 +57,7 @@ namespace vtk
 				global::vtkParticleReader*	local3 = null;
 				global::vtkParticleReader*	local4 = null;
 				// The pointer of o is only reinterpreted here. The call below does the real check,
-				// and a zero result throws instead of returning null.
+				// and a zero result returns null.
 				local4 = (global::vtkParticleReader*)  o.GetNativePointer().ToPointer();
 				local1 = global::Module1.mc((global::vtkObjectBase*)local4);
 				if(0 == (nint)local1)
@@ -65,6 +65,10 @@ namespace vtk
 					throw new System.ApplicationException("Could not downcast pointer to native class.");
 				}
 				local3 = global::Module1.afe((global::vtkObjectBase*)  local1);
+				if(0 == (nint)local3)
+				{
+					return null;
+				}
 				local2 = new System.IntPtr(local3);
 				return new vtkParticleReader(local2, false);
 			}
