@@ -45,6 +45,9 @@ namespace vtk {
                 throw (new System.ApplicationException("Could not downcast pointer to native class."));
             }
             global::vtkXMLParser* tmp402Ptr = Module1.ase(((global::vtkObjectBase*)tmp401Ptr));
+            if ((((nint)tmp402Ptr) == 0)) {
+                return null;
+            }
             IntPtr tmp403Ptr = new IntPtr(tmp402Ptr);
             vtkXMLParser retVal = new vtkXMLParser(tmp403Ptr, false);
             return retVal;
