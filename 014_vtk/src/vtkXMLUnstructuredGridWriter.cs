@@ -57,6 +57,9 @@ public class vtkXMLUnstructuredGridWriter : vtkXMLUnstructuredDataWriter
       }
       global::vtkXMLUnstructuredGridWriter * tempRet1 = Module1.vtkXMLUnstructuredGridWriterDown(
         (global::vtkObjectBase *)node);
+      if ((nint)(tempRet1) == 0) {
+        return null;
+      }
       IntPtr pnvtk = new IntPtr((void *)tempRet1);
       return new vtkXMLUnstructuredGridWriter(pnvtk, false);
     }
