@@ -81,9 +81,9 @@ namespace vtk {
         }
         
         public unsafe int Receive(string data, int maxlength, int remoteHandle, int tag) {
-            // The receive buffer handed to the native side is an ANSI copy of data. Its size comes
-            // from data's length plus the terminator, not from maxlength.
-            IntPtr tempunused = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(data);
+            // The receive buffer handed to the native side is an ANSI copy of data, padded to at
+            // least maxlength characters, so it holds at least maxlength bytes plus the terminator.
+            IntPtr tempunused = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(data.PadRight(Math.Max(0, maxlength)));
             sbyte* datađ_sbyte = ((sbyte*)(tempunused.ToPointer()));
             void* tempthis = Module1.vtkCommunicatorCSSafeDownCast(m_instance.ToPointer());
             if ((tempthis == null)) {
