@@ -31,8 +31,8 @@ namespace vtk {
             return new vtkCompositeRenderManager(c, false);
         }
         /// <summary>
-        /// A null o fails on GetNativePointer. A pointer of the wrong native class throws
-        /// ApplicationException.
+        /// A null o fails on GetNativePointer. A pointer of the wrong native class returns
+        /// null.
         /// </summary>
         public static unsafe vtkCompositeRenderManager SafeDownCast(vtkObject o) {
             global::vtkObject* a;
@@ -44,6 +44,9 @@ namespace vtk {
                 throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             f = global::Module1.wh((global::vtkObjectBase*)a);
+            if (!(0 != (nint)f)) {
+                return null;
+            }
             c = new System.IntPtr((void*)f);
             // Returns a new wrapper with bConst false rather than the object o that was passed in.
             return new vtkCompositeRenderManager(c, false);
