@@ -55,6 +55,10 @@ namespace vtk
                 throw new ApplicationException("Could not downcast pointer to native class.");
             }
             data = Module1.vtkPCellDataToPointData_SafeDownCast(obj);
+            if (data == IntPtr.Zero)
+            {
+                return null;
+            }
             return new vtkPCellDataToPointData(data, false);
         }
 
