@@ -50,6 +50,10 @@ namespace vtk
                 throw new ApplicationException("Could not downcast pointer to native class.");
             }
             reader = Module1.vtkPChacoReader_SafeDownCast(obj);
+            if (reader == IntPtr.Zero)
+            {
+                return null;
+            }
             return new vtkPChacoReader(reader, false);
         }
 
