@@ -53,7 +53,7 @@ namespace vtk
                 throw new ApplicationException("Could not downcast pointer to native class.");
             }
             factory = Module1.vtkParallelFactory_SafeDownCast(obj);
-            return new vtkParallelFactory(factory, false);
+            return factory == IntPtr.Zero ? null : new vtkParallelFactory(factory, false);
         }
 
         public vtkParallelFactory() : base(false)
