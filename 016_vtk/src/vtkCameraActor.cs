@@ -28,7 +28,11 @@ namespace vtk {
 			if (!((IntPtr)obj != IntPtr.Zero)) {
 				throw new ApplicationException("Could not downcast pointer to native class.");
 			}
-			return new vtkCameraActor((IntPtr)Module1.st((global::vtkObjectBase *)obj), false);
+			global::vtkCameraActor *self = Module1.st((global::vtkObjectBase *)obj);
+			if (!((IntPtr)self != IntPtr.Zero)) {
+				return null;
+			}
+			return new vtkCameraActor((IntPtr)self, false);
 		}
 
 		public unsafe void SetCamera(vtkCamera camera) {
