@@ -59,9 +59,8 @@ namespace vtk
         
         /// <summary>
         /// o must not be null, or o.GetNativePointer throws NullReferenceException. Only the first
-        /// downcast, to vtkObject, is checked. The second downcast, to this class, is not, so an
-        /// object of another class gives a wrapper over whatever that downcast returned, including
-        /// null, instead of an exception.
+        /// downcast, to vtkObject, throws on failure. If the second downcast, to this class, fails,
+        /// null is returned instead of an exception.
         /// </summary>
         public static new vtkChooserPainter SafeDownCast(vtkObject o)
         {
@@ -79,6 +78,9 @@ namespace vtk
                 temp689 = Module1.vtkChooserPainter_Down(((Module1.vtkObjectBase*)vtkObjectPtr));
                 temp688 = (System.IntPtr)temp689;
                 GCHandle = (temp688);
+            }
+            if (GCHandle == IntPtr.Zero) {
+                return null;
             }
             return new vtkChooserPainter(GCHandle, false);
         }
