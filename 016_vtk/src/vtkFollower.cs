@@ -40,6 +40,8 @@ namespace vtk
          if ((IntPtr)arg0_ == IntPtr.Zero)
             throw new System.ApplicationException("Could not downcast pointer to native class.");
          global::vtkFollower* __ret = global::Module1.vtkFollower_SafeDownCast((global::vtkObjectBase*) arg0_);
+         if ((IntPtr)__ret == IntPtr.Zero)
+            return null;
          IntPtr __result0;
          __result0 = new IntPtr(__ret);
          return new vtkFollower(__result0, false);
