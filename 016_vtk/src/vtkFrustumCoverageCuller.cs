@@ -62,8 +62,12 @@ namespace vtk
                     throw new System.ApplicationException("Could not downcast pointer to native class.");
                 }
                 global::vtkFrustumCoverageCuller* ret_tmp = Module1.vtkFrustumCoverageCuller_SafeDownCast((global::vtkObjectBase*)inst);
+                if (ret_tmp == null)
+                {
+                    return null;
+                }
                 IntPtr __retval = new IntPtr(ret_tmp);
-                // A new wrapper is built on every call, so the result is never the same reference
+                // A new wrapper is built on every successful call, so the result is never the same reference
                 // as o.
                 vtkFrustumCoverageCuller __result_wrapped = new vtkFrustumCoverageCuller(__retval, false);
                 return __result_wrapped;
