@@ -49,7 +49,12 @@ namespace vtk
                 {
                     throw new ApplicationException("Could not downcast pointer to native class.");
                 }
-                return new vtkGLSLShader((new IntPtr(vtkGLSLShader_SafeDownCast_05(obj))), false);
+                void* cast = vtkGLSLShader_SafeDownCast_05(obj);
+                if (cast == null)
+                {
+                    return null;
+                }
+                return new vtkGLSLShader(new IntPtr(cast), false);
             }
         }
 
