@@ -43,13 +43,18 @@ namespace vtk
             unsafe
             {
                 // o must not be null. If the generic downcast yields null, this throws
-                // ApplicationException rather than wrapping a null pointer.
+                // ApplicationException; if the downcast to this class does, null is returned.
                 void* obj = vtkObject_SafeDownCast_01(o.GetNativePointer().ToPointer());
                 if (obj == null)
                 {
                     throw new ApplicationException("Could not downcast pointer to native class.");
                 }
-                return new vtkGLSLShaderDeviceAdapter((new IntPtr(vtkGLSLShaderDeviceAdapter_SafeDownCast_05(obj))), false);
+                void* cast = vtkGLSLShaderDeviceAdapter_SafeDownCast_05(obj);
+                if (cast == null)
+                {
+                    return null;
+                }
+                return new vtkGLSLShaderDeviceAdapter(new IntPtr(cast), false);
             }
         }
 
