@@ -63,7 +63,7 @@ public class vtkImageViewer2 : vtkObject {
     // Get the pointer to native class.
     IntPtr oPtr = o.GetNativePointer();
     // Only this vtkObject check throws; a non-viewer object still reaches the second cast, and its
-    // null result is wrapped.
+    // null result is returned as null.
     Vtkcommon.vtkObject* ptrToo = Vtkcommon.vtkObject_SafeDownCast((Vtkcommon.vtkObjectBase*)(oPtr.ToPointer()));
     if (null == ptrToo) {
       throw new System.ApplicationException("Could not downcast pointer to native class.");
@@ -71,6 +71,9 @@ public class vtkImageViewer2 : vtkObject {
 
     // Execute native method, get resulting pointer to native class.
     Vtkrendering.vtkImageViewer2* retVal = Vtkrendering.vtkImageViewer2_SafeDownCast((Vtkcommon.vtkObjectBase*)ptrToo);
+    if (null == retVal) {
+      return null;
+    }
 
     // Convert native class pointer to managed class.
     IntPtr retValIntPtr = new IntPtr(retVal);
