@@ -37,7 +37,7 @@ namespace vtk
 		}
 		/// <summary>
 		/// A null o throws NullReferenceException. A null generic cast throws ApplicationException.
-		/// The placer-specific cast result is wrapped as returned.
+		/// A null placer-specific cast result returns null; otherwise it is wrapped.
 		/// </summary>
 		public static vtkLabelPlacer SafeDownCast(vtkObject o)
 		{
@@ -49,6 +49,10 @@ namespace vtk
 					throw new System.ApplicationException("Could not downcast pointer to native class.");
 				}
 				global::vtkLabelPlacer * temp1 = Module1.DowncastTovtkLabelPlacer((global::vtkObjectBase *)temp0);
+				if (temp1 == null)
+				{
+					return null;
+				}
 				System.IntPtr oc = new System.IntPtr((void*)temp1);
 				return new vtkLabelPlacer(oc, false);
 			}
