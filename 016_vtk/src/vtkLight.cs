@@ -76,7 +76,7 @@ namespace vtk
         {
             VTK.vtkObject* pOInstance;
             // A null argument fails here with NullReferenceException. A null from the downcast
-            // that follows throws ApplicationException instead.
+            // that follows returns null.
             IntPtr oTemp = o.GetNativePointer();
             pOInstance = VTK.vtkObject_SafeDownCast(((VTK.vtkObjectBase*)((void*)oTemp)));
             if ((pOInstance == null))
@@ -86,6 +86,10 @@ namespace vtk
             VTK.vtkLight* pReturnValue;
             VTK.vtkObjectBase* pOInstanceAsVtkObjectBase = ((VTK.vtkObjectBase*)(pOInstance));
             pReturnValue = VTK.vtkLight_Downcast(pOInstanceAsVtkObjectBase);
+            if ((pReturnValue == null))
+            {
+                return null;
+            }
             // Convert native pointer to wrapped instance
             IntPtr pReturnValue_Ptr = ((IntPtr)(pReturnValue));
             return new vtkLight(pReturnValue_Ptr, false);
