@@ -84,6 +84,10 @@ namespace vtk
             VTK.vtkLightActor* pReturnValue;
             VTK.vtkObjectBase* pOInstanceAsVtkObjectBase = ((VTK.vtkObjectBase*)(pOInstance));
             pReturnValue = VTK.vtkLightActor_Downcast(pOInstanceAsVtkObjectBase);
+            if ((pReturnValue == null))
+            {
+                return null;
+            }
             // Convert native pointer to wrapped instance
             IntPtr pReturnValue_Ptr = ((IntPtr)(pReturnValue));
             return new vtkLightActor(pReturnValue_Ptr, false);
