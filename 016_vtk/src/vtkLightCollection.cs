@@ -132,6 +132,10 @@ namespace vtk
             // Each call steps through the collection, so repeated calls return successive lights.
             // The returned pointer is wrapped with bConst false.
             pReturnValue = VTK.vtkLightCollection_GetNextItem(vtkLightCollectionInstance);
+            if ((pReturnValue == null))
+            {
+                return null;
+            }
             IntPtr pReturnValue_Ptr = ((IntPtr)(pReturnValue));
             return new vtkLight(pReturnValue_Ptr, false);
         }
