@@ -70,9 +70,8 @@ namespace vtk
     {
     unsafe
     {
-        // Reading the flag throws NullReferenceException for a null argument. When the flag is
-        // false, the native collection receives a null pointer instead of the mapper.
-        vtkMapperCollection_AddItem_66(new HandleRef(this, this.m_instance).Handle, new HandleRef(a, a.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(a).Handle : IntPtr.Zero));
+        // The mapper's native pointer is handed to the native collection.
+        vtkMapperCollection_AddItem_66(new HandleRef(this, this.m_instance).Handle, new HandleRef(a, vtkObjectBase.getCPtr(a).Handle));
     } // end fixed
     } // end AddItem
 
@@ -90,10 +89,11 @@ namespace vtk
     unsafe
     {
         // The iteration position lives in the native collection. Once it is exhausted the native
-        // call returns null, and that null pointer is still wrapped below, so a null reference
-        // never marks the end.
+        // call returns null, and null is returned here to mark the end.
         void *tempReturnValue = vtkMapperCollection_GetNextItem_67(new HandleRef(this, this.m_instance).Handle);
         IntPtr __ret = new IntPtr(tempReturnValue);
+        if (__ret == IntPtr.Zero)
+            return null;
         // Every call allocates a fresh wrapper, so two fetches of the same item give distinct
         // managed objects over one native pointer.
         return new vtk.vtkMapper(__ret, false);
