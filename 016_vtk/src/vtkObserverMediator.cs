@@ -32,6 +32,7 @@ IntPtr intPtr_retVal = new IntPtr((global::vtkObserverMediator*)my_this->NewInst
     global::vtkObject *intermediateObject = global::vtkObject.SafeDownCast((global::vtkObjectBase*)o.GetNativePointer().ToPointer());
     if(intermediateObject == null) throw new System.ApplicationException("Could not downcast pointer to native class.");
 IntPtr intPtr_retVal = new IntPtr((global::vtkObserverMediator*)global::vtkObserverMediator.SafeDownCast((global::vtkObjectBase*)intermediateObject));
+    if(intPtr_retVal == IntPtr.Zero) return null;
     return new vtkObserverMediator(intPtr_retVal, false);
     }
   }
