@@ -48,7 +48,7 @@ namespace vtk {
     }
 
     /// <summary>
-    /// Only the argument's pointer is checked for zero here. A null o throws NullReferenceException
+    /// A zero argument pointer throws; a native downcast that does not match returns null. A null o throws NullReferenceException
     /// before any native call.
     /// </summary>
     public static new vtkQuadricLODActor SafeDownCast(vtkObject o) {
@@ -60,7 +60,7 @@ namespace vtk {
         }
       }
 
-      ret1 = new vtkQuadricLODActor(ptr0, false);
+      ret1 = ptr0 == IntPtr.Zero ? null : new vtkQuadricLODActor(ptr0, false);
       return ret1;
     }
 
