@@ -54,6 +54,10 @@ namespace vtk {
         }
       }
 
+      if (ptr0 == IntPtr.Zero) {
+        return null;
+      }
+
       ret1 = new vtkRenderedAreaPicker(ptr0, false);
       return ret1;
     }
