@@ -53,6 +53,10 @@ namespace vtk {
         }
       }
 
+      if (ptr0 == IntPtr.Zero) {
+        return null;
+      }
+
       ret1 = new vtkRendererCollection(ptr0, false);
       return ret1;
     }
@@ -73,7 +77,11 @@ namespace vtk {
         ptr0 = vtkRendererCollection.vtkRendererCollection_GetNextItem_4(GetNativeInstance());
       }
 
-      // The returned pointer is wrapped as is, with no zero check made here.
+      // A zero pointer marks the end of the collection and is returned as null.
+      if (ptr0 == IntPtr.Zero) {
+        return null;
+      }
+
       ret1 = new vtkRenderer(ptr0, false);
       return ret1;
     }
@@ -91,7 +99,11 @@ namespace vtk {
         ptr0 = vtkRendererCollection.vtkRendererCollection_GetFirstRenderer_6(GetNativeInstance());
       }
 
-      // Wrapped without a zero check, like GetNextItem.
+      // A zero pointer is returned as null, like GetNextItem.
+      if (ptr0 == IntPtr.Zero) {
+        return null;
+      }
+
       ret1 = new vtkRenderer(ptr0, false);
       return ret1;
     }
