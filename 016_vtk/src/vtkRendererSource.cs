@@ -52,6 +52,10 @@ namespace vtk {
         }
       }
 
+      if (ptr0 == IntPtr.Zero) {
+        return null;
+      }
+
       ret1 = new vtkRendererSource(ptr0, false);
       return ret1;
     }
