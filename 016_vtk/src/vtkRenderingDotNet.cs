@@ -264,6 +264,9 @@ public class vtkCameraInterpolator : vtkObject {
     }
     // convert pointer to the appropriate class type
     var out_ptr = NativeMethods.vtkCameraInterpolator_SafeDownCast_131(obj_ptr);
+    if (out_ptr == null) {
+      return null;
+    }
     // convert out ptr to an instance
     var out_nptr = new IntPtr(out_ptr);
     var out_instance = new vtkCameraInterpolator(out_nptr, false);
