@@ -51,14 +51,18 @@ namespace vtk
             global::vtkSelectVisiblePoints* result;
             global::System.IntPtr objectPtr;
             objectPtr = ((vtkObjectBase)(o)).GetNativePointer();
-            // The result of pp is checked before azl runs. A zero at either step raises the same
-            // message.
+            // The result of pp is checked before azl runs. A zero there throws; a zero from azl
+            // returns null.
             nativeObject = global::Module1.pp(((global::vtkObjectBase*)(objectPtr.ToPointer())));
             if ((global::System.IntPtr.Zero == ((global::System.IntPtr)(nativeObject))))
             {
                 throw new global::System.ApplicationException("Could not downcast pointer to native class.");
             }
             result = global::Module1.azl(((global::vtkObjectBase*)(nativeObject)));
+            if ((global::System.IntPtr.Zero == ((global::System.IntPtr)(result))))
+            {
+                return null;
+            }
             resultPtr = new global::System.IntPtr(((void*)(result)));
             return new vtkSelectVisiblePoints(resultPtr, false);
         }
