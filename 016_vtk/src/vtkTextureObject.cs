@@ -230,7 +230,7 @@ namespace vtk
         [return: MarshalAs(UnmanagedType.U1)]
         public bool Create2D( uint width, uint height, int numComps, int arg3, [MarshalAs(UnmanagedType.U1)] bool shaderSupportsTextureInt)
         {
-            // This overload and the pbo overload call the same native entry and differ only in the
+            // This overload and the pbo overload call separate native entries and differ only in the
             // fourth argument. Here arg3 is passed through unchanged.
             IntPtr ret =  m_instance;
             unsafe
@@ -272,7 +272,7 @@ namespace vtk
                 }
                 
                 
-                bool ret_tmp =  Module1.vtkTextureObject_Create2D_30( inst, width, height, numComps,  pbo_inst, shaderSupportsTextureInt);
+                bool ret_tmp =  Module1.vtkTextureObject_Create2D_31( inst, width, height, numComps,  pbo_inst, shaderSupportsTextureInt);
                 bool __retval = (bool)(ret_tmp);
                 return __retval;
             }
@@ -323,7 +323,7 @@ namespace vtk
                 }
                 
                 
-                bool ret_tmp =  Module1.vtkTextureObject_Create3D_32( inst, width, height, depth, numComps,  pbo_inst, shaderSupportsTextureInt);
+                bool ret_tmp =  Module1.vtkTextureObject_Create3D_33( inst, width, height, depth, numComps,  pbo_inst, shaderSupportsTextureInt);
                 bool __retval = (bool)(ret_tmp);
                 return __retval;
             }

@@ -653,10 +653,10 @@ internal unsafe partial class Module1
     internal static unsafe void* vtkStandardPolyDataPainter_SafeDownCast(global::vtkObjectBase* a0) { return VtkStandIn.Ptr(); }
     internal static unsafe void vtkTextureObject_Bind_25(global::vtkTextureObject* a0) { }
     internal static unsafe bool vtkTextureObject_Create1D_29(global::vtkTextureObject* a0, int a1, global::vtkPixelBufferObject* a2, bool a3) { return default; }
-    internal static unsafe bool vtkTextureObject_Create2D_30(global::vtkTextureObject* a0, uint a1, uint a2, int a3, global::vtkPixelBufferObject* a4, bool a5) { return default; }
     internal static unsafe bool vtkTextureObject_Create2D_30(global::vtkTextureObject* a0, uint a1, uint a2, int a3, int a4, bool a5) { return default; }
-    internal static unsafe bool vtkTextureObject_Create3D_32(global::vtkTextureObject* a0, uint a1, uint a2, uint a3, int a4, global::vtkPixelBufferObject* a5, bool a6) { return default; }
+    internal static unsafe bool vtkTextureObject_Create2D_31(global::vtkTextureObject* a0, uint a1, uint a2, int a3, global::vtkPixelBufferObject* a4, bool a5) { return default; }
     internal static unsafe bool vtkTextureObject_Create3D_32(global::vtkTextureObject* a0, uint a1, uint a2, uint a3, int a4, int a5, bool a6) { return default; }
+    internal static unsafe bool vtkTextureObject_Create3D_33(global::vtkTextureObject* a0, uint a1, uint a2, uint a3, int a4, global::vtkPixelBufferObject* a5, bool a6) { return default; }
     internal static unsafe global::vtkPixelBufferObject* vtkTextureObject_Download_34(global::vtkTextureObject* a0) { return (global::vtkPixelBufferObject*)VtkStandIn.Ptr(); }
     internal static unsafe global::vtkRenderWindow* vtkTextureObject_GetContext_24(global::vtkTextureObject* a0) { return (global::vtkRenderWindow*)VtkStandIn.Ptr(); }
     internal static unsafe int vtkTextureObject_GetDataType_35(global::vtkTextureObject* a0) { return default; }
