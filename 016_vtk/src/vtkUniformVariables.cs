@@ -52,7 +52,12 @@ namespace vtk
                 {
                     throw new ApplicationException("Could not downcast pointer to native class.");
                 }
-                return new vtkUniformVariables((new IntPtr(vtkUniformVariables_SafeDownCast_05(obj))), false);
+                void* cast = vtkUniformVariables_SafeDownCast_05(obj);
+                if (cast == null)
+                {
+                    return null;
+                }
+                return new vtkUniformVariables(new IntPtr(cast), false);
             }
         }
 
