@@ -59,8 +59,12 @@ namespace vtk
             {
                 throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
-            // This result is not null-checked and is passed to the wrapper as returned.
+            // A null result here means the object is not a world point picker, and null is returned.
             tempReturn0 = Module1.bhq(((global::vtkObjectBase*) arg0));
+            if (tempReturn0 == null)
+            {
+                return null;
+            }
             ptr0 = new System.IntPtr(((void*) tempReturn0));
             tempptrReturn0 = ptr0;
             vtkWorldPointPicker tempvalueReturn0 = new vtkWorldPointPicker(tempptrReturn0, false);
