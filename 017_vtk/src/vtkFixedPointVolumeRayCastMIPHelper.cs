@@ -54,6 +54,10 @@ namespace vtk
                 throw new global::System.ApplicationException("Could not downcast pointer to native class.");
             }
             global::vtkFixedPointVolumeRayCastMIPHelper* __ret = global::Module1.iw((global::vtkObjectBase*) arg0);
+            if (__ret == null)
+            {
+                return null;
+            }
             global::System.IntPtr __result0 = new global::System.IntPtr(__ret);
             return new vtkFixedPointVolumeRayCastMIPHelper(__result0, false);
         }
