@@ -58,6 +58,8 @@ namespace vtk
                 throw new ApplicationException("Could not downcast pointer to native class.");
 
             IntPtr ptr = vtkHAVSVolumeMapper.MarshalAsvtkHAVSVolumeMapper(pNative);
+            if (ptr == IntPtr.Zero)
+                return null;
             return new vtkHAVSVolumeMapper(ptr, false);
         }
 
