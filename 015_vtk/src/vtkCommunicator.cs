@@ -172,7 +172,7 @@ namespace vtk {
         /// before it is freed, and the read-back ends at the first zero byte.
         /// </summary>
         public unsafe int Broadcast(string data, int length, int srcProcessId) {
-            IntPtr tempunused = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(data);
+            IntPtr tempunused = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(data.PadRight(Math.Max(0, length)));
             sbyte* datađ_sbyte = ((sbyte*)(tempunused.ToPointer()));
             void* tempthis = Module1.vtkCommunicatorCSSafeDownCast(m_instance.ToPointer());
             if ((tempthis == null)) {

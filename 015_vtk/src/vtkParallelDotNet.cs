@@ -247,9 +247,9 @@ namespace vtk
         {
             unsafe
             {
-                // The string is copied into an unmanaged ANSI buffer of its own length plus a
-                // terminator. The native call sees only this copy.
-                global::System.IntPtr native = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(data);
+                // The string is copied into an unmanaged ANSI buffer, padded to at least length
+                // characters, plus a terminator. The native call sees only this copy.
+                global::System.IntPtr native = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(data.PadRight(Math.Max(0, length)));
                 sbyte* native_data = (sbyte*)native.ToPointer();
                 global::System.IntPtr __this = m_instance;
                 global::vtkSubGroup* pThis = Module1.tx((global::vtkObjectBase*)__this.ToPointer());
