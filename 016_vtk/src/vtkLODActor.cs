@@ -79,9 +79,8 @@ namespace vtk
     {
     unsafe
     {
-        // A null mapper throws NullReferenceException here, before any native call. A mapper whose
-        // m_finalizeDisposableObject is false reaches native code as a null pointer.
-        vtkLODActor_AddLODMapper_139(new HandleRef(this, this.m_instance).Handle, new HandleRef(mapper, mapper.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(mapper).Handle : IntPtr.Zero));
+        // The mapper's native pointer is handed to the native actor.
+        vtkLODActor_AddLODMapper_139(new HandleRef(this, this.m_instance).Handle, new HandleRef(mapper, vtkObjectBase.getCPtr(mapper).Handle));
     } // end fixed
     } // end AddLODMapper
 

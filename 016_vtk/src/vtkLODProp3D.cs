@@ -98,7 +98,7 @@ namespace vtk
     {
         // Keep the returned id for RemoveLOD, the SetLOD methods, EnableLOD and DisableLOD. Ids
         // are not contiguous, so they cannot be rebuilt from the order of AddLOD calls.
-        int tempReturnValue = vtkLODProp3D_AddLOD_114(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero), time);
+        int tempReturnValue = vtkLODProp3D_AddLOD_114(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, vtkObjectBase.getCPtr(m).Handle), time);
         return tempReturnValue;
     } // end fixed
     } // end AddLOD
@@ -115,9 +115,8 @@ namespace vtk
     {
     unsafe
     {
-        // The volume property is attached together with the mapper. A null m or p throws
-        // NullReferenceException before the native call.
-        int tempReturnValue = vtkLODProp3D_AddLOD_115(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero), new HandleRef(p, p.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(p).Handle : IntPtr.Zero), time);
+        // The volume property is attached together with the mapper.
+        int tempReturnValue = vtkLODProp3D_AddLOD_115(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, vtkObjectBase.getCPtr(m).Handle), new HandleRef(p, vtkObjectBase.getCPtr(p).Handle), time);
         return tempReturnValue;
     } // end fixed
     } // end AddLOD
@@ -143,7 +142,7 @@ namespace vtk
     {
         // time is only compared with the other records of this prop, and the highest is used
         // first. For example, with records added at 2.0 and 0.5, the 2.0 record is used first.
-        int tempReturnValue = vtkLODProp3D_AddLOD_116(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero), time);
+        int tempReturnValue = vtkLODProp3D_AddLOD_116(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, vtkObjectBase.getCPtr(m).Handle), time);
         return tempReturnValue;
     } // end fixed
     } // end AddLOD
@@ -160,7 +159,7 @@ namespace vtk
     {
     unsafe
     {
-        int tempReturnValue = vtkLODProp3D_AddLOD_117(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero), new HandleRef(t, t.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(t).Handle : IntPtr.Zero), time);
+        int tempReturnValue = vtkLODProp3D_AddLOD_117(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, vtkObjectBase.getCPtr(m).Handle), new HandleRef(t, vtkObjectBase.getCPtr(t).Handle), time);
         return tempReturnValue;
     } // end fixed
     } // end AddLOD
@@ -177,7 +176,7 @@ namespace vtk
     {
     unsafe
     {
-        int tempReturnValue = vtkLODProp3D_AddLOD_118(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero), new HandleRef(p, p.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(p).Handle : IntPtr.Zero), time);
+        int tempReturnValue = vtkLODProp3D_AddLOD_118(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, vtkObjectBase.getCPtr(m).Handle), new HandleRef(p, vtkObjectBase.getCPtr(p).Handle), time);
         return tempReturnValue;
     } // end fixed
     } // end AddLOD
@@ -196,7 +195,7 @@ namespace vtk
     {
         // p and back share a type, so swapping them still compiles and exchanges the front and
         // back face properties.
-        int tempReturnValue = vtkLODProp3D_AddLOD_119(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero), new HandleRef(p, p.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(p).Handle : IntPtr.Zero), new HandleRef(back, back.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(back).Handle : IntPtr.Zero), time);
+        int tempReturnValue = vtkLODProp3D_AddLOD_119(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, vtkObjectBase.getCPtr(m).Handle), new HandleRef(p, vtkObjectBase.getCPtr(p).Handle), new HandleRef(back, vtkObjectBase.getCPtr(back).Handle), time);
         return tempReturnValue;
     } // end fixed
     } // end AddLOD
@@ -213,7 +212,7 @@ namespace vtk
     {
     unsafe
     {
-        int tempReturnValue = vtkLODProp3D_AddLOD_120(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero), new HandleRef(p, p.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(p).Handle : IntPtr.Zero), new HandleRef(t, t.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(t).Handle : IntPtr.Zero), time);
+        int tempReturnValue = vtkLODProp3D_AddLOD_120(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, vtkObjectBase.getCPtr(m).Handle), new HandleRef(p, vtkObjectBase.getCPtr(p).Handle), new HandleRef(t, vtkObjectBase.getCPtr(t).Handle), time);
         return tempReturnValue;
     } // end fixed
     } // end AddLOD
@@ -232,9 +231,8 @@ namespace vtk
     {
     unsafe
     {
-        // Argument order is mapper, front property, back property, texture, then time. Every
-        // wrapper argument must be non-null, or reading its flag throws.
-        int tempReturnValue = vtkLODProp3D_AddLOD_121(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero), new HandleRef(p, p.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(p).Handle : IntPtr.Zero), new HandleRef(back, back.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(back).Handle : IntPtr.Zero), new HandleRef(t, t.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(t).Handle : IntPtr.Zero), time);
+        // Argument order is mapper, front property, back property, texture, then time.
+        int tempReturnValue = vtkLODProp3D_AddLOD_121(new HandleRef(this, this.m_instance).Handle, new HandleRef(m, vtkObjectBase.getCPtr(m).Handle), new HandleRef(p, vtkObjectBase.getCPtr(p).Handle), new HandleRef(back, vtkObjectBase.getCPtr(back).Handle), new HandleRef(t, vtkObjectBase.getCPtr(t).Handle), time);
         return tempReturnValue;
     } // end fixed
     } // end AddLOD
@@ -254,7 +252,7 @@ namespace vtk
     {
         // Takes a vtkVolumeProperty, matching the volume AddLOD overloads. The vtkProperty
         // overload below matches the surface ones.
-        vtkLODProp3D_SetLODProperty_124(new HandleRef(this, this.m_instance).Handle, id, new HandleRef(p, p.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(p).Handle : IntPtr.Zero));
+        vtkLODProp3D_SetLODProperty_124(new HandleRef(this, this.m_instance).Handle, id, new HandleRef(p, vtkObjectBase.getCPtr(p).Handle));
     } // end fixed
     } // end SetLODProperty
 
@@ -262,7 +260,7 @@ namespace vtk
     {
     unsafe
     {
-        vtkLODProp3D_SetLODProperty_125(new HandleRef(this, this.m_instance).Handle, id, new HandleRef(p, p.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(p).Handle : IntPtr.Zero));
+        vtkLODProp3D_SetLODProperty_125(new HandleRef(this, this.m_instance).Handle, id, new HandleRef(p, vtkObjectBase.getCPtr(p).Handle));
     } // end fixed
     } // end SetLODProperty
 
@@ -270,7 +268,7 @@ namespace vtk
     {
     unsafe
     {
-        vtkLODProp3D_SetLODMapper_126(new HandleRef(this, this.m_instance).Handle, id, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero));
+        vtkLODProp3D_SetLODMapper_126(new HandleRef(this, this.m_instance).Handle, id, new HandleRef(m, vtkObjectBase.getCPtr(m).Handle));
     } // end fixed
     } // end SetLODMapper
 
@@ -278,7 +276,7 @@ namespace vtk
     {
     unsafe
     {
-        vtkLODProp3D_SetLODMapper_127(new HandleRef(this, this.m_instance).Handle, id, new HandleRef(m, m.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(m).Handle : IntPtr.Zero));
+        vtkLODProp3D_SetLODMapper_127(new HandleRef(this, this.m_instance).Handle, id, new HandleRef(m, vtkObjectBase.getCPtr(m).Handle));
     } // end fixed
     } // end SetLODMapper
 
@@ -298,7 +296,7 @@ namespace vtk
     {
     unsafe
     {
-        vtkLODProp3D_SetLODBackfaceProperty_129(new HandleRef(this, this.m_instance).Handle, id, new HandleRef(t, t.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(t).Handle : IntPtr.Zero));
+        vtkLODProp3D_SetLODBackfaceProperty_129(new HandleRef(this, this.m_instance).Handle, id, new HandleRef(t, vtkObjectBase.getCPtr(t).Handle));
     } // end fixed
     } // end SetLODBackfaceProperty
 
@@ -306,7 +304,7 @@ namespace vtk
     {
     unsafe
     {
-        vtkLODProp3D_SetLODTexture_131(new HandleRef(this, this.m_instance).Handle, id, new HandleRef(t, t.m_finalizeDisposableObject ? vtkObjectBase.getCPtr(t).Handle : IntPtr.Zero));
+        vtkLODProp3D_SetLODTexture_131(new HandleRef(this, this.m_instance).Handle, id, new HandleRef(t, vtkObjectBase.getCPtr(t).Handle));
     } // end fixed
     } // end SetLODTexture
 
