@@ -105,7 +105,7 @@ Partial Public Class Form1
         ProfileBox.ZOrder = ZedGraph.ZOrder.F_BehindGrid
         ProfileBox.IsClippedToChartRect = True
 
-        ProfileBox.Location.CoordinateFrame = CType(7, ZedGraph.CoordType)
+        ProfileBox.Location.CoordinateFrame = ZedGraph.CoordType.XChartFractionYScale
         mPane.GraphObjList.Add(ProfileBox)
 
 
@@ -116,7 +116,7 @@ Partial Public Class Form1
         NonProfileBox.ZOrder = ZedGraph.ZOrder.F_BehindGrid
         NonProfileBox.IsClippedToChartRect = True
 
-        NonProfileBox.Location.CoordinateFrame = CType(7, ZedGraph.CoordType)
+        NonProfileBox.Location.CoordinateFrame = ZedGraph.CoordType.XChartFractionYScale
         mPane.GraphObjList.Add(NonProfileBox)
         '===============================================================================================
 

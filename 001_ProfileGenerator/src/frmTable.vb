@@ -158,9 +158,9 @@ Public Class frmTable
                 Case 1
                     ProfileToolAtStep = myValueList(i).Actions(0)
                 Case 2
-                    If myValueList(i).Actions.Contains(7) And myValueList(i).Actions.Contains(9) Then
+                    If myValueList(i).Actions.Contains(VelmeRel.ThermalProfile.InputProfileAction.ActionValue.BlowerOff) And myValueList(i).Actions.Contains(VelmeRel.ThermalProfile.InputProfileAction.ActionValue.ExhaustOff) Then
                         ProfileToolAtStep = Form1.ProfileTool.BlowerAndExhaustOff
-                    ElseIf myValueList(i).Actions.Contains(6) And myValueList(i).Actions.Contains(8) Then
+                    ElseIf myValueList(i).Actions.Contains(VelmeRel.ThermalProfile.InputProfileAction.ActionValue.BlowerOn) And myValueList(i).Actions.Contains(VelmeRel.ThermalProfile.InputProfileAction.ActionValue.ExhaustOn) Then
                         ProfileToolAtStep = Form1.ProfileTool.BlowerAndExhaustOn
                     End If
             End Select
