@@ -363,7 +363,7 @@ Partial Public Class Form1
 
 #Region "ContextMenu Events"
 
-    Private Sub tsmiDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiPointDelete.Click
+    Private Sub tsmiPointDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiPointDelete.Click
 
 
         ' The curve that is edited is the one named after the current tool, not the one under the

@@ -357,7 +357,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub nudErrorBand_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles nudInitialTemperature.KeyDown
+    Private Sub nudInitialTemperature_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles nudInitialTemperature.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Enter applies the value as leaving the box would, then realigns action markers to
             ' the changed profile.
@@ -626,7 +626,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub rbtMeasurement_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbtAcquisition.CheckedChanged
+    Private Sub rbtAcquisition_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbtAcquisition.CheckedChanged
         Dim RadioButton As RadioButton = CType(sender, RadioButton)
         If RadioButton.Checked Then
             myCurrentTool = ProfileTool.Acquisition

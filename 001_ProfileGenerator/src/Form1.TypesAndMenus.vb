@@ -346,7 +346,7 @@ Partial Public Class Form1
 
 #Region " Segment Step Definitions "
 
-    Private Sub nudInstructionStep_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudActionStep.GotFocus
+    Private Sub nudActionStep_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudActionStep.GotFocus
 
         Dim SegmentCurve As LineItem = CType(Me.mPane.CurveList(ProfileTool.Point.ToString), LineItem)
         ' The Point curve must hold at least one point here. The limit follows the last plotted

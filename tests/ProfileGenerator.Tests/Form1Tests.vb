@@ -348,7 +348,7 @@ Public Class Form1Tests
                                             End Sub))
             Assert.Equal({"0,25", "40,100"}, Points(Curve(form, Form1.ProfileTool.Point)))
             Assert.Equal("Soak at 100°C", Member(Of RadioButton)(form, "rbtSoakAtTemperature").Text)
-            Run(form, "tsmiDelete_Click", Member(Of ToolStripMenuItem)(form, "tsmiPointDelete"), EventArgs.Empty)
+            Run(form, "tsmiPointDelete_Click", Member(Of ToolStripMenuItem)(form, "tsmiPointDelete"), EventArgs.Empty)
             Assert.Equal({"0,25"}, Points(Curve(form, Form1.ProfileTool.Point)))
         End Using
     End Sub
