@@ -440,7 +440,7 @@ Partial Public Class Form1
             'We're going to find if the profile has any hidden blocks of actions, such as
             'blower on and exhaust on events are combined into events were both are active.
             Dim NextAction As InputProfileAction
-            Dim HiddenSum As Integer = 0
+            Dim ActionIndex As Integer = 0
             Dim SplitBlockAction As Boolean
 
             'Now loop through each action and add it to the chart.  If the plot overlays it will still be visible.
@@ -452,10 +452,10 @@ Partial Public Class Form1
                     'We allow acquisition events through here.  Acquisitions cannot be combined on the profile.
                     SplitBlockAction = False
                 Else
-                    ' HiddenSum is the index of the current action in the list, so HiddenSum + 1
+                    ' ActionIndex is the index of the current action in the list, so ActionIndex + 1
                     ' is the action that follows it.
-                    If TP.InputZoneProfiles(0).Actions.Count > HiddenSum + 1 Then
-                        NextAction = TP.InputZoneProfiles(0).Actions.Item(HiddenSum + 1)
+                    If TP.InputZoneProfiles(0).Actions.Count > ActionIndex + 1 Then
+                        NextAction = TP.InputZoneProfiles(0).Actions.Item(ActionIndex + 1)
                         ' Two actions on the same step that form a BlowerOff/ExhaustOff or
                         ' BlowerOn/ExhaustOn pair, in either order, become one combined point. The
                         ' second action of the pair is then skipped. Example: BlowerOn@10,
@@ -491,7 +491,7 @@ Partial Public Class Form1
                         SplitBlockAction = False
                     End If
                 End If
-                HiddenSum = HiddenSum + 1
+                ActionIndex = ActionIndex + 1
 
             Next
 

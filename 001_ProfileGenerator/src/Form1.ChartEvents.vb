@@ -404,7 +404,7 @@ Partial Public Class Form1
         Dim xIndex As Integer    'data point location in (timing/temperature) list
         Dim myMenuItem As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
         xIndex = CInt(myMenuItem.Owner.Tag)
-        Dim DeletedPoint As PointPair = curve.Points(xIndex)
+        Dim EditedPoint As PointPair = curve.Points(xIndex)
         ' When there is no neighbour, the Point stays at its default (0,0), which IsEmpty reports
         ' as empty. The range limit then falls back to 0 or 99999999.
         Dim PreviousPoint As Point
@@ -431,12 +431,12 @@ Partial Public Class Form1
         If isPoint Then
             Dim editpointDialog As IEditPointDialog
             editpointDialog = New frmEditPointDialog(xIndex, PreviousPoint, NextPoint)
-            editpointDialog.Point = New Point(CInt(DeletedPoint.X), CInt(DeletedPoint.Y))
+            editpointDialog.Point = New Point(CInt(EditedPoint.X), CInt(EditedPoint.Y))
             editpointDialog.MinimumStartStep = 0
             editpointDialog.MaximumEndStep = 99999999  '8 digit max
 
             ' The first point is pinned to step 0: its minimum and maximum steps are both 0.
-            If DeletedPoint.X = 0 Then
+            If EditedPoint.X = 0 Then
                 editpointDialog.MinimumStartStep = 0
                 editpointDialog.MaximumEndStep = 0
             Else
@@ -453,10 +453,10 @@ Partial Public Class Form1
                 Dim undoPoint As UndoItem = New UndoItem("Edit Point " & xIndex.ToString, New LineItem(curve))
                 myUndoStack.Push(undoPoint)
                 ManageUndoMenu()
-                ' DeletedPoint is the PointPair held in the curve, so setting X and Y edits the
+                ' EditedPoint is the PointPair held in the curve, so setting X and Y edits the
                 ' curve in place.
-                DeletedPoint.X = editpointDialog.Point.X
-                DeletedPoint.Y = editpointDialog.Point.Y
+                EditedPoint.X = editpointDialog.Point.X
+                EditedPoint.Y = editpointDialog.Point.Y
                 AlignInstructions(False)
                 Me.ZedGraphControl1.Refresh()
 
@@ -471,7 +471,7 @@ Partial Public Class Form1
             ' the dialog's ActionValue must number their actions alike.
             editActionDialog.Action = CType(CInt(myCurrentTool), frmEditActionDialog.ActionValue)
             editActionDialog.MaximumAllowableStep = ProfileEndPoint().X
-            editActionDialog.ActionStep = CInt(DeletedPoint.X)
+            editActionDialog.ActionStep = CInt(EditedPoint.X)
             editActionDialog.ActionCountIndex = xIndex
 
             Dim res As DialogResult = editActionDialog.ShowDialog()
@@ -479,7 +479,7 @@ Partial Public Class Form1
                 ' There are three cases: the action changed at the same step, the same action
                 ' moved to a new step, or both changed. If nothing changed, only the summary and
                 ' the graph are refreshed.
-                If (CInt(editActionDialog.Action()) <> CInt(myCurrentTool)) And editActionDialog.ActionStep = DeletedPoint.X Then
+                If (CInt(editActionDialog.Action()) <> CInt(myCurrentTool)) And editActionDialog.ActionStep = EditedPoint.X Then
                     'the action has changed but not the step.
                     'remove the current action and replace it with the existing action
                     Dim newcurve As LineItem
@@ -493,7 +493,7 @@ Partial Public Class Form1
                     curve.RemovePoint(xIndex)
                     AddAction(editActionDialog.ActionStep, CType(editActionDialog.Action(), ProfileTool), True)
 
-                ElseIf (CInt(editActionDialog.Action()) = CInt(myCurrentTool)) And (editActionDialog.ActionStep <> DeletedPoint.X) Then
+                ElseIf (CInt(editActionDialog.Action()) = CInt(myCurrentTool)) And (editActionDialog.ActionStep <> EditedPoint.X) Then
                     Try
                         ' CheckForAction throws when the new step cannot take the action. The user
                         ' is told, and nothing has been pushed or changed yet.
@@ -506,18 +506,18 @@ Partial Public Class Form1
                     'the step of the action has changed but not the action itself.
                     'just change the step attribute of the action.
                     'push undoitem
-                    Dim undo As New UndoItem("Move " & myCurrentTool.ToString & " Action " & xIndex.ToString & " from " & DeletedPoint.X & " to " & editActionDialog.ActionStep.ToString, New LineItem(curve))
+                    Dim undo As New UndoItem("Move " & myCurrentTool.ToString & " Action " & xIndex.ToString & " from " & EditedPoint.X & " to " & editActionDialog.ActionStep.ToString, New LineItem(curve))
                     myUndoStack.Push(undo)
                     ManageUndoMenu()
 
                     'implement change to action
-                    DeletedPoint.X = editActionDialog.ActionStep()
+                    EditedPoint.X = editActionDialog.ActionStep()
                     ' The moved action's Y value is set from the profile temperature at its new
                     ' step, so its marker sits on the temperature line.
-                    DeletedPoint.Y = CInt(StepTemperature(editActionDialog.ActionStep).val_as(units.temperature.celsius))
+                    EditedPoint.Y = CInt(StepTemperature(editActionDialog.ActionStep).val_as(units.temperature.celsius))
 
 
-                ElseIf (CInt(editActionDialog.Action()) <> CInt(myCurrentTool)) And (editActionDialog.ActionStep <> DeletedPoint.X) Then
+                ElseIf (CInt(editActionDialog.Action()) <> CInt(myCurrentTool)) And (editActionDialog.ActionStep <> EditedPoint.X) Then
                     'both the action and its step have changed
                     'remove the current action and add the new action
                     Try

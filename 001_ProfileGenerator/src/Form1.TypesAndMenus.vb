@@ -76,7 +76,7 @@ Partial Public Class Form1
         Public Overrides ReadOnly Property Message() As String
             Get
 
-                Dim MyMessage As ProfileTool
+                Dim ActionTool As ProfileTool
 
                 Dim pre As String = "A"
                 Dim ActionText As String
@@ -93,8 +93,8 @@ Partial Public Class Form1
                     ' A value that ActionValue does not define is named through ProfileTool, so
                     ' the numbers are shared between the two enums. An unnamed number prints as
                     ' digits, and the article stays "A".
-                    MyMessage = Me.mAction
-                    ActionText = _String.FromCamelCase(MyMessage.ToString)
+                    ActionTool = Me.mAction
+                    ActionText = _String.FromCamelCase(ActionTool.ToString)
                 End If
 
                 Return pre & " '" & ActionText & "' action has already been assigned to Step " & ProfileStep & "."

@@ -132,7 +132,7 @@ Public Class frmTable
                 myValueList = InputProfile.InputZoneProfiles(0).Discretize()
         End Select
 
-        Dim bool As Boolean
+        Dim RowIsBlueOnLastItem As Boolean
         Dim RefreshCount As Integer = 1
         ' Assigning the Double rounds half to even. For example, 250 steps gives 2, so the bar
         ' moves at steps 2, 4 and so on up to 200, where RefreshCount stops at 100.
@@ -168,12 +168,12 @@ Public Class frmTable
             'Set image using array
             newitem.ImageIndex = CInt(ProfileToolAtStep)
             'Alternate list item background
-            If Not bool Then
+            If Not RowIsBlueOnLastItem Then
                 newitem.BackColor = Color.LightBlue
-                bool = True
+                RowIsBlueOnLastItem = True
             Else
                 newitem.BackColor = Color.Gainsboro
-                bool = False
+                RowIsBlueOnLastItem = False
             End If
             '
             lstvwProfile.Items.Add(newitem)
@@ -488,16 +488,16 @@ Not_found:
         ' An empty table gives an empty list.
         If lstvwProfile.Items.Count = 0 Then Return WorkingProfileSteps
 
-        Dim PrevProfileTool As Form1.ProfileTool
+        Dim ProfileToolAtStep As Form1.ProfileTool
         For i = 0 To lstvwProfile.Items.Count - 1
             ' The action text is turned back into a ProfileTool. Text matching no enum name
             ' throws.
-            PrevProfileTool = System.Enum.Parse(GetType(Form1.ProfileTool), VelmeRel.Utility._String.ToCamelCase(lstvwProfile.Items(i).SubItems(2).Text))
+            ProfileToolAtStep = System.Enum.Parse(GetType(Form1.ProfileTool), VelmeRel.Utility._String.ToCamelCase(lstvwProfile.Items(i).SubItems(2).Text))
 
             Dim InputActions As New List(Of VelmeRel.ThermalProfile.InputProfileAction.ActionValue)
             ' The combined tools each expand into two actions.
-            If PrevProfileTool <> Form1.ProfileTool.None Then
-                Select Case PrevProfileTool
+            If ProfileToolAtStep <> Form1.ProfileTool.None Then
+                Select Case ProfileToolAtStep
                     Case Form1.ProfileTool.BlowerAndExhaustOn
                         'Add commands that combine multiple actions
                         InputActions.Add(VelmeRel.ThermalProfile.InputProfileAction.ActionValue.BlowerOn)
@@ -508,7 +508,7 @@ Not_found:
                     Case Else
                         ' The tool converts to an ActionValue by its number, so these ProfileTool
                         ' values must equal their ActionValue counterparts.
-                        InputActions.Add(PrevProfileTool)
+                        InputActions.Add(ProfileToolAtStep)
                 End Select
                 ' Temperature text is read as Celsius.
                 WorkingProfileSteps.Add(New VelmeRel.ThermalProfile.InputProfileStep(New VelmeRel.Utility.Single_w_temperature(lstvwProfile.Items(i).SubItems(1).Text, VelmeRel.Utility.units.temperature.celsius), InputActions))
