@@ -123,7 +123,6 @@ Partial Public Class Form1
         ' FindChartRect returns Nothing when the mouse is outside every chart area, and the
         ' position display is then cleared.
         Dim pane As GraphPane = zgControl.MasterPane.FindChartRect(mousePt)
-        Dim str As String
         If pane IsNot Nothing Then
             'This code will find the real coordinates of the mouse location
             Dim x, y As Double
@@ -135,8 +134,7 @@ Partial Public Class Form1
             StatusStrip1.Refresh()
             If mHotTracking = True Then
                 myToolTip.Active = True
-                str = Me.tsslXYposition.Text
-                myToolTip.SetToolTip(Me.ZedGraphControl1, str)
+                myToolTip.SetToolTip(Me.ZedGraphControl1, Me.tsslXYposition.Text)
             End If
 
             'Make cursor turn into a hand
@@ -334,7 +332,6 @@ Partial Public Class Form1
         Dim Segments As New List(Of polynomial)
         Dim currentPolynomial As polynomial
         Dim curve As LineItem
-        Dim point As PointPair
         Dim linedata As New List(Of System.Drawing.PointF)
 
         curve = mPane.CurveList(ProfileTool.Point.ToString())
@@ -347,7 +344,6 @@ Partial Public Class Form1
         ' segments. For example, points (0,25), (60,150) and (120,150) give segments over steps
         ' 0–60 and 60–120.
         For j = 0 To curve.Points.Count - 2 Step 1
-            point = curve.Points(j)
             linedata.Clear()
             linedata.Add(New Drawing.PointF(CType(curve.Points(j).X, Single), CType(curve.Points(j).Y, Single)))
             linedata.Add(New Drawing.PointF(CType(curve.Points(j + 1).X, Single), CType(curve.Points(j + 1).Y, Single)))
@@ -659,7 +655,6 @@ Partial Public Class Form1
     End Sub
 
     Private Sub nudRampToTemperatureWithRate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudRampToTemperatureWithRate.Leave
-        Dim curve As LineItem = mPane.CurveList(ProfileTool.Point.ToString())
         Dim LastPoint As Integer = ProfileEndPoint().Y
 
         If (Me.nudRampToTemperatureWithRate.Value) > LastPoint Then  'increasing, make ramp rate positive
@@ -674,7 +669,6 @@ Partial Public Class Form1
     End Sub
 
     Private Sub nudRampRate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudRampRate.Leave
-        Dim curve As LineItem = mPane.CurveList(ProfileTool.Point.ToString())
         Dim LastPoint As Integer = ProfileEndPoint().Y
 
         If Me.rbtRampToTemperatureWithRate.Checked Then

@@ -43,8 +43,6 @@ Partial Public Class Form1
         ProfileDirectory = ProfileDirectory & "\Profiles"
         If Not IO.Directory.Exists(ProfileDirectory) Then IO.Directory.CreateDirectory(ProfileDirectory)
 
-        Dim m As New MatrixByte(1, 1, 1)
-
         myUndoStack = New Stack
 
 
@@ -406,18 +404,14 @@ Partial Public Class Form1
         ' Snaps each coordinate to the nearest multiple of the matching NearestPoint component, so
         ' (47, 23) with (10, 5) gives (50, 25). Math.Round rounds halves to even, so 45 with
         ' spacing 10 gives 40. Both NearestPoint components must be non-zero.
-        Dim NewPoint As New PointF(NearestPoint.X * Math.Round(Point.X / NearestPoint.X), NearestPoint.Y * Math.Round(Point.Y / NearestPoint.Y))
-
-        Return NewPoint
+        Return New PointF(NearestPoint.X * Math.Round(Point.X / NearestPoint.X), NearestPoint.Y * Math.Round(Point.Y / NearestPoint.Y))
     End Function
     ''' <summary>
     ''' Same snapping for integer points, with the same rounding and non-zero rule.
     ''' </summary>
     Private Function MovePoint(ByVal Point As Point, ByVal NearestPoint As Point) As Point
-        Dim NewPoint As New Point _
+        Return New Point _
                 (NearestPoint.X * Math.Round(Point.X / NearestPoint.X), NearestPoint.Y * Math.Round(Point.Y / NearestPoint.Y))
-
-        Return NewPoint
     End Function
     Private Sub CheckForAction(ByVal ProfileStep As Integer)
 

@@ -105,8 +105,7 @@ Partial Public Class Form1
         Public ReadOnly Property Details() As String
             Get
 
-                Dim Result As String = Me.mDetails
-                Return Result
+                Return Me.mDetails
 
             End Get
         End Property
@@ -140,8 +139,7 @@ Partial Public Class Form1
         Public ReadOnly Property Details() As String
             Get
 
-                Dim Result As String = Me.mDetails
-                Return Result
+                Return Me.mDetails
 
             End Get
         End Property
@@ -271,8 +269,7 @@ Partial Public Class Form1
         If System.IO.File.Exists(FilePath) Then
             System.Diagnostics.Process.Start(FilePath)
         Else
-            Dim MyMessage As String = "User Manual PDF document not found."
-            MessageBox.Show(MyMessage, "Help Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("User Manual PDF document not found.", "Help Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
 
     End Sub
@@ -377,10 +374,8 @@ Partial Public Class Form1
         If SegmentCurve.NPts < 1 Then Return Point.Empty
         ' The conversion rounds to the nearest integer rather than truncating, so 12.5 gives 12
         ' and 13.5 gives 14.
-        Dim Result As New Point(CType(SegmentCurve.Points(SegmentCurve.NPts - 1).X, Integer), _
+        Return New Point(CType(SegmentCurve.Points(SegmentCurve.NPts - 1).X, Integer), _
                                 CType(SegmentCurve.Points(SegmentCurve.NPts - 1).Y, Integer))
-
-        Return Result
 
     End Function
 

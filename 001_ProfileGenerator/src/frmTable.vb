@@ -121,7 +121,6 @@ Public Class frmTable
         ' temperature, and two or more points are discretized.
         If InputProfile.InputZoneProfiles.Count = 0 Then Exit Sub
 
-        Dim zone_count As Integer = InputProfile.InputZoneProfiles.Count
         Dim myValueList As New List(Of VelmeRel.ThermalProfile.InputProfileStep)
         Select Case InputProfile.InputZoneProfiles(0).Points.Count
             Case 0
