@@ -446,10 +446,10 @@ Partial Public Class Form1
 
         If IsNumeric(Me.nudWorkspaceWindow.Text) = False Then
             Me.nudWorkspaceWindow.Text = Me.WorkingWorkspaceWindow.ToString
-            Me.nudWorkspaceWindow.Value = CType(Me.WorkingWorkspaceWindow, Decimal)
+            Me.nudWorkspaceWindow.Value = Me.WorkingWorkspaceWindow
             Me.nudWorkspaceWindow.Refresh()
 
-        ElseIf CType(Me.WorkingWorkspaceWindow, Decimal) = Me.nudWorkspaceWindow.Value Then
+        ElseIf Me.WorkingWorkspaceWindow = Me.nudWorkspaceWindow.Value Then
             'No change -- do nothing.
 
         Else 'an actual change in value -- update
@@ -514,7 +514,7 @@ Partial Public Class Form1
 
         If Not IsNumeric(Me.nudWorkspaceSize.Text) Then
             Me.nudWorkspaceSize.Text = Me.WorkingWorkspaceSize.ToString
-            Me.nudWorkspaceSize.Value = CType(Me.WorkingWorkspaceSize, Decimal)
+            Me.nudWorkspaceSize.Value = Me.WorkingWorkspaceSize
             Me.nudWorkspaceSize.Refresh()
 
         ElseIf Me.WorkingWorkspaceSize <> Me.nudWorkspaceSize.Value Then
@@ -542,7 +542,7 @@ Partial Public Class Form1
             ' Value down to the new Maximum.
             Me.ZedGraphControl1.ScrollMaxX = NewSize
             Me.nudWorkspaceWindow.Maximum = NewSize
-            Me.nudWorkspaceSize.Value = CType(NewSize, Decimal)
+            Me.nudWorkspaceSize.Value = NewSize
 
             ' The view is reset to start at 0 only when the workspace shrank. A larger workspace
             ' keeps the current scroll position.
