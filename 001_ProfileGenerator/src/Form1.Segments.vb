@@ -43,8 +43,6 @@ Partial Public Class Form1
         ProfileDirectory = ProfileDirectory & "\Profiles"
         If Not IO.Directory.Exists(ProfileDirectory) Then IO.Directory.CreateDirectory(ProfileDirectory)
 
-        Dim m As New MatrixByte(1, 1, 1)
-
         myUndoStack = New Stack
 
 
@@ -105,7 +103,7 @@ Partial Public Class Form1
         ProfileBox.ZOrder = ZedGraph.ZOrder.F_BehindGrid
         ProfileBox.IsClippedToChartRect = True
 
-        ProfileBox.Location.CoordinateFrame = CType(7, ZedGraph.CoordType)
+        ProfileBox.Location.CoordinateFrame = ZedGraph.CoordType.XChartFractionYScale
         mPane.GraphObjList.Add(ProfileBox)
 
 
@@ -116,7 +114,7 @@ Partial Public Class Form1
         NonProfileBox.ZOrder = ZedGraph.ZOrder.F_BehindGrid
         NonProfileBox.IsClippedToChartRect = True
 
-        NonProfileBox.Location.CoordinateFrame = CType(7, ZedGraph.CoordType)
+        NonProfileBox.Location.CoordinateFrame = ZedGraph.CoordType.XChartFractionYScale
         mPane.GraphObjList.Add(NonProfileBox)
         '===============================================================================================
 
@@ -357,7 +355,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub nudErrorBand_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles nudInitialTemperature.KeyDown
+    Private Sub nudInitialTemperature_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles nudInitialTemperature.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Enter applies the value as leaving the box would, then realigns action markers to
             ' the changed profile.
@@ -406,18 +404,14 @@ Partial Public Class Form1
         ' Snaps each coordinate to the nearest multiple of the matching NearestPoint component, so
         ' (47, 23) with (10, 5) gives (50, 25). Math.Round rounds halves to even, so 45 with
         ' spacing 10 gives 40. Both NearestPoint components must be non-zero.
-        Dim NewPoint As New PointF(NearestPoint.X * Math.Round(Point.X / NearestPoint.X), NearestPoint.Y * Math.Round(Point.Y / NearestPoint.Y))
-
-        Return NewPoint
+        Return New PointF(NearestPoint.X * Math.Round(Point.X / NearestPoint.X), NearestPoint.Y * Math.Round(Point.Y / NearestPoint.Y))
     End Function
     ''' <summary>
     ''' Same snapping for integer points, with the same rounding and non-zero rule.
     ''' </summary>
     Private Function MovePoint(ByVal Point As Point, ByVal NearestPoint As Point) As Point
-        Dim NewPoint As New Point _
+        Return New Point _
                 (NearestPoint.X * Math.Round(Point.X / NearestPoint.X), NearestPoint.Y * Math.Round(Point.Y / NearestPoint.Y))
-
-        Return NewPoint
     End Function
     Private Sub CheckForAction(ByVal ProfileStep As Integer)
 
@@ -626,7 +620,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub rbtMeasurement_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbtAcquisition.CheckedChanged
+    Private Sub rbtAcquisition_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbtAcquisition.CheckedChanged
         Dim RadioButton As RadioButton = CType(sender, RadioButton)
         If RadioButton.Checked Then
             myCurrentTool = ProfileTool.Acquisition

@@ -123,7 +123,6 @@ Partial Public Class Form1
         ' FindChartRect returns Nothing when the mouse is outside every chart area, and the
         ' position display is then cleared.
         Dim pane As GraphPane = zgControl.MasterPane.FindChartRect(mousePt)
-        Dim str As String
         If pane IsNot Nothing Then
             'This code will find the real coordinates of the mouse location
             Dim x, y As Double
@@ -135,8 +134,7 @@ Partial Public Class Form1
             StatusStrip1.Refresh()
             If mHotTracking = True Then
                 myToolTip.Active = True
-                str = Me.tsslXYposition.Text
-                myToolTip.SetToolTip(Me.ZedGraphControl1, str)
+                myToolTip.SetToolTip(Me.ZedGraphControl1, Me.tsslXYposition.Text)
             End If
 
             'Make cursor turn into a hand
@@ -334,7 +332,6 @@ Partial Public Class Form1
         Dim Segments As New List(Of polynomial)
         Dim currentPolynomial As polynomial
         Dim curve As LineItem
-        Dim point As PointPair
         Dim linedata As New List(Of System.Drawing.PointF)
 
         curve = mPane.CurveList(ProfileTool.Point.ToString())
@@ -347,7 +344,6 @@ Partial Public Class Form1
         ' segments. For example, points (0,25), (60,150) and (120,150) give segments over steps
         ' 0–60 and 60–120.
         For j = 0 To curve.Points.Count - 2 Step 1
-            point = curve.Points(j)
             linedata.Clear()
             linedata.Add(New Drawing.PointF(CType(curve.Points(j).X, Single), CType(curve.Points(j).Y, Single)))
             linedata.Add(New Drawing.PointF(CType(curve.Points(j + 1).X, Single), CType(curve.Points(j + 1).Y, Single)))
@@ -363,7 +359,7 @@ Partial Public Class Form1
 
 #Region "ContextMenu Events"
 
-    Private Sub tsmiDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiPointDelete.Click
+    Private Sub tsmiPointDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiPointDelete.Click
 
 
         ' The curve that is edited is the one named after the current tool, not the one under the
@@ -404,7 +400,7 @@ Partial Public Class Form1
         Dim xIndex As Integer    'data point location in (timing/temperature) list
         Dim myMenuItem As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
         xIndex = CInt(myMenuItem.Owner.Tag)
-        Dim DeletedPoint As PointPair = curve.Points(xIndex)
+        Dim EditedPoint As PointPair = curve.Points(xIndex)
         ' When there is no neighbour, the Point stays at its default (0,0), which IsEmpty reports
         ' as empty. The range limit then falls back to 0 or 99999999.
         Dim PreviousPoint As Point
@@ -431,12 +427,12 @@ Partial Public Class Form1
         If isPoint Then
             Dim editpointDialog As IEditPointDialog
             editpointDialog = New frmEditPointDialog(xIndex, PreviousPoint, NextPoint)
-            editpointDialog.Point = New Point(CInt(DeletedPoint.X), CInt(DeletedPoint.Y))
+            editpointDialog.Point = New Point(CInt(EditedPoint.X), CInt(EditedPoint.Y))
             editpointDialog.MinimumStartStep = 0
             editpointDialog.MaximumEndStep = 99999999  '8 digit max
 
             ' The first point is pinned to step 0: its minimum and maximum steps are both 0.
-            If DeletedPoint.X = 0 Then
+            If EditedPoint.X = 0 Then
                 editpointDialog.MinimumStartStep = 0
                 editpointDialog.MaximumEndStep = 0
             Else
@@ -453,10 +449,10 @@ Partial Public Class Form1
                 Dim undoPoint As UndoItem = New UndoItem("Edit Point " & xIndex.ToString, New LineItem(curve))
                 myUndoStack.Push(undoPoint)
                 ManageUndoMenu()
-                ' DeletedPoint is the PointPair held in the curve, so setting X and Y edits the
+                ' EditedPoint is the PointPair held in the curve, so setting X and Y edits the
                 ' curve in place.
-                DeletedPoint.X = editpointDialog.Point.X
-                DeletedPoint.Y = editpointDialog.Point.Y
+                EditedPoint.X = editpointDialog.Point.X
+                EditedPoint.Y = editpointDialog.Point.Y
                 AlignInstructions(False)
                 Me.ZedGraphControl1.Refresh()
 
@@ -471,7 +467,7 @@ Partial Public Class Form1
             ' the dialog's ActionValue must number their actions alike.
             editActionDialog.Action = CType(CInt(myCurrentTool), frmEditActionDialog.ActionValue)
             editActionDialog.MaximumAllowableStep = ProfileEndPoint().X
-            editActionDialog.ActionStep = CInt(DeletedPoint.X)
+            editActionDialog.ActionStep = CInt(EditedPoint.X)
             editActionDialog.ActionCountIndex = xIndex
 
             Dim res As DialogResult = editActionDialog.ShowDialog()
@@ -479,7 +475,7 @@ Partial Public Class Form1
                 ' There are three cases: the action changed at the same step, the same action
                 ' moved to a new step, or both changed. If nothing changed, only the summary and
                 ' the graph are refreshed.
-                If (CInt(editActionDialog.Action()) <> CInt(myCurrentTool)) And editActionDialog.ActionStep = DeletedPoint.X Then
+                If (CInt(editActionDialog.Action()) <> CInt(myCurrentTool)) And editActionDialog.ActionStep = EditedPoint.X Then
                     'the action has changed but not the step.
                     'remove the current action and replace it with the existing action
                     Dim newcurve As LineItem
@@ -493,7 +489,7 @@ Partial Public Class Form1
                     curve.RemovePoint(xIndex)
                     AddAction(editActionDialog.ActionStep, CType(editActionDialog.Action(), ProfileTool), True)
 
-                ElseIf (CInt(editActionDialog.Action()) = CInt(myCurrentTool)) And (editActionDialog.ActionStep <> DeletedPoint.X) Then
+                ElseIf (CInt(editActionDialog.Action()) = CInt(myCurrentTool)) And (editActionDialog.ActionStep <> EditedPoint.X) Then
                     Try
                         ' CheckForAction throws when the new step cannot take the action. The user
                         ' is told, and nothing has been pushed or changed yet.
@@ -506,18 +502,18 @@ Partial Public Class Form1
                     'the step of the action has changed but not the action itself.
                     'just change the step attribute of the action.
                     'push undoitem
-                    Dim undo As New UndoItem("Move " & myCurrentTool.ToString & " Action " & xIndex.ToString & " from " & DeletedPoint.X & " to " & editActionDialog.ActionStep.ToString, New LineItem(curve))
+                    Dim undo As New UndoItem("Move " & myCurrentTool.ToString & " Action " & xIndex.ToString & " from " & EditedPoint.X & " to " & editActionDialog.ActionStep.ToString, New LineItem(curve))
                     myUndoStack.Push(undo)
                     ManageUndoMenu()
 
                     'implement change to action
-                    DeletedPoint.X = editActionDialog.ActionStep()
+                    EditedPoint.X = editActionDialog.ActionStep()
                     ' The moved action's Y value is set from the profile temperature at its new
                     ' step, so its marker sits on the temperature line.
-                    DeletedPoint.Y = CInt(StepTemperature(editActionDialog.ActionStep).val_as(units.temperature.celsius))
+                    EditedPoint.Y = CInt(StepTemperature(editActionDialog.ActionStep).val_as(units.temperature.celsius))
 
 
-                ElseIf (CInt(editActionDialog.Action()) <> CInt(myCurrentTool)) And (editActionDialog.ActionStep <> DeletedPoint.X) Then
+                ElseIf (CInt(editActionDialog.Action()) <> CInt(myCurrentTool)) And (editActionDialog.ActionStep <> EditedPoint.X) Then
                     'both the action and its step have changed
                     'remove the current action and add the new action
                     Try
@@ -659,7 +655,6 @@ Partial Public Class Form1
     End Sub
 
     Private Sub nudRampToTemperatureWithRate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudRampToTemperatureWithRate.Leave
-        Dim curve As LineItem = mPane.CurveList(ProfileTool.Point.ToString())
         Dim LastPoint As Integer = ProfileEndPoint().Y
 
         If (Me.nudRampToTemperatureWithRate.Value) > LastPoint Then  'increasing, make ramp rate positive
@@ -674,7 +669,6 @@ Partial Public Class Form1
     End Sub
 
     Private Sub nudRampRate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudRampRate.Leave
-        Dim curve As LineItem = mPane.CurveList(ProfileTool.Point.ToString())
         Dim LastPoint As Integer = ProfileEndPoint().Y
 
         If Me.rbtRampToTemperatureWithRate.Checked Then

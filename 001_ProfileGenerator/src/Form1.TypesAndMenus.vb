@@ -76,7 +76,7 @@ Partial Public Class Form1
         Public Overrides ReadOnly Property Message() As String
             Get
 
-                Dim MyMessage As ProfileTool
+                Dim ActionTool As ProfileTool
 
                 Dim pre As String = "A"
                 Dim ActionText As String
@@ -93,8 +93,8 @@ Partial Public Class Form1
                     ' A value that ActionValue does not define is named through ProfileTool, so
                     ' the numbers are shared between the two enums. An unnamed number prints as
                     ' digits, and the article stays "A".
-                    MyMessage = Me.mAction
-                    ActionText = _String.FromCamelCase(MyMessage.ToString)
+                    ActionTool = Me.mAction
+                    ActionText = _String.FromCamelCase(ActionTool.ToString)
                 End If
 
                 Return pre & " '" & ActionText & "' action has already been assigned to Step " & ProfileStep & "."
@@ -105,8 +105,7 @@ Partial Public Class Form1
         Public ReadOnly Property Details() As String
             Get
 
-                Dim Result As String = Me.mDetails
-                Return Result
+                Return Me.mDetails
 
             End Get
         End Property
@@ -140,8 +139,7 @@ Partial Public Class Form1
         Public ReadOnly Property Details() As String
             Get
 
-                Dim Result As String = Me.mDetails
-                Return Result
+                Return Me.mDetails
 
             End Get
         End Property
@@ -271,8 +269,7 @@ Partial Public Class Form1
         If System.IO.File.Exists(FilePath) Then
             System.Diagnostics.Process.Start(FilePath)
         Else
-            Dim MyMessage As String = "User Manual PDF document not found."
-            MessageBox.Show(MyMessage, "Help Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("User Manual PDF document not found.", "Help Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
 
     End Sub
@@ -346,7 +343,7 @@ Partial Public Class Form1
 
 #Region " Segment Step Definitions "
 
-    Private Sub nudInstructionStep_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudActionStep.GotFocus
+    Private Sub nudActionStep_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudActionStep.GotFocus
 
         Dim SegmentCurve As LineItem = CType(Me.mPane.CurveList(ProfileTool.Point.ToString), LineItem)
         ' The Point curve must hold at least one point here. The limit follows the last plotted
@@ -377,10 +374,8 @@ Partial Public Class Form1
         If SegmentCurve.NPts < 1 Then Return Point.Empty
         ' The conversion rounds to the nearest integer rather than truncating, so 12.5 gives 12
         ' and 13.5 gives 14.
-        Dim Result As New Point(CType(SegmentCurve.Points(SegmentCurve.NPts - 1).X, Integer), _
+        Return New Point(CType(SegmentCurve.Points(SegmentCurve.NPts - 1).X, Integer), _
                                 CType(SegmentCurve.Points(SegmentCurve.NPts - 1).Y, Integer))
-
-        Return Result
 
     End Function
 
@@ -451,10 +446,10 @@ Partial Public Class Form1
 
         If IsNumeric(Me.nudWorkspaceWindow.Text) = False Then
             Me.nudWorkspaceWindow.Text = Me.WorkingWorkspaceWindow.ToString
-            Me.nudWorkspaceWindow.Value = CType(Me.WorkingWorkspaceWindow, Decimal)
+            Me.nudWorkspaceWindow.Value = Me.WorkingWorkspaceWindow
             Me.nudWorkspaceWindow.Refresh()
 
-        ElseIf CType(Me.WorkingWorkspaceWindow, Decimal) = Me.nudWorkspaceWindow.Value Then
+        ElseIf Me.WorkingWorkspaceWindow = Me.nudWorkspaceWindow.Value Then
             'No change -- do nothing.
 
         Else 'an actual change in value -- update
@@ -519,7 +514,7 @@ Partial Public Class Form1
 
         If Not IsNumeric(Me.nudWorkspaceSize.Text) Then
             Me.nudWorkspaceSize.Text = Me.WorkingWorkspaceSize.ToString
-            Me.nudWorkspaceSize.Value = CType(Me.WorkingWorkspaceSize, Decimal)
+            Me.nudWorkspaceSize.Value = Me.WorkingWorkspaceSize
             Me.nudWorkspaceSize.Refresh()
 
         ElseIf Me.WorkingWorkspaceSize <> Me.nudWorkspaceSize.Value Then
@@ -547,7 +542,7 @@ Partial Public Class Form1
             ' Value down to the new Maximum.
             Me.ZedGraphControl1.ScrollMaxX = NewSize
             Me.nudWorkspaceWindow.Maximum = NewSize
-            Me.nudWorkspaceSize.Value = CType(NewSize, Decimal)
+            Me.nudWorkspaceSize.Value = NewSize
 
             ' The view is reset to start at 0 only when the workspace shrank. A larger workspace
             ' keeps the current scroll position.
