@@ -367,10 +367,10 @@ Partial Public Class frmBatchProcessing
     Private Sub cmbZUnits_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbZUnits.SelectedIndexChanged
         ResetBatch()
         Select Case cmbZUnits.SelectedItem
-            Case CStr(VelmeRel.Utility.units.length.mil.ToString)
+            Case VelmeRel.Utility.units.length.mil.ToString
                 myNumericalFormat = "F1"
                 myGraphScaleIncrease = 0.1
-            Case CStr(VelmeRel.Utility.units.length.micron.ToString)
+            Case VelmeRel.Utility.units.length.micron.ToString
                 myNumericalFormat = "F0"
                 myGraphScaleIncrease = 3
         End Select

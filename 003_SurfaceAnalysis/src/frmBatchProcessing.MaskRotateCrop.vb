@@ -551,7 +551,7 @@ Partial Public Class frmBatchProcessing
             Me.Cursor = Cursors.WaitCursor
             Dim filelist As List(Of String) = VelmeRel.Utility.Directory.GetFiles(myBatchCrop.Source, "*.zenvetra_phase", Me.chkCropIncludeSubfolders.Checked)
             Me.Cursor = Cursors.Default
-            FilesToCrop = CInt(filelist.Count.ToString)
+            FilesToCrop = filelist.Count
             tsslFileCount.Text = "Files: " & FilesToCrop
         End If
     End Sub

@@ -39,7 +39,7 @@ Public Class frmBatchResults
             .BackColor = Color.Orange
             ' The tooltip shows only the file name, not the full path.
             Me.myToolTip.SetToolTip(myAV, System.IO.Path.GetFileName(ImageFile))
-            myOutputSubtab.Controls.Add(CType(myAV, Control))
+            myOutputSubtab.Controls.Add(myAV)
         End With
         myOutputTabControl.TabPages.Add(myOutputSubtab)
 
@@ -61,7 +61,7 @@ Public Class frmBatchResults
             .Image = Atalasoft.Imaging.AtalaImage.FromBitmap(Image)
             .Dock = DockStyle.Fill
             .BackColor = Color.Orange
-            myOutputSubtab.Controls.Add(CType(myAV, Control))
+            myOutputSubtab.Controls.Add(myAV)
         End With
         myOutputTabControl.TabPages.Add(myOutputSubtab)
 

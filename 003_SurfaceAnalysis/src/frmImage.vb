@@ -1720,7 +1720,7 @@ Public Class frmImage
         ' own reference.
         If UserConfiguration.Singleton.SmoothDisplacement AndAlso _
             (Not UserConfiguration.Singleton.SmoothOnlyMP10Displacement OrElse Me.mZenvetraPhase.reference IsNot Nothing) Then
-            CType(Globals.Singleton.DisplacementSmoothingFilter, VelmeRel.Algorithms.Filters.IFilter).apply(myDisplacement)
+            Globals.Singleton.DisplacementSmoothingFilter.apply(myDisplacement)
         End If
 
         ' The global reference surface is subtracted last, after leveling and smoothing, and only

@@ -676,7 +676,7 @@ Public Class frmMain
             Else
                 FileSelectionDialogTitle = "Close All Windows"
             End If
-            Result = CloseMultipleDialog.ShowDialog("Save changes to the following PHASE items?", FileSelectionDialogTitle, MessageBoxDefaultButton.Button1, CType(tvw.Nodes, TreeNodeCollection))
+            Result = CloseMultipleDialog.ShowDialog("Save changes to the following PHASE items?", FileSelectionDialogTitle, MessageBoxDefaultButton.Button1, tvw.Nodes)
             Select Case Result
                 Case Windows.Forms.DialogResult.Cancel
                     Exit Sub
@@ -826,7 +826,7 @@ Public Class frmMain
             myShapeSelector.FormBorderStyle = FormBorderStyle.FixedToolWindow
 
             ' Set MDIParent in order to be an MDI child.
-            myShapeSelector.MDIParent = CType(Me, Form)
+            myShapeSelector.MDIParent = Me
 
             myShapeSelector.Text = "Shape Selector"
             ' The MdiClient control is the child-window area, and its right edge puts the selector
@@ -1988,7 +1988,7 @@ Public Class frmMain
         Dim Surface1 As frmVTK3DDisplay = CType(Me.ActiveMdiChild, frmVTK3DDisplay)
 
         Dim Disp As New zenvetra_disp(Surface1.Data(0))
-        CType(Globals.Singleton.DisplacementSmoothingFilter, VelmeRel.Algorithms.Filters.IFilter).apply(Disp.disp)
+        Globals.Singleton.DisplacementSmoothingFilter.apply(Disp.disp)
         Dim ConfigurationFile As String = IO.Path.GetTempFileName
         IO.File.Move(ConfigurationFile, IO.Path.ChangeExtension(ConfigurationFile, "zenvetra_3dConfig"))
         ConfigurationFile = IO.Path.ChangeExtension(ConfigurationFile, "zenvetra_3dConfig")
