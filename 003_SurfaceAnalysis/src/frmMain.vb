@@ -1152,7 +1152,7 @@ Public Class frmMain
         Dim frmI As Ifrm3DDisplay
         Dim MenuItem As ToolStripMenuItem
         If UserConfiguration.Singleton.Reference IsNot Nothing _
-            AndAlso UserConfiguration.Singleton.Reference.WindowHandle <> CType(0, IntPtr) Then
+            AndAlso UserConfiguration.Singleton.Reference.WindowHandle <> IntPtr.Zero Then
             For I As Integer = 0 To MdiChildren.Length - 1
                 Select Case True
                     Case MdiChildren(I).GetType() Is GetType(frmVTK3DDisplay)
