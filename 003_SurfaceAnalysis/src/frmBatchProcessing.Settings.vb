@@ -210,7 +210,7 @@ Partial Public Class frmBatchProcessing
         chkCompensate.Checked = UserConfiguration.Singleton().GratingCompensation
         chkSmoothDisplacement.Checked = UserConfiguration.Singleton().SmoothDisplacement
         chkNormalizeChords.Checked = UserConfiguration.Singleton().NormalizeChords
-        cmbRotation.SelectedItem = DirectCast(UserConfiguration.Singleton().Rotation, Misc.AvailableRotation).ToString.Replace("_", " ")
+        cmbRotation.SelectedItem = UserConfiguration.Singleton().Rotation.ToString.Replace("_", " ")
         Dim allgauges As List(Of String) = Gauges.IGauge.gauge_list
         ' Offset is never offered as a batch gauge.
         allgauges.Remove("Offset")
@@ -295,7 +295,7 @@ Partial Public Class frmBatchProcessing
         End If
         Me.chkCompensate.Checked = UserConfiguration.Singleton().BatchAnalysis.Compensate
         Me.chkNormalizeChords.Checked = UserConfiguration.Singleton().BatchAnalysis.NormalizeChords
-        Me.cmbRotation.SelectedItem = DirectCast(UserConfiguration.Singleton().BatchAnalysis.Rotation, Misc.AvailableRotation).ToString.Replace("_", " ")
+        Me.cmbRotation.SelectedItem = UserConfiguration.Singleton().BatchAnalysis.Rotation.ToString.Replace("_", " ")
         Dim allgauges As List(Of String) = Gauges.IGauge.gauge_list
         allgauges.Remove("Offset")
         allgauges.Sort()
