@@ -1867,11 +1867,11 @@ Public Class frmImage
         Me.frmImage_UndoAdded()
     End Sub
 
-    Public Delegate Sub Delegate1(ByVal ROI As RegionOfInterest)
+    Public Delegate Sub ExtractDelegate(ByVal ROI As RegionOfInterest)
     Private Sub myPartitionTool_Extract(ByVal ROI As RegionOfInterest) Handles myPartitionTool.Extract
         ' Invoke runs the extraction on the thread that owns the window, whatever thread raised
         ' the event.
-        Me.Invoke(New Delegate1(AddressOf myPartitionToolExtractHandler), New Object() {ROI})
+        Me.Invoke(New ExtractDelegate(AddressOf myPartitionToolExtractHandler), New Object() {ROI})
     End Sub
     Private Sub myPartitionToolExtractHandler(ByVal ROI As RegionOfInterest)
         Dim filtered_copy As New zenvetra_phase(Me.mZenvetraPhase)
