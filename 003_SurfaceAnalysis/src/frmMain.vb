@@ -401,19 +401,19 @@ Public Class frmMain
     ''' exactly, so subclasses of frmZedGraph2DDisplay are not included.
     ''' </summary>
     Private Shared Function ChordGraphSibling() As Collections.Generic.List(Of frmZedGraph2DDisplay)
-        Dim me1 As frmMain
+        Dim mdiContainer As frmMain
         For Each frm As Form In System.Windows.Forms.Application.OpenForms
             If frm.IsMdiContainer Then
-                me1 = frm
+                mdiContainer = frm
                 Exit For
             End If
         Next
 
         Dim SiblingChord As frmZedGraph2DDisplay
         Dim SiblingChords As New Collections.Generic.List(Of frmZedGraph2DDisplay)
-        If Not me1 Is Nothing Then
+        If Not mdiContainer Is Nothing Then
             Dim ALoopVariable As System.Windows.Forms.Form
-            For Each ALoopVariable In me1.MdiChildren
+            For Each ALoopVariable In mdiContainer.MdiChildren
                 If ALoopVariable.GetType Is GetType(frmZedGraph2DDisplay) Then
                     SiblingChord = ALoopVariable
                     SiblingChords.Add(SiblingChord)
@@ -427,19 +427,19 @@ Public Class frmMain
     ''' Same lookup as ChordGraphSibling, for frmVTK3DDisplay windows.
     ''' </summary>
     Private Shared Function SurfaceGraphSibling() As Collections.Generic.List(Of frmVTK3DDisplay)
-        Dim me1 As frmMain
+        Dim mdiContainer As frmMain
         For Each frm As Form In System.Windows.Forms.Application.OpenForms
             If frm.IsMdiContainer Then
-                me1 = frm
+                mdiContainer = frm
                 Exit For
             End If
         Next
 
         Dim SiblingSurface As frmVTK3DDisplay
         Dim SiblingSurfaces As New Collections.Generic.List(Of frmVTK3DDisplay)
-        If Not me1 Is Nothing Then
+        If Not mdiContainer Is Nothing Then
             Dim ALoopVariable As System.Windows.Forms.Form
-            For Each ALoopVariable In me1.MdiChildren
+            For Each ALoopVariable In mdiContainer.MdiChildren
                 If ALoopVariable.GetType Is GetType(frmVTK3DDisplay) Then
                     SiblingSurface = ALoopVariable
                     SiblingSurfaces.Add(SiblingSurface)
@@ -452,19 +452,19 @@ Public Class frmMain
     ''' Same lookup, for frmImage windows; the list is empty when no MDI container is open.
     ''' </summary>
     Private Shared Function PhaseSibling() As Collections.Generic.List(Of frmImage)
-        Dim me1 As frmMain
+        Dim mdiContainer As frmMain
         For Each frm As Form In System.Windows.Forms.Application.OpenForms
             If frm.IsMdiContainer Then
-                me1 = frm
+                mdiContainer = frm
                 Exit For
             End If
         Next
 
         Dim SiblingImage As frmImage
         Dim SiblingImages As New Collections.Generic.List(Of frmImage)
-        If Not me1 Is Nothing Then
+        If Not mdiContainer Is Nothing Then
             Dim ALoopVariable As System.Windows.Forms.Form
-            For Each ALoopVariable In me1.MdiChildren
+            For Each ALoopVariable In mdiContainer.MdiChildren
                 If ALoopVariable.GetType Is GetType(frmImage) Then
                     SiblingImage = ALoopVariable
                     SiblingImages.Add(SiblingImage)
