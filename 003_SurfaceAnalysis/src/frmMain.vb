@@ -874,7 +874,7 @@ Public Class frmMain
         'This method keeps a list of compatible surface windows relative to which this new surface window can be displayed
         Dim Surface As Ifrm3DDisplay
         Dim SiblingSurfaces As Collections.Generic.List(Of Ifrm3DDisplay)
-        Dim SiblingSurfaces2 As Collections.Generic.List(Of Ifrm3DDisplay)
+        Dim SameSizeSurfaces As Collections.Generic.List(Of Ifrm3DDisplay)
         Dim CMenuStrip As ContextMenuStrip = CType(sender, ContextMenuStrip)
         Dim Graph As Ifrm3DDisplay
         Dim Submenu As ToolStripMenuItem
@@ -887,21 +887,21 @@ Public Class frmMain
         Submenu = CMenuStrip.Items("ShowRelativeToToolStripMenuItem")
 
         SiblingSurfaces = SiblingI3Dforms(Graph)
-        SiblingSurfaces2 = New Collections.Generic.List(Of Ifrm3DDisplay)
+        SameSizeSurfaces = New Collections.Generic.List(Of Ifrm3DDisplay)
         For Each Surface In SiblingSurfaces
             ' Only surfaces with the same disp.size are offered, because SelectSurfaceWindow
             ' subtracts the chosen surface's data from this one.
             If Surface.Data(0).disp.size = Graph.Data(0).disp.size Then
-                SiblingSurfaces2.Add(Surface)
+                SameSizeSurfaces.Add(Surface)
             End If
         Next
-        Submenu.Enabled = SiblingSurfaces2.Count <> 0
+        Submenu.Enabled = SameSizeSurfaces.Count <> 0
 
         If Submenu.Enabled Then
             ' The submenu is rebuilt on every opening so it lists the windows open at that moment.
             ' With no match it is disabled and its items are not rebuilt.
             Submenu.DropDownItems.Clear()
-            For Each Surface In SiblingSurfaces2
+            For Each Surface In SameSizeSurfaces
                 SurfaceMenuItem = New ToolStripMenuItem(Surface.WindowCaption, Surface.Icon.ToBitmap, New EventHandler(AddressOf SelectSurfaceWindow))
 
                 ' The window stored as the reference surface is shown in bold.
