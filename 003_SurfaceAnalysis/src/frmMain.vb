@@ -1067,8 +1067,6 @@ Public Class frmMain
     ''' </summary>
     Private Sub SelectSurfaceWindow(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim ComparisonSurface As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
-        Dim SubToolStripMenuItem As ToolStripMenuItem = CType(ComparisonSurface.OwnerItem, ToolStripMenuItem)
-        Dim toolStripMenuItem1 As ContextMenuStrip = CType(SubToolStripMenuItem.Owner, ContextMenuStrip)
         Dim Surface1 As frmVTK3DDisplay = CType(Me.ActiveMdiChild, frmVTK3DDisplay)
 
         ' GetTempFileName creates an empty, uniquely named .tmp file, which is renamed to
