@@ -217,7 +217,7 @@ Partial Public Class frmBatchProcessing
         e.ToolTipSize = myMaskImageToolTipSize
     End Sub
 
-    Private Sub toolTip1_Draw(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawToolTipEventArgs) Handles myMaskImageTooltip.Draw
+    Private Sub myMaskImageTooltip_Draw(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawToolTipEventArgs) Handles myMaskImageTooltip.Draw
 
         e.Graphics.SmoothingMode = Drawing.Drawing2D.SmoothingMode.HighQuality
         e.Graphics.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
