@@ -401,19 +401,19 @@ Public Class frmMain
     ''' exactly, so subclasses of frmZedGraph2DDisplay are not included.
     ''' </summary>
     Private Shared Function ChordGraphSibling() As Collections.Generic.List(Of frmZedGraph2DDisplay)
-        Dim me1 As frmMain
+        Dim mdiContainer As frmMain
         For Each frm As Form In System.Windows.Forms.Application.OpenForms
             If frm.IsMdiContainer Then
-                me1 = frm
+                mdiContainer = frm
                 Exit For
             End If
         Next
 
         Dim SiblingChord As frmZedGraph2DDisplay
         Dim SiblingChords As New Collections.Generic.List(Of frmZedGraph2DDisplay)
-        If Not me1 Is Nothing Then
+        If Not mdiContainer Is Nothing Then
             Dim ALoopVariable As System.Windows.Forms.Form
-            For Each ALoopVariable In me1.MdiChildren
+            For Each ALoopVariable In mdiContainer.MdiChildren
                 If ALoopVariable.GetType Is GetType(frmZedGraph2DDisplay) Then
                     SiblingChord = ALoopVariable
                     SiblingChords.Add(SiblingChord)
@@ -427,19 +427,19 @@ Public Class frmMain
     ''' Same lookup as ChordGraphSibling, for frmVTK3DDisplay windows.
     ''' </summary>
     Private Shared Function SurfaceGraphSibling() As Collections.Generic.List(Of frmVTK3DDisplay)
-        Dim me1 As frmMain
+        Dim mdiContainer As frmMain
         For Each frm As Form In System.Windows.Forms.Application.OpenForms
             If frm.IsMdiContainer Then
-                me1 = frm
+                mdiContainer = frm
                 Exit For
             End If
         Next
 
         Dim SiblingSurface As frmVTK3DDisplay
         Dim SiblingSurfaces As New Collections.Generic.List(Of frmVTK3DDisplay)
-        If Not me1 Is Nothing Then
+        If Not mdiContainer Is Nothing Then
             Dim ALoopVariable As System.Windows.Forms.Form
-            For Each ALoopVariable In me1.MdiChildren
+            For Each ALoopVariable In mdiContainer.MdiChildren
                 If ALoopVariable.GetType Is GetType(frmVTK3DDisplay) Then
                     SiblingSurface = ALoopVariable
                     SiblingSurfaces.Add(SiblingSurface)
@@ -452,19 +452,19 @@ Public Class frmMain
     ''' Same lookup, for frmImage windows; the list is empty when no MDI container is open.
     ''' </summary>
     Private Shared Function PhaseSibling() As Collections.Generic.List(Of frmImage)
-        Dim me1 As frmMain
+        Dim mdiContainer As frmMain
         For Each frm As Form In System.Windows.Forms.Application.OpenForms
             If frm.IsMdiContainer Then
-                me1 = frm
+                mdiContainer = frm
                 Exit For
             End If
         Next
 
         Dim SiblingImage As frmImage
         Dim SiblingImages As New Collections.Generic.List(Of frmImage)
-        If Not me1 Is Nothing Then
+        If Not mdiContainer Is Nothing Then
             Dim ALoopVariable As System.Windows.Forms.Form
-            For Each ALoopVariable In me1.MdiChildren
+            For Each ALoopVariable In mdiContainer.MdiChildren
                 If ALoopVariable.GetType Is GetType(frmImage) Then
                     SiblingImage = ALoopVariable
                     SiblingImages.Add(SiblingImage)
@@ -676,7 +676,7 @@ Public Class frmMain
             Else
                 FileSelectionDialogTitle = "Close All Windows"
             End If
-            Result = CloseMultipleDialog.ShowDialog("Save changes to the following PHASE items?", FileSelectionDialogTitle, MessageBoxDefaultButton.Button1, CType(tvw.Nodes, TreeNodeCollection))
+            Result = CloseMultipleDialog.ShowDialog("Save changes to the following PHASE items?", FileSelectionDialogTitle, MessageBoxDefaultButton.Button1, tvw.Nodes)
             Select Case Result
                 Case Windows.Forms.DialogResult.Cancel
                     Exit Sub
@@ -826,7 +826,7 @@ Public Class frmMain
             myShapeSelector.FormBorderStyle = FormBorderStyle.FixedToolWindow
 
             ' Set MDIParent in order to be an MDI child.
-            myShapeSelector.MDIParent = CType(Me, Form)
+            myShapeSelector.MDIParent = Me
 
             myShapeSelector.Text = "Shape Selector"
             ' The MdiClient control is the child-window area, and its right edge puts the selector
@@ -874,7 +874,7 @@ Public Class frmMain
         'This method keeps a list of compatible surface windows relative to which this new surface window can be displayed
         Dim Surface As Ifrm3DDisplay
         Dim SiblingSurfaces As Collections.Generic.List(Of Ifrm3DDisplay)
-        Dim SiblingSurfaces2 As Collections.Generic.List(Of Ifrm3DDisplay)
+        Dim SameSizeSurfaces As Collections.Generic.List(Of Ifrm3DDisplay)
         Dim CMenuStrip As ContextMenuStrip = CType(sender, ContextMenuStrip)
         Dim Graph As Ifrm3DDisplay
         Dim Submenu As ToolStripMenuItem
@@ -887,21 +887,21 @@ Public Class frmMain
         Submenu = CMenuStrip.Items("ShowRelativeToToolStripMenuItem")
 
         SiblingSurfaces = SiblingI3Dforms(Graph)
-        SiblingSurfaces2 = New Collections.Generic.List(Of Ifrm3DDisplay)
+        SameSizeSurfaces = New Collections.Generic.List(Of Ifrm3DDisplay)
         For Each Surface In SiblingSurfaces
             ' Only surfaces with the same disp.size are offered, because SelectSurfaceWindow
             ' subtracts the chosen surface's data from this one.
             If Surface.Data(0).disp.size = Graph.Data(0).disp.size Then
-                SiblingSurfaces2.Add(Surface)
+                SameSizeSurfaces.Add(Surface)
             End If
         Next
-        Submenu.Enabled = SiblingSurfaces2.Count <> 0
+        Submenu.Enabled = SameSizeSurfaces.Count <> 0
 
         If Submenu.Enabled Then
             ' The submenu is rebuilt on every opening so it lists the windows open at that moment.
             ' With no match it is disabled and its items are not rebuilt.
             Submenu.DropDownItems.Clear()
-            For Each Surface In SiblingSurfaces2
+            For Each Surface In SameSizeSurfaces
                 SurfaceMenuItem = New ToolStripMenuItem(Surface.WindowCaption, Surface.Icon.ToBitmap, New EventHandler(AddressOf SelectSurfaceWindow))
 
                 ' The window stored as the reference surface is shown in bold.
@@ -1067,8 +1067,6 @@ Public Class frmMain
     ''' </summary>
     Private Sub SelectSurfaceWindow(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim ComparisonSurface As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
-        Dim SubToolStripMenuItem As ToolStripMenuItem = CType(ComparisonSurface.OwnerItem, ToolStripMenuItem)
-        Dim toolStripMenuItem1 As ContextMenuStrip = CType(SubToolStripMenuItem.Owner, ContextMenuStrip)
         Dim Surface1 As frmVTK3DDisplay = CType(Me.ActiveMdiChild, frmVTK3DDisplay)
 
         ' GetTempFileName creates an empty, uniquely named .tmp file, which is renamed to
@@ -1152,7 +1150,7 @@ Public Class frmMain
         Dim frmI As Ifrm3DDisplay
         Dim MenuItem As ToolStripMenuItem
         If UserConfiguration.Singleton.Reference IsNot Nothing _
-            AndAlso UserConfiguration.Singleton.Reference.WindowHandle <> CType(0, IntPtr) Then
+            AndAlso UserConfiguration.Singleton.Reference.WindowHandle <> IntPtr.Zero Then
             For I As Integer = 0 To MdiChildren.Length - 1
                 Select Case True
                     Case MdiChildren(I).GetType() Is GetType(frmVTK3DDisplay)
@@ -1988,7 +1986,7 @@ Public Class frmMain
         Dim Surface1 As frmVTK3DDisplay = CType(Me.ActiveMdiChild, frmVTK3DDisplay)
 
         Dim Disp As New zenvetra_disp(Surface1.Data(0))
-        CType(Globals.Singleton.DisplacementSmoothingFilter, VelmeRel.Algorithms.Filters.IFilter).apply(Disp.disp)
+        Globals.Singleton.DisplacementSmoothingFilter.apply(Disp.disp)
         Dim ConfigurationFile As String = IO.Path.GetTempFileName
         IO.File.Move(ConfigurationFile, IO.Path.ChangeExtension(ConfigurationFile, "zenvetra_3dConfig"))
         ConfigurationFile = IO.Path.ChangeExtension(ConfigurationFile, "zenvetra_3dConfig")

@@ -217,7 +217,7 @@ Partial Public Class frmBatchProcessing
         e.ToolTipSize = myMaskImageToolTipSize
     End Sub
 
-    Private Sub toolTip1_Draw(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawToolTipEventArgs) Handles myMaskImageTooltip.Draw
+    Private Sub myMaskImageTooltip_Draw(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawToolTipEventArgs) Handles myMaskImageTooltip.Draw
 
         e.Graphics.SmoothingMode = Drawing.Drawing2D.SmoothingMode.HighQuality
         e.Graphics.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
@@ -367,10 +367,10 @@ Partial Public Class frmBatchProcessing
     Private Sub cmbZUnits_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbZUnits.SelectedIndexChanged
         ResetBatch()
         Select Case cmbZUnits.SelectedItem
-            Case CStr(VelmeRel.Utility.units.length.mil.ToString)
+            Case VelmeRel.Utility.units.length.mil.ToString
                 myNumericalFormat = "F1"
                 myGraphScaleIncrease = 0.1
-            Case CStr(VelmeRel.Utility.units.length.micron.ToString)
+            Case VelmeRel.Utility.units.length.micron.ToString
                 myNumericalFormat = "F0"
                 myGraphScaleIncrease = 3
         End Select
