@@ -487,7 +487,7 @@ Partial Public Class frmCamera
     Private Sub ModalMessageBox()
         ' Invoke runs the message box on the form's UI thread, so this can be called from another
         ' thread.
-        Me.Invoke(New Delegate1(AddressOf MessageBoxHandler))
+        Me.Invoke(New MessageBoxHandlerDelegate(AddressOf MessageBoxHandler))
     End Sub
 
     Private Sub MessageBoxHandler()

@@ -16,7 +16,7 @@ Partial Public Class frmCamera
     Inherits System.Windows.Forms.Form
 
 #Region "Delegates"
-    Public Delegate Sub Delegate1()
+    Public Delegate Sub MessageBoxHandlerDelegate()
 #End Region
 
 #Region "Enumerations"
