@@ -327,15 +327,15 @@ Partial Public Class frmThermalProfiler
         Me.SaveProgressBar.PositionMin = 0
         ' Peek reads the entry for the batch now saving. SaveQueueAdded must enqueue it before
         ' this runs, or Peek throws on an empty queue.
-        Me.SaveProgressBar.PositionMax = DirectCast(BackgroundSaveQueue.Peek, System.Drawing.Point).Y    'Max number of items
+        Me.SaveProgressBar.PositionMax = BackgroundSaveQueue.Peek.Y    'Max number of items
         Me.SaveProgressBar.Position = 0
         Me.SaveProgressBar.Text = "Saving result files:"
         Me.SaveProgressBar.Refresh()
 
         Me.myBackgroundSaveProgressDialog.SaveProgressBar.PositionMin = 0
-        Me.myBackgroundSaveProgressDialog.SaveProgressBar.PositionMax = DirectCast(BackgroundSaveQueue.Peek, System.Drawing.Point).Y    'Max number of items
+        Me.myBackgroundSaveProgressDialog.SaveProgressBar.PositionMax = BackgroundSaveQueue.Peek.Y    'Max number of items
         Me.myBackgroundSaveProgressDialog.SaveProgressBar.Position = 0
-        Me.myBackgroundSaveProgressDialog.SaveProgressBar.Text = "Saving aquisition " & DirectCast(BackgroundSaveQueue.Peek, System.Drawing.Point).X & " / " & Me.NewestQueueThreadID & " result files:"
+        Me.myBackgroundSaveProgressDialog.SaveProgressBar.Text = "Saving aquisition " & BackgroundSaveQueue.Peek.X & " / " & Me.NewestQueueThreadID & " result files:"
         Me.myBackgroundSaveProgressDialog.SaveProgressBar.Refresh()
 
     End Sub
@@ -352,7 +352,7 @@ Partial Public Class frmThermalProfiler
         Me.SaveProgressBar.Refresh()
 
         Me.myBackgroundSaveProgressDialog.SaveProgressBar.Position = QueueItemIndex
-        Me.myBackgroundSaveProgressDialog.SaveProgressBar.Text = "Saving aquisition " & DirectCast(BackgroundSaveQueue.Peek, System.Drawing.Point).X & " / " & Me.NewestQueueThreadID & " result files: " & QueueItemIndex & " / " & Me.SaveProgressBar.PositionMax
+        Me.myBackgroundSaveProgressDialog.SaveProgressBar.Text = "Saving aquisition " & BackgroundSaveQueue.Peek.X & " / " & Me.NewestQueueThreadID & " result files: " & QueueItemIndex & " / " & Me.SaveProgressBar.PositionMax
         Me.myBackgroundSaveProgressDialog.SaveProgressBar.Refresh()
     End Sub
 
@@ -366,7 +366,7 @@ Partial Public Class frmThermalProfiler
     Private Sub BackgroundFileSave_SaveQueueFinished_Handler()
         ' Each finished batch removes the head entry, so entries stay paired one-to-one with
         ' batches. The dialog is hidden only when no other batch is still waiting.
-        Dim SavedKeyValue As System.Drawing.Point = DirectCast(BackgroundSaveQueue.Dequeue, System.Drawing.Point)
+        Dim SavedKeyValue As System.Drawing.Point = BackgroundSaveQueue.Dequeue
         If BackgroundSaveQueue.Count = 0 Then
             myBackgroundSaveProgressDialog.TopMost = False
             Application.DoEvents()
