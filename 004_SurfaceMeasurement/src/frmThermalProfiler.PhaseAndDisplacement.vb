@@ -170,9 +170,7 @@ Partial Public Class frmThermalProfiler
 
         ' Match the index of the TabControl on every other TabPage    
         For Each tabPageCtl In Me.TabControl1.TabPages
-            ctlOriginator = CType(tabPageCtl, Control)
-            ctlFound = GetControlByName(ctlOriginator, "tabDisplacementAndPhase" & TabControlFoundAtThisLevel.ToString)
-            tabPageCtl = CType(ctlOriginator, TabPage)
+            ctlFound = GetControlByName(tabPageCtl, "tabDisplacementAndPhase" & TabControlFoundAtThisLevel.ToString)
             tabctlIndex = CType(ctlFound, TabControl)
             tabctlIndex.SelectedIndex = CurrentTabIndex
             TabControlFoundAtThisLevel = TabControlFoundAtThisLevel + 1
