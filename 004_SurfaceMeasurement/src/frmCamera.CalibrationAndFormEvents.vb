@@ -536,7 +536,7 @@ Partial Public Class frmCamera
         End If
     End Sub
 
-    Private Sub AnnotateViewer1_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles annvwrImageDisplay.KeyUp
+    Private Sub annvwrImageDisplay_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles annvwrImageDisplay.KeyUp
         Select Case e.KeyCode
             ' After arrow or numeric keypad keys, the search area is recalculated.
             Case Keys.Up, Keys.Down, Keys.Left, Keys.Right

@@ -181,7 +181,7 @@ Partial Public Class frmThermalProfiler
 
                 'Subscribe to selected ROI changed event
                 If PartTrackingAvailable Then
-                    AddHandler Globals.Singleton().ROIViewer.SelectedROIChanged, AddressOf mAcqusitionViewer_SelectedROIChanged
+                    AddHandler Globals.Singleton().ROIViewer.SelectedROIChanged, AddressOf ROIViewer_SelectedROIChanged
                 End If
 
         End Select
@@ -435,7 +435,7 @@ Partial Public Class frmThermalProfiler
     ''' Shows the selected part's results for the current tab. While a background save is pending,
     ''' it shows the save state instead. With no tabs there is nothing to show.
     ''' </summary>
-    Private Sub mAcqusitionViewer_SelectedROIChanged(ByVal sender As System.Object, ByVal ROIname As String)
+    Private Sub ROIViewer_SelectedROIChanged(ByVal sender As System.Object, ByVal ROIname As String)
 
         If TabControl1.TabCount = 0 Then
             Exit Sub

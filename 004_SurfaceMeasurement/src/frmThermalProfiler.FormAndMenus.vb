@@ -45,7 +45,7 @@ Partial Public Class frmThermalProfiler
     ''' Nothing changes while a profile is running or on wire-bonder equipment, so the viewer and
     ''' tabs stay as they are mid-run.
     ''' </summary>
-    Private Sub frmThermalProfile_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmThermalProfiler_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         If ThermalProfiler.singleton.IsRunning Then
             Exit Sub
         End If
@@ -96,7 +96,7 @@ Partial Public Class frmThermalProfiler
     End Sub
 
 
-    Private Sub frmTemperatureProfileControl_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmThermalProfiler_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing is refused while profiling, before the user is asked to confirm.
         If ThermalProfiler.singleton.IsRunning Then
             e.Cancel = True
@@ -169,7 +169,7 @@ Partial Public Class frmThermalProfiler
         clear_tabs()
     End Sub
 
-    Private Sub frmTemperatureProfileControl_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmThermalProfiler_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
     End Sub
 
 
@@ -359,7 +359,7 @@ Partial Public Class frmThermalProfiler
 
     End Sub
 
-    Private Sub CloseToolStripMenuItem_Click_(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         Me.Close()
     End Sub
 

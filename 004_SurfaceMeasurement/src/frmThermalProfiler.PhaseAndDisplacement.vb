@@ -321,7 +321,7 @@ Partial Public Class frmThermalProfiler
             Me.ZedGraphControl1.Invalidate()
         End If
     End Sub
-    Private Sub frmThermalProfile_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub frmThermalProfiler_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
 
     End Sub
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
