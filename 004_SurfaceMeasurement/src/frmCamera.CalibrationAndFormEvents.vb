@@ -487,7 +487,7 @@ Partial Public Class frmCamera
     Private Sub ModalMessageBox()
         ' Invoke runs the message box on the form's UI thread, so this can be called from another
         ' thread.
-        Me.Invoke(New Delegate1(AddressOf MessageBoxHandler))
+        Me.Invoke(New MessageBoxHandlerDelegate(AddressOf MessageBoxHandler))
     End Sub
 
     Private Sub MessageBoxHandler()
@@ -536,7 +536,7 @@ Partial Public Class frmCamera
         End If
     End Sub
 
-    Private Sub AnnotateViewer1_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles annvwrImageDisplay.KeyUp
+    Private Sub annvwrImageDisplay_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles annvwrImageDisplay.KeyUp
         Select Case e.KeyCode
             ' After arrow or numeric keypad keys, the search area is recalculated.
             Case Keys.Up, Keys.Down, Keys.Left, Keys.Right

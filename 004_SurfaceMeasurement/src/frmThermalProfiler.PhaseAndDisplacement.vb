@@ -170,9 +170,7 @@ Partial Public Class frmThermalProfiler
 
         ' Match the index of the TabControl on every other TabPage    
         For Each tabPageCtl In Me.TabControl1.TabPages
-            ctlOriginator = CType(tabPageCtl, Control)
-            ctlFound = GetControlByName(ctlOriginator, "tabDisplacementAndPhase" & TabControlFoundAtThisLevel.ToString)
-            tabPageCtl = CType(ctlOriginator, TabPage)
+            ctlFound = GetControlByName(tabPageCtl, "tabDisplacementAndPhase" & TabControlFoundAtThisLevel.ToString)
             tabctlIndex = CType(ctlFound, TabControl)
             tabctlIndex.SelectedIndex = CurrentTabIndex
             TabControlFoundAtThisLevel = TabControlFoundAtThisLevel + 1
@@ -323,7 +321,7 @@ Partial Public Class frmThermalProfiler
             Me.ZedGraphControl1.Invalidate()
         End If
     End Sub
-    Private Sub frmThermalProfile_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub frmThermalProfiler_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
 
     End Sub
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
