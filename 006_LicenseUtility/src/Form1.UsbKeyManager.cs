@@ -359,8 +359,8 @@ namespace LicenseUtility
 			this.initDFPMenuItem.Size = new System.Drawing.Size(186, 22);
 			this.initDFPMenuItem.Text = "DFP Standalone";
 			this.initDFPMenuItem.Click += new System.EventHandler(initDFPMenuItem_Click);
-			((System.Windows.Forms.ContainerControl)this).AutoScaleDimensions = new System.Drawing.SizeF(6f, 13f);
-			((System.Windows.Forms.ContainerControl)this).AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font;
+			this.AutoScaleDimensions = new System.Drawing.SizeF(6f, 13f);
+			this.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font;
 			base.ClientSize = new System.Drawing.Size(786, 541);
 			base.Controls.Add(this.btnApplyChanges);
 			base.Controls.Add(this.panel1);
@@ -369,8 +369,8 @@ namespace LicenseUtility
 			base.Icon = (System.Drawing.Icon)resources.GetObject("$this.Icon");
 			base.MainMenuStrip = this.menu;
 			base.Name = "Form1";
-			((System.Windows.Forms.Form)this).StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen;
-			((System.Windows.Forms.Control)this).Text = "License Utility";
+			this.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen;
+			this.Text = "License Utility";
 			base.Load += new System.EventHandler(Form1_Load);
 			base.Resize += new System.EventHandler(Form1_Resize);
 			this.statusStrip1.ResumeLayout(false);
