@@ -128,15 +128,13 @@ namespace LicenseUtility
 		{
 			// _impl is disposed before components so the native license data is released while the
 			// form's own components still exist.
-			IDisposable impl = (IDisposable)_impl;
-			if (impl != null)
+			if (_impl != null)
 			{
-				impl.Dispose();
+				_impl.Dispose();
 			}
-			System.ComponentModel.Container container = components;
-			if (container != null)
+			if (components != null)
 			{
-				container.Dispose();
+				components.Dispose();
 			}
 		}
 
@@ -383,18 +381,12 @@ namespace LicenseUtility
 
 		private void Form1_Resize(object sender, EventArgs e)
 		{
-			System.Drawing.Point location = statusStrip1.Location;
-			System.Drawing.Point location2 = panel1.Location;
-			System.Drawing.Size size = base.ClientSize;
 			// Keeps the panel's bottom edge 3 pixels above the status strip. Example: strip at
 			// Y=519 and panel at Y=56 give a height of 519 - 56 - 3 = 460.
-			int height = -3 - location2.Y;
-			panel1.Size = new System.Drawing.Size(size.Width - 3, location.Y + height);
+			panel1.Size = new System.Drawing.Size(ClientSize.Width - 3, statusStrip1.Location.Y - panel1.Location.Y - 3);
 			foreach (System.Windows.Forms.Control control in panel1.Controls)
 			{
-				System.Drawing.Size size2 = control.Size;
-				System.Drawing.Size clientSize = panel1.ClientSize;
-				control.Size = new System.Drawing.Size(clientSize.Width, size2.Height);
+				control.Size = new System.Drawing.Size(panel1.ClientSize.Width, control.Size.Height);
 			}
 		}
 
@@ -405,13 +397,10 @@ namespace LicenseUtility
 
 		private void Form1_Load(object sender, EventArgs e)
 		{
-			System.Drawing.Rectangle workingArea = Screen.PrimaryScreen.WorkingArea;
-			System.Drawing.Size size = Size;
 			// The window is stretched to the full height of the primary screen's working area and
 			// moved to the top edge. Its width is left unchanged.
-			Size = new System.Drawing.Size(size.Width, workingArea.Height);
-			System.Drawing.Point location = Location;
-			Location = new System.Drawing.Point(location.X, 0);
+			Size = new System.Drawing.Size(Size.Width, Screen.PrimaryScreen.WorkingArea.Height);
+			Location = new System.Drawing.Point(Location.X, 0);
 			frmSplash frmSplash = Module1.make_splash();
 			frmSplash.FadeTime = 400;
 			frmSplash.Show();
@@ -518,12 +507,11 @@ namespace LicenseUtility
 
 		private void PropChangedEvent()
 		{
-			impl_t impl = _impl;
 			// The Apply button is enabled from a property change only for live keys with a
 			// developer key.
-			if (impl._live)
+			if (_impl._live)
 			{
-				btnApplyChanges.Enabled = impl._developer_key;
+				btnApplyChanges.Enabled = _impl._developer_key;
 			}
 		}
 
@@ -532,20 +520,18 @@ namespace LicenseUtility
 			Update_Display();
 			_impl._prog_dlg.Close();
 			base.UseWaitCursor = false;
-			impl_t impl = _impl;
 			// This is set when creating an update file had to apply pending changes first. The
 			// wizard reopens only after the rescan that followed those changes has finished.
-			if (impl._fire_createUpdate)
+			if (_impl._fire_createUpdate)
 			{
-				impl._fire_createUpdate = false;
+				_impl._fire_createUpdate = false;
 				createUpdateFileToolStripMenuItem_Click(null, null);
 			}
 		}
 
 		private unsafe void createUpdateFileToolStripMenuItem_Click(object sender, EventArgs e)
 		{
-			bool flag = true;
-			if (btnApplyChanges.Enabled == flag)
+			if (btnApplyChanges.Enabled)
 			{
 				if (MessageBox.Show("Pending Changes, Apply Now?", "Warning", MessageBoxButtons.YesNo, MessageBoxIcon.Question) != DialogResult.No)
 				{
