@@ -48,13 +48,13 @@ namespace LicenseUtility
 
 			
 			edtInfo.Text = "Today is" + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Year + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Month + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Day + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Hour + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Minute + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Second + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Millisecond + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Year + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Month + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Day + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Hour + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Minute + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Second + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Millisecond + "\r\n";
 
             edtInfo.Text += "You left=" + watlicvall.VariableTimeNodeLock;
 
@@ -217,13 +217,13 @@ namespace LicenseUtility
 		private void timer1_Tick(object sender, System.EventArgs e)
 		{
 			edtInfo.Text = "Today is" + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Year + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Month + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Day + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Hour + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Minute + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Second + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Millisecond + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Year + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Month + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Day + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Hour + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Minute + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Second + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Millisecond + "\r\n";
 
 			groupBox1.Text = edtInfo.Text;
 		}
