@@ -235,30 +235,30 @@ namespace LicenseUtility
 		/// <summary>
 		/// Each pass drops the first 8 (or 2) characters and stops once at most that many remain,
 		/// so the result counts passes, not characters. For 20 characters in bit mode, the passes
-		/// leave 12 and then 4, stopping at a=1, so it returns 8. Input shorter than one chunk
+		/// leave 12 and then 4, stopping at pass=1, so it returns 8. Input shorter than one chunk
 		/// makes Remove throw.
 		/// </summary>
 		private int GetStringLength (string input, bool isBitLengthEvaluation)
 		{
-			int a;
+			int pass;
 
 			if (isBitLengthEvaluation)
 			{
-				for (a = 0; a <= input.Length; a++)
+				for (pass = 0; pass <= input.Length; pass++)
 				{
 					input = input.Remove(0, 8);
 					if (input.Length <= 8) break;
 				}
-				return a * 8;
+				return pass * 8;
 			}
 			else
 			{
-				for (a = 0; a <= input.Length; a++)
+				for (pass = 0; pass <= input.Length; pass++)
 				{
 					input = input.Remove(0, 2);
 					if (input.Length <= 2) break;
 				}
-				return a * 2;
+				return pass * 2;
 			}
 		}
 
@@ -268,28 +268,28 @@ namespace LicenseUtility
 		/// </summary>
 		private string[] GetStringArray (string input, bool isBitLengthEvaluation)
 		{
-            int a, 
-				b;
+            int chunks, 
+				index;
 			if (isBitLengthEvaluation)
             {
-                a = GetStringLength(input, isBitLengthEvaluation) / 8;
-				string[] stringArray = new string[a];
+                chunks = GetStringLength(input, isBitLengthEvaluation) / 8;
+				string[] stringArray = new string[chunks];
 
-				for (b = 0; b < a; b++)
+				for (index = 0; index < chunks; index++)
 				{
-                    stringArray[b] = input.Substring(0, 8);
+                    stringArray[index] = input.Substring(0, 8);
                     input = input.Remove(0, 8);
 				}
 				return stringArray;
 			} 
 			else
 			{
-                a = GetStringLength(input, isBitLengthEvaluation) / 2;
-				string[] stringArray = new string[a];
+                chunks = GetStringLength(input, isBitLengthEvaluation) / 2;
+				string[] stringArray = new string[chunks];
 
-				for (b = 0; b < a; b++)
+				for (index = 0; index < chunks; index++)
 				{
-                    stringArray[b] = input.Substring(0, 2);
+                    stringArray[index] = input.Substring(0, 2);
                     input = input.Remove(0, 2);
 				}
 				return stringArray;
