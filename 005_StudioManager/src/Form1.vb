@@ -433,7 +433,7 @@ Public Class Form1
         ' Widens the form by one fixed frame border on each side.
         Width += 2 * SystemInformation.FixedFrameBorderSize.Width
 
-        myAppBar = New ApplicationBar(CType(Me, Form))
+        myAppBar = New ApplicationBar(Me)
         ' Restores the visibility saved by the last Dockk or Undock.
         If UserConfiguration.Singleton.StudioManagerVisible Then
             Dockk()

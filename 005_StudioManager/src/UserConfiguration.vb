@@ -21,7 +21,7 @@ Public Class UserConfiguration
 
         Dim msp As VelmeRel.Utility.property_item
 
-        msp = New VelmeRel.Utility.property_item("StudioManagerVisible", CBool(True))
+        msp = New VelmeRel.Utility.property_item("StudioManagerVisible", True)
         msp.gui_visible = False
         mPropertySet.add(msp)
     End Sub
