@@ -32,14 +32,14 @@ Public Class Form1
     End Sub
 
     Private Sub btnShowDesktop_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btmShowDesktop.Click
-        Dim objEclipse As Object
+        Dim objShell As Object
 
         ' The Shell automation object's CLSID. ToggleDesktop is a late-bound call on it, so this
         ' file relies on Option Strict being off.
-        Dim clsidEclipse As Guid = New Guid("13709620-C279-11CE-A49E-444553540000")
+        Dim clsidShell As Guid = New Guid("13709620-C279-11CE-A49E-444553540000")
 
-        objEclipse = CreateInstance(GetTypeFromCLSID(clsidEclipse))
-        objEclipse.ToggleDesktop()
+        objShell = CreateInstance(GetTypeFromCLSID(clsidShell))
+        objShell.ToggleDesktop()
     End Sub
 
     Private Sub btnProfileGenerator_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnProfileGenerator.Click
