@@ -25,7 +25,7 @@ namespace LicenseUtility
 			//
 			InitializeComponent();
 
-			// These copies read the author fields before lines 769-770 fill them, so both objects
+			// These copies read the author fields before the lines below fill them, so both objects
 			// hold whatever the fields contained at this moment.
 			watlicgen.parser = WatcomLicense.PreRelease;
 			watlicgen.Author = edtAuthor.Text;
@@ -200,7 +200,7 @@ namespace LicenseUtility
 				// written to the debug file.
 				edtHardwareID.Text += "\r\n";
 				// AppendText creates the debug file if it is missing and keeps all earlier
-				// entries, so line 917 shows the full history.
+				// entries, so the info box below shows the full history.
 				debugFile = File.AppendText(DebugFile);
 				debugFile.Write(edtHardwareID.Text);
 				debugFile.WriteLine();
