@@ -25,7 +25,7 @@ namespace LicenseUtility
 			//
 			InitializeComponent();
 
-			// These copies read the author fields before lines 769-770 fill them, so both objects
+			// These copies read the author fields before the lines below fill them, so both objects
 			// hold whatever the fields contained at this moment.
 			watlicgen.parser = WatcomLicense.PreRelease;
 			watlicgen.Author = edtAuthor.Text;
@@ -48,13 +48,13 @@ namespace LicenseUtility
 
 			
 			edtInfo.Text = "Today is" + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Year + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Month + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Day + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Hour + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Minute + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Second + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Millisecond + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Year + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Month + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Day + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Hour + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Minute + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Second + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Millisecond + "\r\n";
 
             edtInfo.Text += "You left=" + watlicvall.VariableTimeNodeLock;
 
@@ -200,7 +200,7 @@ namespace LicenseUtility
 				// written to the debug file.
 				edtHardwareID.Text += "\r\n";
 				// AppendText creates the debug file if it is missing and keeps all earlier
-				// entries, so line 917 shows the full history.
+				// entries, so the info box below shows the full history.
 				debugFile = File.AppendText(DebugFile);
 				debugFile.Write(edtHardwareID.Text);
 				debugFile.WriteLine();
@@ -217,13 +217,13 @@ namespace LicenseUtility
 		private void timer1_Tick(object sender, System.EventArgs e)
 		{
 			edtInfo.Text = "Today is" + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Year + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Month + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Day + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Hour + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Minute + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Second + "\r\n";
-			edtInfo.Text +=  (float)DateTime.Now.Millisecond + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Year + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Month + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Day + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Hour + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Minute + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Second + "\r\n";
+			edtInfo.Text +=  DateTime.Now.Millisecond + "\r\n";
 
 			groupBox1.Text = edtInfo.Text;
 		}
@@ -235,30 +235,30 @@ namespace LicenseUtility
 		/// <summary>
 		/// Each pass drops the first 8 (or 2) characters and stops once at most that many remain,
 		/// so the result counts passes, not characters. For 20 characters in bit mode, the passes
-		/// leave 12 and then 4, stopping at a=1, so it returns 8. Input shorter than one chunk
+		/// leave 12 and then 4, stopping at pass=1, so it returns 8. Input shorter than one chunk
 		/// makes Remove throw.
 		/// </summary>
 		private int GetStringLength (string input, bool isBitLengthEvaluation)
 		{
-			int a;
+			int pass;
 
 			if (isBitLengthEvaluation)
 			{
-				for (a = 0; a <= input.Length; a++)
+				for (pass = 0; pass <= input.Length; pass++)
 				{
 					input = input.Remove(0, 8);
 					if (input.Length <= 8) break;
 				}
-				return a * 8;
+				return pass * 8;
 			}
 			else
 			{
-				for (a = 0; a <= input.Length; a++)
+				for (pass = 0; pass <= input.Length; pass++)
 				{
 					input = input.Remove(0, 2);
 					if (input.Length <= 2) break;
 				}
-				return a * 2;
+				return pass * 2;
 			}
 		}
 
@@ -268,28 +268,28 @@ namespace LicenseUtility
 		/// </summary>
 		private string[] GetStringArray (string input, bool isBitLengthEvaluation)
 		{
-            int a, 
-				b;
+            int chunks, 
+				index;
 			if (isBitLengthEvaluation)
             {
-                a = GetStringLength(input, isBitLengthEvaluation) / 8;
-				string[] stringArray = new string[a];
+                chunks = GetStringLength(input, isBitLengthEvaluation) / 8;
+				string[] stringArray = new string[chunks];
 
-				for (b = 0; b < a; b++)
+				for (index = 0; index < chunks; index++)
 				{
-                    stringArray[b] = input.Substring(0, 8);
+                    stringArray[index] = input.Substring(0, 8);
                     input = input.Remove(0, 8);
 				}
 				return stringArray;
 			} 
 			else
 			{
-                a = GetStringLength(input, isBitLengthEvaluation) / 2;
-				string[] stringArray = new string[a];
+                chunks = GetStringLength(input, isBitLengthEvaluation) / 2;
+				string[] stringArray = new string[chunks];
 
-				for (b = 0; b < a; b++)
+				for (index = 0; index < chunks; index++)
 				{
-                    stringArray[b] = input.Substring(0, 2);
+                    stringArray[index] = input.Substring(0, 2);
                     input = input.Remove(0, 2);
 				}
 				return stringArray;
