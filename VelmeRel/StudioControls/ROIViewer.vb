@@ -3,7 +3,7 @@ Imports VelmeRel.Algorithms
 Imports VelmeRel.dotAnnotateExtensions
 Imports VelmeRel.Utility
 
-Namespace Velmerel.StudioControls
+Namespace VelmeRel.StudioControls
 
     ''' <summary>
     ''' An image viewer that outlines named regions of interest (ROIData) on the image and reports
