@@ -266,7 +266,7 @@ Namespace VelmeRel.Engine
         Private Shared Function crop(ByVal frames As List(Of IntensityByte), ByVal region As Rectangle) As List(Of IntensityByte)
             Dim list As New List(Of IntensityByte)
             For Each frame As IntensityByte In frames
-                Using bmp As Bitmap = CType(frame.make_bitmap, Bitmap)
+                Using bmp As Bitmap = frame.make_bitmap
                     Dim r As Rectangle = Rectangle.Intersect(region, New Rectangle(Point.Empty, bmp.Size))
                     If r.Width < 1 Or r.Height < 1 Then Throw New ArgumentException("The region of interest lies outside the camera frame.")
                     Using part As Bitmap = bmp.Clone(r, bmp.PixelFormat)
