@@ -50,8 +50,7 @@ Namespace VelmeRel.Utility
                 If target IsNot Nothing AndAlso target.InvokeRequired Then
                     target.BeginInvoke(handler, args)
                 Else
-                    Dim d As [Delegate] = handler
-                    Threading.ThreadPool.QueueUserWorkItem(Sub(state) d.DynamicInvoke(args))
+                    Threading.ThreadPool.QueueUserWorkItem(Sub(state) handler.DynamicInvoke(args))
                 End If
             Next
         End Sub
