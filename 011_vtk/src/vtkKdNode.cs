@@ -13,7 +13,7 @@ public class vtkKdNode : vtkObject
         IntPtr ret;
         unsafe
         {
-            sbyte* tmp = Module1.vtkObjectBase_GetClassName((vtkObjectBase*)Module1.ToKdNode(m_instance));
+            sbyte* tmp = Module1.vtkObjectBase_GetClassName(Module1.ToObjectBase(m_instance));
             ret = new System.IntPtr((void*) tmp);
         }
         return System.Runtime.InteropServices.Marshal.PtrToStringAnsi(ret);
