@@ -124,7 +124,7 @@ Partial Public Class Form1
 
         For Index As Integer = 0 To ProfileTools.Length - 1
             Dim ToolCurve As LineItem
-            Dim ToolImage As Image
+            Dim ToolImage As Image = Nothing
 
             ' Create and add a color line to the pane 
             Try
@@ -228,11 +228,11 @@ Partial Public Class Form1
                 NewSegmentEndPoint = New Point(.X + nudRampForNSteps.Value, .Y + (nudRampRate.Value * nudRampForNSteps.Value))
                 mTemperatureProfileMapping = mTemperatureProfileMapping & " (Ramp for " & nudRampForNSteps.Value & " steps at " & nudRampRate.Value & "°C/sec)"
             ElseIf rbtRampToTemperatureWithRate.Checked Then
-                ' The step count is the temperature change divided by the rate, rounded to a whole
+                ' The step count is the size of the temperature change divided by the size of the rate, rounded to a whole
                 ' step when stored in Point. For example, 25°C to 85°C at a rate of 7 is 8.57,
                 ' stored as 9 steps. The end temperature stays exact, and the effective rate
                 ' becomes 60/9.
-                NewSegmentEndPoint = New Point(.X + ((nudRampToTemperatureWithRate.Value - .Y) / nudRampRate.Value), nudRampToTemperatureWithRate.Value)
+                NewSegmentEndPoint = New Point(.X + Math.Abs((nudRampToTemperatureWithRate.Value - .Y) / nudRampRate.Value), nudRampToTemperatureWithRate.Value)
                 mTemperatureProfileMapping = mTemperatureProfileMapping & " (Ramp to " & nudRampToTemperatureWithRate.Value & "°C at " & nudRampRate.Value & "°C/sec)"
             ElseIf rbtRampToTemperatureWithSteps.Checked Then
                 NewSegmentEndPoint = New Point(.X + nudStepDuration.Value, nudRampToTemperatureWithSteps.Value)
