@@ -517,10 +517,11 @@ Partial Public Class Form1
                     'both the action and its step have changed
                     'remove the current action and add the new action
                     Try
-                        ' Here a rejected step exits without a message, also before any undo item
+                        ' Here a rejected step is reported and exits, also before any undo item
                         ' is pushed.
                         CheckForAction(editActionDialog.ActionStep)
                     Catch ex As Exception
+                        MessageBox.Show(ex.Message & vbCr & "Select a different step.", "Edit Action Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Exit Sub
                     End Try
 
