@@ -57,8 +57,8 @@ Partial Public Class Form1
 
             Try
 
-                ' This entry is pushed before AddActionsAtTemperature runs and stays on the stack
-                ' if that call throws.
+                ' This entry is pushed before AddActionsAtTemperature runs, and is taken off again
+                ' if that call throws without having added an action.
                 Dim uitem As New UndoItem("Add " & _String.FromCamelCase(myCurrentTool.ToString) & _
                         " Action(s) at T= " & nudActionTemperature.Value.ToString & "°C", _
                         New LineItem(Curve))
@@ -70,6 +70,10 @@ Partial Public Class Form1
                 ZedGraphControl1.Refresh()
 
             Catch ex As Exception
+                If Curve.NPts = CType(myUndoStack.Peek, UndoItem).Snapshot.NPts Then
+                    myUndoStack.Pop()
+                    ManageUndoMenu()
+                End If
                 MessageBox.Show(ex.Message, "Add Action Error", _
                                         MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 ZedGraphControl1.Refresh()
@@ -311,7 +315,9 @@ Partial Public Class Form1
 
             ' EndsWith is case-sensitive here, so a name ending in ".TXT" is rejected.
             If Not Filename.EndsWith(".txt") Then
-                MessageBox.Show("The file cannot be imported." & vbCr & "Invalid filename specified.", "Import Profile Error", MessageBoxButtons.RetryCancel, MessageBoxIcon.Error)
+                If MessageBox.Show("The file cannot be imported." & vbCr & "Invalid filename specified.", "Import Profile Error", MessageBoxButtons.RetryCancel, MessageBoxIcon.Error) = Windows.Forms.DialogResult.Retry Then
+                    LaunchImportDialog()
+                End If
             Else
                 ImportProfile(Filename)
             End If
@@ -477,6 +483,10 @@ Partial Public Class Form1
                                 myCurve.AddPoint(Action._Step, CInt(StepTemperature(Action._Step).val_as(units.temperature.celsius)))
                                 SplitBlockAction = True 'We'll skip the next event after adding the on curve so
                                 'that the profile we are currently viewing won't incorrectly split the on action.
+                            End If
+                            If Not SplitBlockAction Then
+                                myCurve = mPane.CurveList(Action.Action.ToString)
+                                myCurve.AddPoint(Action._Step, CInt(StepTemperature(Action._Step).val_as(units.temperature.celsius)))
                             End If
                         Else
                             ' The curve is looked up by the action's enum name, so ActionValue
@@ -671,8 +681,8 @@ Restart:
             'These values reflect the number of steps in a preincubation interval.
             rbtSoakAtTemperature.Text = "Soak at " & pntStep.Y.ToString("F0") & "°C"
             'Get our timings fixed to reflect the next segment profile values.
-            nudNextSegmentEndStep.Minimum = pntStep.X
-            nudNextSegmentEndStep.Value = pntStep.X 'This triggers a timing recalculation.
+            nudNextSegmentEndStep.Minimum = pntStep.X + 1
+            nudNextSegmentEndStep.Value = pntStep.X + 1 'This triggers a timing recalculation.
 
             'Reset the upper and minimum limit on the actions at low time step.
             'This will handle the case where a 1 step soak profile is selected in an edit
