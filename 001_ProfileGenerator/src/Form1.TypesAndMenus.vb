@@ -234,6 +234,8 @@ Partial Public Class Form1
         ' ProfileChanged can fire while the modal table is open, and each time it rebuilds the
         ' graph from the table's steps.
         myProfileTable.ShowDialog()
+        RemoveHandler myProfileTable.ProfileChanged, AddressOf myProfileTable_ProfileChanged
+        myProfileTable.Dispose()
 
         Dim SegmentCurve As LineItem = CType(mPane.CurveList(ProfileTool.Point.ToString), LineItem)
 
@@ -536,6 +538,9 @@ Partial Public Class Form1
 
                 End If
             End If
+
+            ' A size past the box's maximum stays at the last multiple of 30 within it.
+            If NewSize > Me.nudWorkspaceSize.Maximum Then NewSize = (CInt(Me.nudWorkspaceSize.Maximum) \ 30) * 30
 
             ' The window maximum is set before the size value, which keeps the visible window
             ' within the workspace. A NumericUpDown whose Maximum drops below its Value pulls the
