@@ -274,6 +274,9 @@ Public Class frmEditActionDialog
     ''' </summary>
     Private Function ProfileStep(ByVal ProfileTemperature As Integer) As Integer
 
+        ' A flat segment has the same temperature at every step, so the current step is kept.
+        If CurrentProfileSegment.coeff(1) = 0 Then Return CInt(nudInstructionStep.Value)
+
         Return (ProfileTemperature - CurrentProfileSegment.coeff(0)) / _
             CurrentProfileSegment.coeff(1)
 
