@@ -477,7 +477,7 @@ Public Class BatchAnalyze
               End If
 
               'Save a legend file if one doesn't already exist and a fixed zscale has been specified.
-              If oSurfaceOutput.FixedZScale Then
+              If oSurfaceOutput.FixedZScale AndAlso v3DSurfaceGraph IsNot Nothing Then
                 If (Not oSurfaceOutput.zMinimum Is Nothing) And (Not oSurfaceOutput.zMaximum Is Nothing) Then
                   ' One legend per output name and fixed range in each folder, shared by all
                   ' files there. E.g. output "3D" from -2 to 3 in mil with format F1 gives "3D
@@ -502,7 +502,7 @@ Public Class BatchAnalyze
                 Dim oChordID As ChordOutput.PredefinedChordValue = CType([Enum].Parse(GetType(ChordOutput.PredefinedChordValue), "_" & oChordOutput.Name), ChordOutput.PredefinedChordValue)
                 ChordData = Utility.AssembleChordData(oChordID, myZenvetraDisplacement(i).disp)
               Catch ex As Exception
-
+                Continue For
               End Try
 
               myChordGraph.Data = ChordData
@@ -610,6 +610,7 @@ Public Class BatchAnalyze
     If v3DSurfaceGraph IsNot Nothing Then
       v3DSurfaceGraph.Close()
     End If
+    DirectCast(myChordGraph, frmZedGraph2DDisplay).Dispose()
 
     RaiseEvent OutputCompleted()
     ' The results dialog appears only when some output saves images; otherwise a message box
