@@ -168,9 +168,10 @@ Public Class BatchCrop
 
                 Catch ex As Exception
                     unprocessedFile.Add(New UnprocessedFile(zenvetraPhaseFile.Item(p), "The Partition Region """ & aPartition.Item(r).Name & """ was located outside the bounds of the source image."))
+                    a = Nothing
                 End Try
 
-                a.save(zenvetraPhaseFile.Item(p))
+                If a IsNot Nothing Then a.save(zenvetraPhaseFile.Item(p))
             Else
 
                 ' The source is not overwritten, and any of the folder options applies.
