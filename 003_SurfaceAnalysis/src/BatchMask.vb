@@ -46,8 +46,10 @@ Public Class BatchMask
 
         ' The mask is loaded once and reused for every image. The CType needs a raster image,
         ' so a metafile mask throws InvalidCastException here.
-        Dim maskImage As Drawing.Image = Drawing.Image.FromFile(mMask)
-        Dim maskMatrix As New VelmeRel.Algorithms.MatrixByte(CType(maskImage, Drawing.Bitmap))
+        Dim maskMatrix As VelmeRel.Algorithms.MatrixByte
+        Using maskImage As Drawing.Image = Drawing.Image.FromFile(mMask)
+            maskMatrix = New VelmeRel.Algorithms.MatrixByte(CType(maskImage, Drawing.Bitmap))
+        End Using
         ' The size-mismatch answer is kept apart from the overwrite answer, so a To All reply
         ' to one does not decide the other.
         Dim mismatchDialog As New VelmeRel.Controls.YesNoToAllDialog
