@@ -98,10 +98,17 @@ Public Class BatchRotate
             p = New VelmeRel.Algorithms.zenvetra_phase(zenvetraPhaseFile.Item(i))
             ' The phase data goes through a Bitmap into an AtalaImage for rotation and is
             ' loaded back from the result.
-            img = Atalasoft.Imaging.AtalaImage.FromBitmap(p.phase.make_bitmap())
+            Using srcBitmap As Drawing.Bitmap = p.phase.make_bitmap()
+                img = Atalasoft.Imaging.AtalaImage.FromBitmap(srcBitmap)
+            End Using
 
             ' Do the rotation
-            p.phase.load(myRotateCommand.ApplyToImage(img).GetBitmap)
+            Using rotatedImg As Atalasoft.Imaging.AtalaImage = myRotateCommand.ApplyToImage(img)
+                Using rotatedBitmap As Drawing.Bitmap = rotatedImg.GetBitmap
+                    p.phase.load(rotatedBitmap)
+                End Using
+            End Using
+            img.Dispose()
 
             p.phase.regen_id()
             ' Only the phase data is rotated; intensity and reference are cleared rather than

@@ -29,7 +29,7 @@ namespace Atalasoft.Imaging
 
     public delegate void ProgressEventHandler(object sender, ProgressEventArgs e);
 
-    public class AtalaImage
+    public class AtalaImage : IDisposable
     {
         private IntPtr mData;
         private GdiPixelFormat mFormat;
@@ -173,9 +173,22 @@ namespace Atalasoft.Imaging
                 Buffer.MemoryCopy((byte*)source + (long)y * sourceStride, (byte*)target + (long)y * targetStride, rowBytes, rowBytes);
         }
 
+        public void Dispose()
+        {
+            Free();
+            GC.SuppressFinalize(this);
+        }
+
         ~AtalaImage()
         {
+            Free();
+        }
+
+        private void Free()
+        {
+            if (mData == IntPtr.Zero) return;
             Marshal.FreeHGlobal(mData);
+            mData = IntPtr.Zero;
             long bytes = (long)RowStride * Height;
             if (bytes > 0) GC.RemoveMemoryPressure(bytes);
         }
