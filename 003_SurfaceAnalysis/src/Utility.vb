@@ -32,7 +32,7 @@ Public Class Utility
                 Catch ex As Exception
                     ' A failed calculation is kept as an error entry, so the remaining gauges
                     ' still run.
-                    GaugeResults.Add(New GaugeValue(gau.name, ex.Message))
+                    GaugeResults.Add(New GaugeValue(g, ex.Message))
                 End Try
             End If
         Next
@@ -66,7 +66,7 @@ Public Class Utility
                 ' ROC is always shown in meters with three decimals.
                 If GaugeResult(i).Name.ToLower = "roc" Then
                     GaugeResult(i).Value.unit = units.length.meter
-                    result &= GaugeResult(i).Name & " = " & GaugeResult(i).Value.ToString("F3")
+                    result &= GaugeResult(i).Name & " = " & GaugeResult(i).Value.ToString("F3") & Format
                 Else
                     Dim unit As String
                     ' Length values use the plural unit name: mil with one decimal, micron with
@@ -76,6 +76,8 @@ Public Class Utility
                             valueFormat = "F1"
                         ElseIf GaugeResult(i).Value.unit Is units.length.micron Then
                             valueFormat = "F0"
+                        Else
+                            valueFormat = "F2"
                         End If
                         unit = GaugeResult(i).Value.unit.plural_name
                     Else
