@@ -249,7 +249,8 @@ Partial Public Class frmBatchProcessing
         stringFormat.Alignment = StringAlignment.Center
         stringFormat.LineAlignment = StringAlignment.Center
         ' The file name and size text are drawn centred in orange over the mask preview.
-        e.Graphics.DrawString(e.ToolTipText, e.Font, New SolidBrush(Color.Orange), e.Bounds, stringFormat)
+        e.Graphics.DrawString(e.ToolTipText, e.Font, Brushes.Orange, e.Bounds, stringFormat)
+        stringFormat.Dispose()
     End Sub
 
     Private Sub SelectMaskToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectMaskToolStripMenuItem.Click
@@ -291,8 +292,19 @@ Partial Public Class frmBatchProcessing
                 If System.IO.Path.GetExtension(myFilename).ToLower = "." & myFiletype.Extension.ToLower Then
                     ' Bitmap.FromFile keeps the file open while the image is alive. Tag holds the
                     ' path used by the tooltip and by OpenMask.
-                    myMaskImage = Bitmap.FromFile(myFilename)
-                    myMask = New MatrixByte(myMaskImage)
+                    Dim newImage As Image = Nothing
+                    Dim newMask As MatrixByte
+                    Try
+                        newImage = Bitmap.FromFile(myFilename)
+                        newMask = New MatrixByte(newImage)
+                    Catch ex As Exception
+                        If newImage IsNot Nothing Then newImage.Dispose()
+                        MessageBox.Show(ex.Message, "Load Mask Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Return DialogResult.Cancel
+                    End Try
+                    If myMaskImage IsNot Nothing Then myMaskImage.Dispose()
+                    myMaskImage = newImage
+                    myMask = newMask
                     myMask.Tag = myFilename
 
                     Return DialogResult.OK
@@ -427,7 +439,7 @@ Partial Public Class frmBatchProcessing
     Private Sub chklstGauges_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chklstGauges.SelectedIndexChanged
         If chklstGauges.SelectedIndex = 0 Then
             btnShiftGaugeUp.Enabled = False
-            btnShiftGaugeDown.Enabled = True
+            btnShiftGaugeDown.Enabled = chklstGauges.Items.Count > 1
         ElseIf chklstGauges.SelectedIndex = chklstGauges.Items.Count - 1 Then
             btnShiftGaugeUp.Enabled = True
             btnShiftGaugeDown.Enabled = False
@@ -528,6 +540,7 @@ Partial Public Class frmBatchProcessing
                 End If
             End If
         Next
+        myGraphics.Dispose()
         chklstGauges.Refresh()
 
         ' Each tab page's first control must be a frmBatchOutput, or CType throws.
