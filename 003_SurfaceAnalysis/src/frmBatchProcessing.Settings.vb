@@ -312,7 +312,7 @@ Partial Public Class frmBatchProcessing
                 chklstGauges.Items.Add(allgauges(x))
             End If
         Next
-        cmbZUnits.SelectedItem = UserConfiguration.Singleton().DisplacementUnit.ToString
+        cmbZUnits.SelectedItem = UserConfiguration.Singleton().BatchAnalysis.DisplacementUnit.ToString
 
         ' The graph list always holds exactly the predefined outputs in their predefined order.
         ' Saved outputs whose names match none of them are dropped.
