@@ -298,6 +298,7 @@ Public Class frmFilterProperties
         Dim myCtlSize As Size
         Me.ClientSize = myOrigClientSize
 
+        If myElementDisplay IsNot Nothing Then myElementDisplay.Dispose()
         myElementDisplay = New ArrayElementEditor(ArrayElementEditor.ElementStyleValue.Single, Me, Array)
         myElementDisplay.DecimalPlaces = 1
         ' Entries are held to this range with one decimal place.
