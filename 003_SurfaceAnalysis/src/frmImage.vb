@@ -435,7 +435,14 @@ Public Class frmImage
                             Return
                         Case DialogResult.Yes
                             If String.IsNullOrEmpty(mZenvetraPhase.filename) Then
+                                ' After an invalid name Save returns None even when the repeated
+                                ' dialog saved, so the file name tells whether the phase was saved.
                                 Me.Save()
+                                If String.IsNullOrEmpty(mZenvetraPhase.filename) Then
+                                    e.Cancel = True
+                                    IO.Directory.Delete(SaveFolder)
+                                    Return
+                                End If
                             Else
                                 mZenvetraPhase.save(mZenvetraPhase.filename)
                             End If
@@ -946,7 +953,9 @@ Public Class frmImage
                     Dim g As Graphics
                     g = Graphics.FromImage(myBitmap)
                     g.DrawImage(myMaskTool.MaskMap, 0, 0)
+                    g.Dispose()
                     Me.wvrDisplay.Image = AtalaImage.FromBitmap(myBitmap)
+                    myBitmap.Dispose()
                 Else
                     Me.wvrDisplay.Image = AtalaImage.FromBitmap(CType(mZenvetraPhase.phase, MatrixByte).make_bitmap)
                 End If
@@ -1001,10 +1010,10 @@ Public Class frmImage
         If UserConfiguration.Singleton.Reference IsNot Nothing AndAlso _
             UserConfiguration.Singleton.Reference.Surface IsNot Nothing Then
             AnalyzeRelativeToolStripMenuItem.Visible = True
-            AnalyzeToolStripMenuItem.Font = New Font(AnalyzeToolStripMenuItem.Font, FontStyle.Regular)
+            If AnalyzeToolStripMenuItem.Font.Style <> FontStyle.Regular Then AnalyzeToolStripMenuItem.Font = New Font(AnalyzeToolStripMenuItem.Font, FontStyle.Regular)
         Else
             AnalyzeRelativeToolStripMenuItem.Visible = False
-            AnalyzeToolStripMenuItem.Font = New Font(AnalyzeToolStripMenuItem.Font, FontStyle.Bold)
+            If AnalyzeToolStripMenuItem.Font.Style <> FontStyle.Bold Then AnalyzeToolStripMenuItem.Font = New Font(AnalyzeToolStripMenuItem.Font, FontStyle.Bold)
         End If
 
         Me.CompensationToolStripMenuItem.Checked = Me.CompensationToolStripMenuItem.Checked
@@ -1161,6 +1170,10 @@ Public Class frmImage
         ' The phase is rebuilt from the displayed bitmap that UndoMenuItemClicked set. Size and
         ' unit labels are then refreshed, because a crop or rotation undo changes cols and rows.
         mZenvetraPhase.phase.load(wvrDisplay.Image.GetBitmap())
+        ' Undoing a rotation brings the intensities back, and with them the views that need them.
+        For Each viewItem As ToolStripMenuItem In ViewToolStripMenuItem.DropDownItems
+            viewItem.Enabled = viewItem Is ShowPhaseToolStripMenuItem OrElse mZenvetraPhase.intensity IsNot Nothing
+        Next
         Me.SetSize()
         Me.UpdateDimensions()
         Me.UpdateUndoList()
@@ -1353,6 +1366,9 @@ Public Class frmImage
         ' reference subtraction lose their data.
         mZenvetraPhase.intensity = Nothing
         mZenvetraPhase.reference = Nothing
+        For Each viewItem As ToolStripMenuItem In ViewToolStripMenuItem.DropDownItems
+            If viewItem IsNot ShowPhaseToolStripMenuItem Then viewItem.Enabled = False
+        Next
 
         If Angle <> 180 Then
             UpdateDimensions()
@@ -1362,8 +1378,13 @@ Public Class frmImage
 
     Private Sub myChordTool_Plot(ByVal Chord As VelmeRel.dotAnnotateExtensions.LineAnnotation) Handles myChordTool.Plot
         ' Each plot re-runs the relative analysis so the chord reads the current phase, mask and
-        ' settings. Exceptions from it are not caught in this handler.
-        Me.AnalyzePhase(True)
+        ' settings. Exceptions from it are shown and end the plot.
+        Try
+            Me.AnalyzePhase(True)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return
+        End Try
         Dim myChord As ChordTool.ChordInfo
         Dim Title As String
         If String.IsNullOrEmpty(mZenvetraPhase.filename) Then
@@ -1391,7 +1412,12 @@ Public Class frmImage
         End Select
     End Sub
     Private Sub myChordTool_PlotSet(ByVal Chord As List(Of VelmeRel.dotAnnotateExtensions.LineAnnotation)) Handles myChordTool.PlotSet
-        Me.AnalyzePhase(True)
+        Try
+            Me.AnalyzePhase(True)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return
+        End Try
         Dim myChord As ChordTool.ChordInfo
         Dim Title As String
         If String.IsNullOrEmpty(mZenvetraPhase.filename) Then
@@ -1489,9 +1515,9 @@ Public Class frmImage
 
             Select Case mContent
                 Case ContentValue.ZenvetraPhase
-                    ' The extension test is case sensitive. After an invalid name the dialog opens
+                    ' The extension test ignores letter case. After an invalid name the dialog opens
                     ' again, and this call returns Nothing, which is DialogResult.None.
-                    If Not myFilename.EndsWith(".zenvetra_phase") Then
+                    If Not myFilename.ToLower.EndsWith(".zenvetra_phase") Then
 
                         MessageBox.Show("The file cannot be saved." & ControlChars.Cr & "Invalid filename specified.", "Save Phase Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Save()
