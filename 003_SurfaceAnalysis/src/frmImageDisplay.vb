@@ -44,9 +44,9 @@ Public Class frmImageDisplay
             ' Centres the button strip under the picture and inside the bottom panel. For a
             ' 400-pixel-wide image, x = 200 - 52 = 148; y = 24 - 20 = 4.
             Panel2.Location = New System.Drawing.Point(CInt((mImage.Width / 2) - (Panel2.Width / 2)), CInt((Panel1.Height / 2) - (Panel2.Height / 2)))
-            ' If either side is under 200, the picture area becomes 200 by 200.
+            ' If either side is under 200, that side of the picture area becomes 200.
             If mImage.Width < 200 Or mImage.Height < 200 Then
-                Me.ClientSize = New System.Drawing.Size(200, 200 + Panel1.Height)
+                Me.ClientSize = New System.Drawing.Size(Max(200, mImage.Width), Max(200, mImage.Height) + Panel1.Height)
             Else
                 ' The bottom panel's height is added so the button strip does not cover the
                 ' picture. For a 640x480 image, the client area is 640x528.
