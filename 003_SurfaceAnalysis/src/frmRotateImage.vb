@@ -75,6 +75,8 @@ Public Class frmRotateImage
     Public Property Direction() As DirectionValue Implements IfrmRotateImage.Direction
         Set(ByVal value As DirectionValue)
             mDirection = value
+            rbtClockwise.Checked = (value = DirectionValue.Clockwise)
+            rbtCounterClockwise.Checked = (value <> DirectionValue.Clockwise)
         End Set
 
         Get
@@ -98,6 +100,7 @@ Public Class frmRotateImage
                     maxAngle & "].")
             Else
                 mAngle = value
+                Me.advnudAngle.Value = Me.mAngle
             End If
         End Set
 
@@ -180,7 +183,7 @@ Public Class frmRotateImage
         ' Non-numeric text is put back to the last accepted Value, and focus is allowed to leave.
         If Not IsNumeric(Me.advnudAngle.EnteredText) Then
             Me.advnudAngle.Text = CStr(Me.advnudAngle.Value)
-        ElseIf CDbl(Me.advnudAngle.EnteredText) < minAngle Or CDbl(Me.advnudAngle.EnteredText) > maxAngle Then
+        ElseIf CSng(Me.advnudAngle.EnteredText) < minAngle Or CSng(Me.advnudAngle.EnteredText) > maxAngle Then
             e.Cancel = True
             MessageBox.Show("Enter a valid rotation value between " & minAngle.ToString("F" & Me.advnudAngle.DecimalPlaces) & " and " & maxAngle.ToString("F" & Me.advnudAngle.DecimalPlaces) & " degrees.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.advnudAngle.Select(0, advnudAngle.Text.Length)
