@@ -46,8 +46,17 @@ Partial Public Class frmTextAlignment
 		End Get
 
 		Set(ByVal Value As System.Drawing.ContentAlignment)
-			' Only stores the value; the getter replaces it whenever a button is checked.
+			' Stores the value and checks the matching button, so the getter reads it back.
 			Me.mAlignment = Value
+			Me.rbtTopLeft.Checked = (Value = ContentAlignment.TopLeft)
+			Me.rbtTopCenter.Checked = (Value = ContentAlignment.TopCenter)
+			Me.rbtTopRight.Checked = (Value = ContentAlignment.TopRight)
+			Me.rbtMiddleLeft.Checked = (Value = ContentAlignment.MiddleLeft)
+			Me.rbtMiddleCenter.Checked = (Value = ContentAlignment.MiddleCenter)
+			Me.rbtMiddleRight.Checked = (Value = ContentAlignment.MiddleRight)
+			Me.rbtBottomLeft.Checked = (Value = ContentAlignment.BottomLeft)
+			Me.rbtBottomCenter.Checked = (Value = ContentAlignment.BottomCenter)
+			Me.rbtBottomRight.Checked = (Value = ContentAlignment.BottomRight)
 		End Set
 	End Property
 
