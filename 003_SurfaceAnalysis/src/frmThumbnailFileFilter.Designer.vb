@@ -150,7 +150,7 @@ Partial Class frmThumbnailFileFilter
         'frmThumbnailFileFilter
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(6, 15)
-        Me.ClientSize = New System.Drawing.Size(314, 280)
+        Me.ClientSize = New System.Drawing.Size(374, 317)
         Me.Controls.Add(Me.grpApplicationSpecificFiles)
         Me.Controls.Add(Me.chkAllViewableFiles)
         Me.Controls.Add(Me.btnOK)
