@@ -188,6 +188,7 @@ Public Class frmThumbnailView
         Select Case e.KeyCode
             Case Keys.Enter
                 If myThumbnailViewer.SelectedIndices.Count = 1 Then
+                    mSelectedIndex = myThumbnailViewer.SelectedIndices(0)
                     ShowImage()
                     MsgBox("Item: " & myThumbnailViewer.SelectedIndices(0).ToString)
                 End If
@@ -209,8 +210,8 @@ Public Class frmThumbnailView
         myImageDisplay.Image = Image.FromFile(ImageFile)
         myImageDisplay.ShowDialog()
 
-        ' Runs only after the modal viewer closes. It resets the selection to the index stored by
-        ' the last double-click, not to the image last stepped to in the viewer.
+        ' Runs only after the modal viewer closes. It resets the selection to the index stored when
+        ' the viewer was opened, not to the image last stepped to in the viewer.
         SelectedIndex = mSelectedIndex
 
     End Sub
@@ -251,7 +252,7 @@ Public Class frmThumbnailView
         Dim n As Integer = myThumbnailViewer.SelectedIndices.Count
         If n = 1 Then
             Dim ImageFile As String = myThumbnailViewer.Filename(myThumbnailViewer.SelectedIndices(0))
-            Suffix = ImageFile.Substring(ImageFile.LastIndexOf("_"))
+            Suffix = If(ImageFile.LastIndexOf("_") >= 0, ImageFile.Substring(ImageFile.LastIndexOf("_")), "")
             Select Case Suffix
                 Case "_ph.tif"
                 Case "_ph.bmp"
@@ -334,18 +335,19 @@ Public Class frmThumbnailView
         LaunchBrowseForFolderDialog()
     End Sub
     Private Sub LaunchBrowseForFolderDialog()
-        Dim mFolderNavigate As New System.Windows.Forms.FolderBrowserDialog
-        mFolderNavigate.Description = "Select the folder containing the images to view:"
-        ' Starts browsing at the previous folder only if it still exists.
-        If System.IO.Directory.Exists(mSourceFolder) Then
-            mFolderNavigate.SelectedPath = mSourceFolder
-        End If
-        ' Cancelling leaves mSourceFolder unchanged. Here the chosen folder is only recorded.
-        If mFolderNavigate.ShowDialog = Windows.Forms.DialogResult.OK Then
-            mSourceFolder = mFolderNavigate.SelectedPath
-        Else
-            Return
-        End If
+        Using mFolderNavigate As New System.Windows.Forms.FolderBrowserDialog
+            mFolderNavigate.Description = "Select the folder containing the images to view:"
+            ' Starts browsing at the previous folder only if it still exists.
+            If System.IO.Directory.Exists(mSourceFolder) Then
+                mFolderNavigate.SelectedPath = mSourceFolder
+            End If
+            ' Cancelling leaves mSourceFolder unchanged. Here the chosen folder is only recorded.
+            If mFolderNavigate.ShowDialog = Windows.Forms.DialogResult.OK Then
+                mSourceFolder = mFolderNavigate.SelectedPath
+            Else
+                Return
+            End If
+        End Using
     End Sub
 
     Private Sub FileFilterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileFilterToolStripMenuItem.Click
@@ -360,7 +362,7 @@ Public Class frmThumbnailView
 
     Private Sub ctxmnuLoadPhaseImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        Dim ImageFile As String = myThumbnailViewer.Filename(mSelectedIndex)
+        Dim ImageFile As String = myThumbnailViewer.Filename(myThumbnailViewer.SelectedIndices(0))
         Dim PhaseImageFile As String
         If ImageFile.EndsWith("_ph.tif") Or _
            ImageFile.EndsWith("_ph.bmp") Then
