@@ -29,7 +29,9 @@ Public Class zenvetraUndoManager
     End Function
 
     Public Function Redo() As VelmeRel.Algorithms.zenvetra_phase
-        Return mRedo.Pop
+        Dim a As zenvetraUndoRedo = mRedo.Pop
+        mUndo.Push(a)
+        Return a
     End Function
 
     ''' <summary>
