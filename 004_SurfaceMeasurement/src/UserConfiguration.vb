@@ -512,6 +512,12 @@ Public Class UserConfiguration
             End If
             i += 1
         Next
+        propertyName = "RecentProfile" & i.ToString()
+        While mPropertySet.exists(propertyName)
+            mPropertySet.item(propertyName).set(String.Empty)
+            i += 1
+            propertyName = "RecentProfile" & i.ToString()
+        End While
 
         i = 0
         For Each element In mRecentPrefixName
@@ -521,6 +527,12 @@ Public Class UserConfiguration
             End If
             i += 1
         Next
+        propertyName = "RecentPrefixName" & i.ToString()
+        While mPropertySet.exists(propertyName)
+            mPropertySet.item(propertyName).set(String.Empty)
+            i += 1
+            propertyName = "RecentPrefixName" & i.ToString()
+        End While
 
         i = 0
         For Each element In mRecentSimulatedCameraSourceFile
@@ -530,6 +542,12 @@ Public Class UserConfiguration
             End If
             i += 1
         Next
+        propertyName = "RecentSimulatedCameraSourceFile" & i.ToString()
+        While mPropertySet.exists(propertyName)
+            mPropertySet.item(propertyName).set(String.Empty)
+            i += 1
+            propertyName = "RecentSimulatedCameraSourceFile" & i.ToString()
+        End While
 
         i = 0
         For Each element In mRecentSimulatedProfilingCameraSourceFileFolder
@@ -539,6 +557,12 @@ Public Class UserConfiguration
             End If
             i += 1
         Next
+        propertyName = "RecentSimulatedProfilingCameraSourceFileFolder" & i.ToString()
+        While mPropertySet.exists(propertyName)
+            mPropertySet.item(propertyName).set(String.Empty)
+            i += 1
+            propertyName = "RecentSimulatedProfilingCameraSourceFileFolder" & i.ToString()
+        End While
 
         Dim files As New List(Of VelmeRel.Utility.property_set)
         files.Add(mPropertySet)
