@@ -114,7 +114,7 @@ Partial Class frmBlockStepHeight
         Me.Name = "frmBlockStepHeight"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Title = "Calibrate Fringe Value"
+        Me.Text = "Calibrate Fringe Value"
         Me.TableLayoutPanel1.ResumeLayout(False)
         CType(Me.nudBlockStepHeight, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
