@@ -45,7 +45,7 @@ Public Class frmBlockStepHeight
                 Throw New System.Exception("Step Height must be greater than the minimum value, " & Me.mStepHeightMinimum.val_as(Me.mStepHeight.unit) & " " & Me.mStepHeight.unit.plural_name)
             If value > Me.mStepHeightMaximum Then _
                 Throw New System.Exception("Step Height must be less than the maximum value, " & Me.mStepHeightMaximum.val_as(Me.mStepHeight.unit) & " " & Me.mStepHeight.unit.plural_name)
-            Me.mStepHeight = New Single_w_length(value)
+            Me.mStepHeight = New Single_w_length(value.val_as(length.inch), length.inch)
             Me.nudBlockStepHeight.Value = mStepHeight.val
         End Set
     End Property
@@ -100,7 +100,7 @@ Public Class frmBlockStepHeight
     Public Overloads Function ShowDialog() As System.Windows.Forms.DialogResult Implements IfrmBlockStepHeight.ShowDialog
         ' Each showing reloads the control from the stored value, so edits left by a cancelled
         ' showing are discarded.
-        Me.nudBlockStepHeight.Value = Me.mStepHeight.val_as(length.inch())
+        Me.nudBlockStepHeight.Value = Math.Min(Math.Max(CDec(Me.mStepHeight.val_as(length.inch())), Me.nudBlockStepHeight.Minimum), Me.nudBlockStepHeight.Maximum)
         Me.ActiveControl = Me.nudBlockStepHeight
         Return MyBase.ShowDialog()
     End Function
