@@ -69,6 +69,17 @@ Public Class frmBrightnessStdDev
     Public Sub Reset()
 
         myPane.CurveList.Clear()
+        myPane.GraphObjList.Clear()
+
+        ' Take out the image tabs and the plot tab, as the constructor leaves them
+        For Each p As TabPage In TabControl1.TabPages.Cast(Of TabPage).ToArray()
+            TabControl1.TabPages.Remove(p)
+            If p IsNot DataPlotTab Then p.Dispose()
+        Next
+
+        ' Put back the progress label that ShowDataPlot cleared from the status bar
+        StatusStrip1.Items.Clear()
+        StatusStrip1.Items.Add(tsslProgress)
 
         ' Initialize the info panel
         tsslProgress.Text = String.Empty
