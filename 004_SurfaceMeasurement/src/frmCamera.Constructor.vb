@@ -387,7 +387,9 @@ StartLive:
 
             ' The grating selector is locked for the duration of accuracy mode. Part tracking is
             ' toggled only if its form exists.
-            tssbGrating.Enabled = Not value
+            tssbGrating.Enabled = Not value AndAlso _
+                (AnalysisEngine.singleton.Equipment = AnalysisEngine.Equipment_t.DFP _
+                 OrElse SurfaceMeasurement.GratingCollection.Singleton.Count > 0)
             If Not myPartTrackingForm Is Nothing Then myPartTrackingForm.FunctionalityEnabled = Not value
 
 
