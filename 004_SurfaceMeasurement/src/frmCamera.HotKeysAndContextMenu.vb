@@ -168,23 +168,27 @@ Partial Public Class frmCamera
                     ann.Location() = New PointF(myCameraResolution.Width / 4, myCameraResolution.Height / 4)
                     ann.Size = New SizeF(myCameraResolution.Width / 2, myCameraResolution.Height / 2)
                     '...End of custom procesing for keys 
+                Case Else
+                    Return MyBase.ProcessDialogKey(keyData)
             End Select
             '...Redraw the screen to make the changes take effect immediately
             annvwrImageDisplay.Refresh()
 
-            ' The region is written back after every handled key, including keys that matched no
-            ' case, so the saved value always matches the last state shown.
-            Dim config As UserConfiguration = UserConfiguration.Singleton
-            ' Location and size are Single and may hold fractions after the Alt+NumPad5 centering.
-            ' CType rounds to the nearest integer, with halves going to the even value, so the
-            ' stored rectangle can differ from the drawn one by a pixel.
-            config.RegionOfInterest = New System.Drawing.Rectangle(CType(ann.Location.X, Integer), _
-                                                                   CType(ann.Location.Y, Integer), _
-                                                        CType(ann.Size.Width, Integer), _
-                                                        CType(ann.Size.Height, Integer))
+            ' The region is written back after every handled key while the ROI is the active
+            ' annotation, so the saved value always matches the last state shown.
+            If ann Is myRegionOfInterest Then
+                Dim config As UserConfiguration = UserConfiguration.Singleton
+                ' Location and size are Single and may hold fractions after the Alt+NumPad5 centering.
+                ' CType rounds to the nearest integer, with halves going to the even value, so the
+                ' stored rectangle can differ from the drawn one by a pixel.
+                config.RegionOfInterest = New System.Drawing.Rectangle(CType(ann.Location.X, Integer), _
+                                                                       CType(ann.Location.Y, Integer), _
+                                                            CType(ann.Size.Width, Integer), _
+                                                            CType(ann.Size.Height, Integer))
+            End If
 
-            ' Returns True for every key while an annotation is active, even keys not listed
-            ' above, so none of them reach the base dialog-key handling.
+            ' Returns True for the keys listed above; other keys reach the base dialog-key
+            ' handling.
             Return True
         Else
             Return MyBase.ProcessDialogKey(keyData)
