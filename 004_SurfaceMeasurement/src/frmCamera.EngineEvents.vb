@@ -50,9 +50,12 @@ Partial Public Class frmCamera
     ' The phase image is drawn at its own offset inside the intensity bitmap, so the phase
     ' region sits where it was measured. The returned image is that intensity bitmap, now with
     ' the phase drawn over it.
-    g.DrawImage(Phase.make_bitmap, _
-        Phase.offset.X, _
-        Phase.offset.Y)
+    Using PhaseImage As Image = Phase.make_bitmap
+      g.DrawImage(PhaseImage, _
+          Phase.offset.X, _
+          Phase.offset.Y)
+    End Using
+    g.Dispose()
     Return image
   End Function
 
@@ -64,7 +67,7 @@ Partial Public Class frmCamera
     Dim aFrmImage As New frmImage(Title, StatusStrip1.Items, Image, ROI)
     aFrmImage.MdiParent = Me.MdiParent
     If (Not Size.IsEmpty) Then
-      aFrmImage.Size = Me.Size
+      aFrmImage.Size = Size
     End If
     aFrmImage.Show()
     ' Lets the new window paint before the caller goes on with more work on the UI thread.
@@ -78,7 +81,7 @@ Partial Public Class frmCamera
     Dim aFrmImage As New frmImage(Title, StatusStrip1.Items, zenvetraPhase)
     aFrmImage.MdiParent = Me.MdiParent
     If (Not Size.IsEmpty) Then
-      aFrmImage.Size = Me.Size
+      aFrmImage.Size = Size
     End If
     aFrmImage.Show()
     Application.DoEvents()
@@ -137,6 +140,9 @@ Partial Public Class frmCamera
     Catch ex As Exception
       ' The temp file is removed only when launching fails; after a successful launch the
       ' analysis program keeps its file.
+      If TypeOf ex Is System.ComponentModel.Win32Exception Then
+        MessageBox.Show(ex.Message, "Surface Measurement", MessageBoxButtons.OK, MessageBoxIcon.Error)
+      End If
       If IO.File.Exists(DisplacementFile) Then IO.File.Delete(DisplacementFile)
     End Try
   End Sub
