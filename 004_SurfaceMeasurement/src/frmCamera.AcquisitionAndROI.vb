@@ -282,7 +282,17 @@ Acquire:
                     MessageBoxIcon.Error)
                 Exit Sub
             End If
-            SaveFullFieldImage(FullyQualifiedFilename)
+            Try
+                SaveFullFieldImage(FullyQualifiedFilename)
+            Catch ex As Exception
+                MessageBox.Show( _
+                    "The file cannot be saved." & vbCr & _
+                        ex.Message, _
+                    "Save Full Field", _
+                    MessageBoxButtons.OK, _
+                    MessageBoxIcon.Error)
+                Exit Sub
+            End Try
 
             ' The path and format are stored only after SaveFullFieldImage returns, so a failed
             ' save does not change them.
@@ -303,6 +313,7 @@ Acquire:
         ' The camera is halted so the displayed frame stays fixed while the annotations are burned
         ' into it and the image is written.
         DriverMgr.singleton.drv_camera.halt()
+        Try
         ' Burn Annotations
         annvwrImageDisplay.Burn(ROISearchAreaLayer)
         ' Burning writes the annotation pixels into the displayed image. The ROI layer is always
@@ -318,14 +329,16 @@ Acquire:
                 ImageType = Atalasoft.Imaging.Codec.ImageType.Bmp
             Case ".jpg"
                 ImageType = Atalasoft.Imaging.Codec.ImageType.Jpeg
-            ' An unsupported extension throws after the camera has been halted, so StartLiveView
-            ' is not reached. The same holds if Save throws.
+            ' An unsupported extension throws after the camera has been halted; StartLiveView
+            ' still runs in the Finally block. The same holds if Save throws.
             Case Else
                 Throw New System.Exception("The specified image file format is not currently supported.")
         End Select
         annvwrImageDisplay.Image.Save(Filename, ImageType, myProgressEventHandler)
-        ' Restart Live-View.  
-        StartLiveView()
+        Finally
+            ' Restart Live-View.  
+            StartLiveView()
+        End Try
     End Sub
 
     Private Sub SquareROIBounds()
