@@ -431,6 +431,16 @@ Public Class frmDICcameras
         End If
     End Sub
 
+    Private Sub frmDICcameras_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        If Subscribed Then
+            RemoveHandler EventMgr.singleton.DAQ_RESULT, AddressOf Engine_DAQ_RESULT
+            RemoveHandler EventMgr.singleton.ENGINE_STATE_CHANGED, AddressOf Engine_ENGINE_STATE_CHANGED
+            RemoveHandler EventMgr.singleton.CAMERA_IMAGE, AddressOf Engine_CAMERA_IMAGE
+            RemoveHandler EventMgr.singleton.FAILURE, AddressOf Engine_FAILURE
+            Subscribed = False
+        End If
+    End Sub
+
     Public Sub ReleaseResources()
         ' Only detaches the two viewers from the layout; nothing is disposed here.
         TableLayoutPanel1.Controls.Remove(annvwrLeftCamera)
