@@ -200,8 +200,8 @@ Public Class frmDICimages
             ' image, the offset is -188.
             annvwrLeft.ScrollPosition = New Point((annvwrLeft.Width - annvwrLeft.Image.Width) / 2, _
                                                   (annvwrLeft.Height - annvwrLeft.Image.Height) / 2)
-            annvwrRight.ScrollPosition = New Point((annvwrRight.Width - annvwrLeft.Image.Width) / 2, _
-                                                  (annvwrRight.Height - annvwrLeft.Image.Height) / 2)
+            annvwrRight.ScrollPosition = New Point((annvwrRight.Width - annvwrRight.Image.Width) / 2, _
+                                                  (annvwrRight.Height - annvwrRight.Image.Height) / 2)
         End If
         annvwrLeft.Refresh()
         annvwrRight.Refresh()
