@@ -356,10 +356,10 @@ Public Class frmEditGrating
         Me.advnudFringeValue.Value = New Decimal(Me.mGrating.FringeValue.val_as(Me.mUnit))
 
 
+        Me.advnudWidth.Maximum = New Decimal(Me.mGrating.Size.val_as(units.length.inch).Width)
+        Me.advnudHeight.Maximum = New Decimal(Me.mGrating.Size.val_as(units.length.inch).Height)
         If Me.mGrating.CompensationSurface IsNot Nothing Then
             'Initialize Compensation values for nudWidth and nudHeight NumericUpDowns
-            Me.advnudWidth.Maximum = New Decimal(Me.mGrating.Size.val_as(units.length.inch).Width)
-            Me.advnudHeight.Maximum = New Decimal(Me.mGrating.Size.val_as(units.length.inch).Height)
             ' A stored area wider than the ruled width or narrower than 0.01 in is clamped to the
             ' limit rather than rejected. For a 2 in wide grating a stored width of 2.5 in shows
             ' as 2.00.
