@@ -201,7 +201,7 @@ Partial Class frmMotionControl
         Me.KeyPreview = True
         Me.Name = "frmMotionControl"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
-        Me.Title = "frmMotionControl"
+        Me.Text = "frmMotionControl"
         Me.fraPosition.ResumeLayout(False)
         Me.fraPosition.PerformLayout()
         Me.Panel1.ResumeLayout(False)
