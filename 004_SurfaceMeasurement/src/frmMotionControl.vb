@@ -475,6 +475,11 @@ Public Class frmMotionControl
         End If
     End Sub
 
+    Private Sub frmMotionControl_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        RemoveHandler EventMgr.singleton().ENGINE_STATE_CHANGED, AddressOf Engine_ENGINE_STATE_CHANGED
+        RemoveHandler EventMgr.singleton().FAILURE, AddressOf Engine_FAILURE
+    End Sub
+
     Private Sub frmMotionControl_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         'Don't let this form be maximized.
         If WindowState = FormWindowState.Maximized Then
