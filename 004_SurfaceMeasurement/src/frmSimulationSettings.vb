@@ -80,6 +80,10 @@ Public Class frmSimulationSettings
         Me.Hide()
     End Sub
 
+    Private Sub frmSimulationSettings_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
+        RemoveHandler EventMgr.singleton.PROFILER_STATE_CHANGED, AddressOf ThermalProfiler_STATE_CHANGED
+    End Sub
+
     Private Sub chkCameraNoise_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCameraNoise.CheckedChanged
         UserConfiguration.Singleton().SimulateLiveView = chkCameraNoise.Checked
         DriverMgr.singleton().drv_camera().global_properties.Item(ICameraDriver.PropertyName.SimulateNoise).set(UserConfiguration.Singleton().SimulateLiveView)
@@ -99,7 +103,7 @@ Public Class frmSimulationSettings
                 ' The entry is removed from both lists so their indexes stay aligned.
                 UserConfiguration.Singleton().RecentSimulatedCameraSourceFile.RemoveAt(cmbCameraSourceFile.SelectedIndex)
                 cmbCameraSourceFile.Items.RemoveAt(cmbCameraSourceFile.SelectedIndex)
-                cmbCameraSourceFile.SelectedIndex = 0
+                If cmbCameraSourceFile.Items.Count > 0 Then cmbCameraSourceFile.SelectedIndex = 0
                 ChangingCameraSourceFileIndex = False
                 Exit Sub
             End If
@@ -156,9 +160,9 @@ Public Class frmSimulationSettings
         If (OpenFile.ShowDialog() = Windows.Forms.DialogResult.OK) Then
             Dim NewSourceFileName As String
             NewSourceFileName = OpenFile.FileName
-            ' FilterIndex is 1-based, hence the -1. GetExtension includes the dot, and the
-            ' filter's extension is compared in lower case.
-            If (Path.GetExtension(NewSourceFileName) = "." + FileList(OpenFile.FilterIndex - 1).Extension.ToLower()) Then
+            ' FilterIndex is 1-based, hence the -1. GetExtension includes the dot, and both
+            ' extensions are compared in lower case.
+            If (Path.GetExtension(NewSourceFileName).ToLower() = "." + FileList(OpenFile.FilterIndex - 1).Extension.ToLower()) Then
                 Try
                     Dim CurrentAppMainform As frmMain = Application.OpenForms("frmMain")
                     CurrentAppMainform.LoadSimulatedCameraImage(NewSourceFileName, False)
