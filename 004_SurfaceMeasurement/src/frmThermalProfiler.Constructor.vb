@@ -104,7 +104,7 @@ Partial Public Class frmThermalProfiler
         End If
 
         'SampleFile
-        If System.IO.File.Exists(Application.StartupPath & "\Sample.zenvetra_profile") = False Then
+        If System.IO.File.Exists(partProfileDirectoryPath & "\Sample.zenvetra_profile") = False Then
             Misc.SaveEmbeddedResourceToFile(Assembly.GetExecutingAssembly, "SurfaceMeasurement.Sample.zenvetra_profile", partProfileDirectoryPath & "\Sample.zenvetra_profile")
         End If
 
