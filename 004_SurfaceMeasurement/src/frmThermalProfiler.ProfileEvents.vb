@@ -813,10 +813,11 @@ ShowOpenDialog:
 					If (InputProfileSteps(i).Actions(0) = InputProfileAction.ActionValue.BlowerOff And InputProfileSteps(i).Actions(1) = InputProfileAction.ActionValue.ExhaustOff) _
 						Or (InputProfileSteps(i).Actions(0) = InputProfileAction.ActionValue.ExhaustOff And InputProfileSteps(i).Actions(1) = InputProfileAction.ActionValue.BlowerOff) Then
 						ListViewItem.SubItems.Add("BlowerAndExhaustOff")
-					End If
-					If (InputProfileSteps(i).Actions(0) = InputProfileAction.ActionValue.BlowerOn And InputProfileSteps(i).Actions(1) = InputProfileAction.ActionValue.ExhaustOn) _
+					ElseIf (InputProfileSteps(i).Actions(0) = InputProfileAction.ActionValue.BlowerOn And InputProfileSteps(i).Actions(1) = InputProfileAction.ActionValue.ExhaustOn) _
 						Or (InputProfileSteps(i).Actions(0) = InputProfileAction.ActionValue.ExhaustOn And InputProfileSteps(i).Actions(1) = InputProfileAction.ActionValue.BlowerOn) Then
 						ListViewItem.SubItems.Add("BlowerAndExhaustOn")
+					Else
+						ListViewItem.SubItems.Add(String.Empty)
 					End If
 			End Select
 
