@@ -450,7 +450,7 @@ Partial Public Class frmThermalProfiler
 
                     End If
                 Catch ex As Exception
-                    VelmeRel.Algorithms.LogFile.info("SurfaceMeasurement", "BackgroundFileSave - error saving zenvetra_phase/disp")
+                    VelmeRel.Algorithms.LogFile.info("SurfaceMeasurement", "BackgroundFileSave - error saving zenvetra_phase/disp: " & ex.Message)
 
                 End Try
             Next
