@@ -73,6 +73,7 @@ Partial Public Class frmThermalProfiler
         End If
 
         If myBlowerAndExhaustOnIndices.Count > 0 Then
+            j = 0
             For Each myIndex As Integer In myBlowerAndExhaustOnIndices
                 myInputProfileStep = myInputProfileSteps(myIndex)
                 myProperty = New property_item("BlowerAndExhaustOn " & j.ToString("D3"), _
@@ -82,6 +83,7 @@ Partial Public Class frmThermalProfiler
                 myProperty.gui_category = "BlowerAndExhaustOn (" & myBlowerAndExhaustOnIndices.Count.ToString & ")"
                 myProperty.gui_readonly = True
                 myInputProps.add(myProperty)
+                j += 1
             Next
         End If
 
@@ -97,6 +99,7 @@ Partial Public Class frmThermalProfiler
         End If
 
         If myBlowerAndExhaustOffIndices.Count > 0 Then
+            j = 0
             For Each myIndex As Integer In myBlowerAndExhaustOffIndices
                 myInputProfileStep = myInputProfileSteps(myIndex)
                 myProperty = New property_item("BlowerAndExhaustOff " & j.ToString("D3"), _
@@ -106,6 +109,7 @@ Partial Public Class frmThermalProfiler
                 myProperty.gui_category = "BlowerAndExhaustOff (" & myBlowerAndExhaustOffIndices.Count.ToString & ")"
                 myProperty.gui_readonly = True
                 myInputProps.add(myProperty)
+                j += 1
             Next
         End If
 
@@ -211,6 +215,7 @@ Partial Public Class frmThermalProfiler
             End If
 
             If myOutputBlowerAndExhaustOnIndices.Count > 0 Then
+                j = 0
                 For Each myPoint As OutputProfilePoint In myOutputBlowerAndExhaustOnIndices
                     myProperty = New property_item("BlowerAndExhaustOn " & j.ToString("D3"), _
                                                    CStr(CSng(myPoint.Time.val_as(units.time.second)).ToString("F0") & _
@@ -219,6 +224,7 @@ Partial Public Class frmThermalProfiler
                     myProperty.gui_category = "BlowerAndExhaustOn (" & myOutputBlowerAndExhaustOnIndices.Count.ToString & ")"
                     myProperty.gui_readonly = True
                     myOutputProps.add(myProperty)
+                    j += 1
                 Next
             End If
 
@@ -234,6 +240,7 @@ Partial Public Class frmThermalProfiler
             End If
 
             If myOutputBlowerAndExhaustOffIndices.Count > 0 Then
+                j = 0
                 For Each myPoint As OutputProfilePoint In myOutputBlowerAndExhaustOffIndices
                     myProperty = New property_item("BlowerAndExhaustOff " & j.ToString("D3"), _
                                                    CStr(CSng(myPoint.Time.val_as(units.time.second)).ToString("F0") & _
@@ -242,6 +249,7 @@ Partial Public Class frmThermalProfiler
                     myProperty.gui_category = "BlowerAndExhaustOff (" & myOutputBlowerAndExhaustOffIndices.Count.ToString & ")"
                     myProperty.gui_readonly = True
                     myOutputProps.add(myProperty)
+                    j += 1
                 Next
             End If
 
@@ -316,6 +324,7 @@ Partial Public Class frmThermalProfiler
         End If
 
         myViewer.ShowDialog()
+        myViewer.Dispose()
 
     End Sub
 
@@ -398,6 +407,7 @@ Partial Public Class frmThermalProfiler
                 LoadTable(myInputProfileSteps)
             End If
         End If
+        CType(myDialog, IDisposable).Dispose()
     End Sub
 
 #End Region
@@ -421,6 +431,7 @@ Partial Public Class frmThermalProfiler
             ' whether or not the value changed.
             ThermalProfiler.singleton.properties(ThermalProfiler.PropertyName.ERROR_BAND).set(UserConfiguration.Singleton.ErrorBand)
         End If
+        CType(myDialog, IDisposable).Dispose()
     End Sub
 
     Private Sub tsslErrorBand_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsslErrorBand.Click
@@ -511,6 +522,7 @@ Partial Public Class frmThermalProfiler
 
                 ' The new source is saved before initialising, because InitThermalSource is passed
                 ' the value read from the setting.
+                Dim myPreviousThermalSource As AnalysisEngine.ThermalSource_t = UserConfiguration.Singleton.ThermalSource
                 UserConfiguration.Singleton.ThermalSource = myThermalSourceDialog.ThermalSource
 
                 Try
@@ -541,6 +553,8 @@ Partial Public Class frmThermalProfiler
                     End If
 
                     ' An initialisation failure skips the driver check and the mode notice.
+                    UserConfiguration.Singleton.ThermalSource = myPreviousThermalSource
+                    myThermalSourceDialog.Dispose()
                     Exit Sub
 
                 End Try
@@ -552,6 +566,7 @@ Partial Public Class frmThermalProfiler
                 ' the driver message instead.
                 If Not DriverMgr.singleton.drivers_ready Then
                     MessageBox.Show("Temperature Controller Driver Failed: " & DriverMgr.singleton.drv_temperature_controller.msg)
+                    myThermalSourceDialog.Dispose()
                     Exit Sub
                 End If
 
@@ -587,6 +602,8 @@ Partial Public Class frmThermalProfiler
             End If
 
         End If
+
+        myThermalSourceDialog.Dispose()
 
     End Sub
 
