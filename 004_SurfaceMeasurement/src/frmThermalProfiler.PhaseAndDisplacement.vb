@@ -89,9 +89,9 @@ Partial Public Class frmThermalProfiler
             ' Only micrometers and milli-inches set the decimal places. Any other unit keeps
             ' whatever value the scene settings already held.
             Select Case zenvetraDisplacement.disp.unit.plural_name.ToLower
-                Case ApplicationZunits.MicroMeters.ToString
+                Case ApplicationZunits.MicroMeters.ToString.ToLower
                     Me.myOpenGL_SceneSettings.zDecimalPlaces = 0
-                Case ApplicationZunits.MilliInches.ToString
+                Case ApplicationZunits.mils.ToString
                     Me.myOpenGL_SceneSettings.zDecimalPlaces = 1
             End Select
 
@@ -102,12 +102,16 @@ Partial Public Class frmThermalProfiler
             Try
                 mySingleDisplacementRenderer.populate()
             Catch e As Exception
-
+                DisplacementDisplay.Visible = False
+                DisplacementNotAvailable.Visible = True
+                Exit Sub
             End Try
             Try
                 DisplacementDisplay.Image = AtalaImage.FromBitmap(CType(myOpenGL_Scene.render(845, 468), Bitmap))
             Catch ex As Exception
-
+                DisplacementDisplay.Visible = False
+                DisplacementNotAvailable.Visible = True
+                Exit Sub
             End Try
             DisplacementDisplay.Visible = True
             DisplacementNotAvailable.Visible = False
@@ -339,6 +343,7 @@ Partial Public Class frmThermalProfiler
         frm.Icon = Me.Icon
         frm.TopMost = True
         frm.ShowDialog()
+        CType(frm, IDisposable).Dispose()
     End Sub
     ''' <summary>
     ''' Shared, so it can be called without a form instance. The monitor receives the shared
@@ -394,6 +399,7 @@ Partial Public Class frmThermalProfiler
         If frm.ShowDialog = DialogResult.OK Then
             DriverMgr.singleton.drv_temperature_controller.global_properties.import(frm.PropertySet.Item(0))
         End If
+        frm.Dispose()
 
     End Sub
 
