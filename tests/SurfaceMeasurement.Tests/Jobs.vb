@@ -186,6 +186,13 @@ Public Class Jobs
     End Sub
 
     <Fact>
+    Public Sub FullFieldImage_AFailedSave_LiveViewGoesOn()
+        Dim file As String = IO.Path.Combine(Program.Temp, "no such folder", "fullfield.bmp")
+        Assert.Throws(Of TargetInvocationException)(Sub() Program.Invoke(Program.Camera, "SaveFullFieldImage", file))
+        Assert.True(DriverMgr.singleton.drv_camera.GrabbingContinuously)
+    End Sub
+
+    <Fact>
     Public Sub RoiKeys_MoveAndGrowTheRegionAndSaveIt()
         Dim camera As frmCamera = Program.Camera
         Dim roi As VelmeRel.dotAnnotateExtensions.RectangleAnnotation = CType(Program.Field(camera, "myRegionOfInterest"), VelmeRel.dotAnnotateExtensions.RectangleAnnotation)
@@ -324,6 +331,20 @@ Public Class Jobs
             frm.Close()
             DriverMgr.singleton.drv_camera.global_properties("SourceFile").set("")
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub RecentFiles_AnEntryRemovedStaysRemovedWhenTheSettingsAreLoaded()
+        Program.Main()
+        Dim config As UserConfiguration = UserConfiguration.Singleton
+        Dim recent As List(Of String) = config.RecentSimulatedCameraSourceFile
+        recent.Clear()
+        recent.AddRange({"first", "second"})
+        config.Save()
+        recent.RemoveAt(1)
+        config.Save()
+        config.Load(CStr(Program.Field(config, "mPreviousFile")))
+        Assert.Equal({"first"}, config.RecentSimulatedCameraSourceFile.ToArray)
     End Sub
 
     <Fact>
