@@ -1229,7 +1229,7 @@ Public Class frmImage
         If UndoMenuItem.Enabled = False Then Return
 
         ' Item Names hold their list index. Index k undoes k+1 steps, and each step pops the entry
-        ' at the end of Undos.
+        ' at the start of Undos, the newest.
         Dim MaxUndoLevel As Integer = UndoMenuItem.Name
 
         Dim CropRoi As RegionOfInterest = Nothing
@@ -1247,9 +1247,8 @@ Public Class frmImage
 
         For UndoIndex = 0 To MaxUndoLevel
 
-            ' Each pass reads the newest remaining description, because the undo manager pops from
-            ' the end.
-            UndoDescription = myUndoManager.Undos()(myUndoManager.Undos.Count - 1) 'Last undo.
+            ' Each pass reads the newest remaining description, the one the undo manager pops.
+            UndoDescription = myUndoManager.Undos()(0)
 
             If UndoDescription.ToLower.StartsWith("burn") Then
                 ' A burn baked mask shapes into the phase. Before the phase is restored, the
