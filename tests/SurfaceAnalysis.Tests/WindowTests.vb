@@ -407,6 +407,30 @@ Public Class WindowTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Undo_TakesTheNewestStepFirst()
+        Dim main As frmMain = Start()
+        Try
+            Dim image As frmImage = OpenSample(main)
+            Dim mask As MaskTool = Member(Of MaskTool)(image, "myMaskTool")
+            mask.AddMask(VelmeRel.Partitioning.RegionOfInterest.ShapeValue.Rectangular, New Rectangle(20, 20, 10, 10))
+            Dim crop As CropTool = Member(Of CropTool)(image, "myCropTool")
+            crop.InitializeSelection(New Rectangle(10, 5, 40, 30))
+            crop.ContextMenuStripItem.DropDownItems(1).PerformClick()
+            Click(image, "SmoothToolStripMenuItem_Click")
+            Dim undo As ToolStripMenuItem = Member(Of ToolStripMenuItem)(image, "UndoToolStripMenuItem")
+            undo.DropDownItems(0).PerformClick()
+            Assert.Equal(New Size(40, 30), PhaseOf(image).phase.size)
+            Assert.Equal(New PointF(10, 15), mask.Layer(0).Location)
+            Assert.Equal(0, crop.Layer.Count)
+            undo.DropDownItems(0).PerformClick()
+            Assert.Equal(New PointF(20, 20), mask.Layer(0).Location)
+            Assert.Equal(1, crop.Layer.Count)
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
     Private Shared Function PhaseBytes(ByVal image As frmImage) As Byte()
         Return CType(GetType(MatrixByte).GetField("data", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(PhaseOf(image).phase), Byte())
     End Function
