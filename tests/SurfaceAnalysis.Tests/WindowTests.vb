@@ -431,6 +431,24 @@ Public Class WindowTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Rotate_LeavesOnlyThePhaseViewUntilUndone()
+        Dim main As frmMain = Start()
+        Try
+            Dim image As frmImage = OpenSample(main)
+            Dim view As ToolStripMenuItem = Member(Of ToolStripMenuItem)(image, "ViewToolStripMenuItem")
+            Dim intensity As ToolStripMenuItem = view.DropDownItems.OfType(Of ToolStripMenuItem).First(Function(i) i.Text = "Intensity 2")
+            Member(Of ToolStripMenuItem)(image, "Rotate90CWToolStripMenuItem").PerformClick()
+            intensity.PerformClick()
+            Assert.Equal(frmImage.ViewValue.Phase, image.View)
+            Member(Of ToolStripMenuItem)(image, "UndoToolStripMenuItem").DropDownItems(0).PerformClick()
+            intensity.PerformClick()
+            Assert.Equal(frmImage.ViewValue.Intensity, image.View)
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
     Private Shared Function PhaseBytes(ByVal image As frmImage) As Byte()
         Return CType(GetType(MatrixByte).GetField("data", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(PhaseOf(image).phase), Byte())
     End Function
