@@ -449,6 +449,29 @@ Public Class WindowTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Close_CancellingTheSaveKeepsTheWindowOpen()
+        Dim main As frmMain = Start()
+        Try
+            OpenSample(main)
+            Member(Of ToolStripMenuItem)(main.MdiChildren.OfType(Of frmImage).Last, "DuplicateToolStripMenuItem").PerformClick()
+            Dim copy As frmImage = main.MdiChildren.OfType(Of frmImage).Last
+            Click(copy, "SmoothToolStripMenuItem_Click")
+            Dim captions As List(Of String) = WithDialogs(Sub() copy.Close(),
+                                                          Sub(f)
+                                                              If f.Text = "Close Window" Then
+                                                                  f.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Yes").PerformClick()
+                                                              Else
+                                                                  CType(f.CancelButton, Button).PerformClick()
+                                                              End If
+                                                          End Sub)
+            Assert.Equal({"Close Window", "Save Phase"}, captions)
+            Assert.False(copy.IsDisposed)
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
     Private Shared Function PhaseBytes(ByVal image As frmImage) As Byte()
         Return CType(GetType(MatrixByte).GetField("data", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(PhaseOf(image).phase), Byte())
     End Function
