@@ -472,6 +472,23 @@ Public Class WindowTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ChordTool_PlotSetShowsAFailedAnalysis()
+        Dim main As frmMain = Start()
+        Try
+            Dim image As frmImage = OpenSample(main)
+            Dim mask As MaskTool = Member(Of MaskTool)(image, "myMaskTool")
+            mask.AddMask(VelmeRel.Partitioning.RegionOfInterest.ShapeValue.Rectangular, New Rectangle(0, 0, 80, 59))
+            mask.AddMask(VelmeRel.Partitioning.RegionOfInterest.ShapeValue.Rectangular, New Rectangle(1, 59, 79, 1))
+            Dim chords As ChordTool = Member(Of ChordTool)(image, "myChordTool")
+            Dim add As ToolStripMenuItem = CType(chords.ContextMenuStripItem.DropDownItems(0), ToolStripMenuItem)
+            add.DropDownItems.OfType(Of ToolStripMenuItem).First(Function(i) i.Text = "Custom").PerformClick()
+            Assert.Equal({"Error"}, WithDialogs(Sub() chords.ContextMenuStripItem.DropDownItems.OfType(Of ToolStripMenuItem).First(Function(i) i.Text = "Plot Set").PerformClick()))
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
     Private Shared Function PhaseBytes(ByVal image As frmImage) As Byte()
         Return CType(GetType(MatrixByte).GetField("data", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(PhaseOf(image).phase), Byte())
     End Function
