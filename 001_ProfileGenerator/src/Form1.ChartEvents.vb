@@ -587,7 +587,7 @@ Partial Public Class Form1
         If retval = Windows.Forms.DialogResult.OK Then
             Dim filename As String = TheDialog.FileName
             ' The extension check is case-sensitive, so a name ending in ".ZENVETRA_PROFILE" is
-            ' rejected. Both Retry and Cancel leave without saving.
+            ' rejected. Retry opens the dialog again, and Cancel leaves without saving.
             If filename.EndsWith(".zenvetra_profile") = False Then    'bad filename, punt
                 Select Case MessageBox.Show("The file cannot be saved." & vbCr & _
                                 "Invalid filename specified.", _
@@ -595,6 +595,7 @@ Partial Public Class Form1
                                 MessageBoxButtons.RetryCancel, _
                                 MessageBoxIcon.Error)
                     Case Windows.Forms.DialogResult.Retry
+                        LaunchSaveAsDialog()
                         Exit Sub
                     Case Windows.Forms.DialogResult.Cancel
                         Exit Sub
