@@ -240,6 +240,7 @@ Public Class Form1Tests
     <Theory>
     <InlineData("RampFor", 50, 2, "50,125")>
     <InlineData("RampToWithRate", 85, 7, "9,85")>
+    <InlineData("RampToWithRate", 5, 5, "4,5")>
     <InlineData("RampToWithSteps", 100, 60, "60,100")>
     <InlineData("Soak", 60, 0, "60,25")>
     <InlineData("EndNext", 40, 50, "40,50")>
