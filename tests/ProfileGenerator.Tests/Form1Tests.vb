@@ -374,6 +374,23 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub EditingAnActionOnASoakKeepsItsStep()
+        Using form As Form1 = Open()
+            AddSegment(form, "Soak", 30, 0)
+            AddActionAtStep(form, Form1.ProfileTool.BlowerOn, 10)
+            Run(form, "ZedGraphControl1_MouseDownEvent", Chart(form), MouseAt(form, MouseButtons.Right, 10, 25))
+            Member(Of ContextMenuStrip)(form, "ctxmnuPoint").Close()
+            WithDialog(Sub() Run(form, "tsmiPointEdit_Click", Member(Of ToolStripMenuItem)(form, "tsmiPointEdit"), EventArgs.Empty),
+                       Sub(dialog)
+                           ' Leaving the temperature box, as tabbing through it does.
+                           Run(dialog, "nudStepTemperature_Leave", Nud(dialog, "nudStepTemperature"), EventArgs.Empty)
+                           Member(Of Button)(dialog, "OK_Button").PerformClick()
+                       End Sub)
+            Assert.Equal({"10,25"}, Points(Curve(form, Form1.ProfileTool.BlowerOn)))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DraggingMovesPointsAndKeepsActionsOnTheProfile()
         Using form As Form1 = Open()
             AddSegment(form, "RampFor", 50, 2)
