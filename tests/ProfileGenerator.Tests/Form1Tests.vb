@@ -282,6 +282,16 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub WorkspaceSizePastMaximumStaysWithinIt()
+        Using form As Form1 = Open()
+            Click(form, "nudWorkspaceSize_Enter")
+            Nud(form, "nudWorkspaceSize").Value = 99999
+            Click(form, "nudWorkspaceSize_Leave")
+            Assert.Equal(99990D, Nud(form, "nudWorkspaceSize").Value)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AddActionAtStepRefusesOccupiedStep()
         Using form As Form1 = Open()
             Assert.Equal("Add Action Error", AddActionAtStep(form, Form1.ProfileTool.Acquisition, 0))
