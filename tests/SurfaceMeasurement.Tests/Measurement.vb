@@ -129,6 +129,30 @@ Public Class Measurement
         End Try
     End Sub
 
+    ''' <summary>A compensation entered wider than the grating is held to the grating's ruled width.</summary>
+    <Fact>
+    Public Sub EditGrating_CompensationAreaStaysOnTheGrating()
+        Dim camera As frmCamera = Program.Camera
+        Dim edit As Action(Of String, Decimal) =
+            Sub(width, constant) Program.WithDialogs(Sub() Program.Invoke(camera, "EditGratingToolStripMenuItem_Click", camera, EventArgs.Empty),
+                                                     Sub(dlg)
+                                                         ' The entry's range message is left to be closed.
+                                                         If TypeOf dlg IsNot frmEditGrating Then Return
+                                                         CType(Program.Field(dlg, "advnudWidth"), NumericUpDown).Text = width
+                                                         CType(Program.Field(dlg, "advnudConstantCoefficient"), NumericUpDown).Value = constant
+                                                         CType(Program.Field(dlg, "OK_Button"), Button).PerformClick()
+                                                     End Sub)
+        Try
+            edit("20", 1)
+            Dim grating As Grating = CType(Program.Field(camera, "myGrating"), Grating)
+            Dim area As RectangleF = grating.CompensationArea.val_as(units.length.inch)
+            Assert.Equal(0.0F, area.Left)
+            Assert.Equal(grating.Size.val_as(units.length.inch).Width, area.Width)
+        Finally
+            edit("1", 0)
+        End Try
+    End Sub
+
     ''' <summary>A surface of one row with the given heights (NaN masked).</summary>
     Private Shared Function Row(ByVal ParamArray heights() As Single) As Displacement
         Dim d As New Displacement(heights.Length, 1)
