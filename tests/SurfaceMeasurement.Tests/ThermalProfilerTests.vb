@@ -129,6 +129,30 @@ Public Class ThermalProfilerTests
         Assert.True(charted.All(Function(n) n >= 3))
     End Sub
 
+    ''' <summary>Opening the profiler keeps the sample profile as the user edited it, and a step with two actions keeps its setpoint in its column.</summary>
+    <Fact>
+    Public Sub Opening_KeepsTheEditedSample_TwoActionStepKeepsItsColumns()
+        Program.Main()
+        Assert.True(Program.Pump(30000, Function() AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE))
+        Dim sample As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "Velmerel", "Thermal Profiler", "Profiles", "Sample.zenvetra_profile")
+        IO.Directory.CreateDirectory(Path.GetDirectoryName(sample))
+        Dim profile As New InputProfile(EditorProfile())
+        profile.InputZoneProfiles(0).Actions.Add(New InputProfileAction(2, InputProfileAction.ActionValue.BlowerOn))
+        profile.Save(sample)
+        Dim edited() As Byte = File.ReadAllBytes(sample)
+        UserConfiguration.Singleton.RecentProfile = New List(Of String) From {sample}
+        Program.WithDialogs(Sub()
+            Dim profiler As New frmThermalProfiler
+            Try
+                Assert.Equal(edited, File.ReadAllBytes(sample))
+                Dim row As ListViewItem = CType(Program.Field(profiler, "lstTable"), ListView).Items(2)
+                Assert.Equal({"", "45"}, {row.SubItems(3).Text, row.SubItems(4).Text})
+            Finally
+                Close(profiler)
+            End Try
+        End Sub)
+    End Sub
+
 End Class
 
 <Collection("Program")>
