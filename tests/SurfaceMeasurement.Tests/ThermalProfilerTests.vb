@@ -153,6 +153,28 @@ Public Class ThermalProfilerTests
         End Sub)
     End Sub
 
+    ''' <summary>A recent camera source file that is gone when chosen leaves both lists, the last one too.</summary>
+    <Fact>
+    Public Sub SimulationSettings_ChoosingTheLastRecentFileWhenGoneDropsIt()
+        Program.Main()
+        Dim gone As String = Path.Combine(Program.Temp, "gone.zenvetra_phase")
+        File.WriteAllText(gone, "")
+        Dim recent As List(Of String) = UserConfiguration.Singleton.RecentSimulatedCameraSourceFile
+        recent.Clear()
+        recent.Add(gone)
+        Dim frm As New frmSimulationSettings(False)
+        Try
+            frm.Show()
+            File.Delete(gone)
+            Dim box As ComboBox = CType(Program.Field(frm, "cmbCameraSourceFile"), ComboBox)
+            Program.WithDialogs(Sub() box.SelectedIndex = 0)
+            Assert.Empty(recent)
+            Assert.Equal(0, box.Items.Count)
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
 End Class
 
 <Collection("Program")>
