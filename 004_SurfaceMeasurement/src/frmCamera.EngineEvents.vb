@@ -106,12 +106,12 @@ Partial Public Class frmCamera
     aLstDisplacement.Add(zenvetraDisplacement)
     frmVTK.Data = aLstDisplacement
     frmVTK.zUnit = zenvetraDisplacement.disp.unit
-    ' The unit's lowercased plural name is matched against the enum member names. Only mils (0
-    ' places) and um (1 place) set decimal places; any other unit keeps the display's default.
+    ' The unit's lowercased plural name is matched against the lowercased enum member names. Only
+    ' mils (0 places) and micrometers (1 place) set decimal places; any other unit keeps the display's default.
     Select Case zenvetraDisplacement.disp.unit.plural_name.ToLower
-      Case ApplicationZunits.mil.ToString
+      Case ApplicationZunits.mils.ToString
         frmVTK.zDecimalPlaces = 0
-      Case ApplicationZunits.um.ToString
+      Case ApplicationZunits.MicroMeters.ToString.ToLower
         frmVTK.zDecimalPlaces = 1
     End Select
     frmVTK.MdiParent = Me.MdiParent
