@@ -196,6 +196,27 @@ Public Class BatchTests
     End Sub
 
     <Fact>
+    Public Sub GenerateOutput_SavesSurfaceDataOnlyWithAFixedScale()
+        Dim main As frmMain = Nothing
+        Dim batch As frmBatchProcessing = Open(main)
+        Try
+            Dim folder As String = PhaseFolder()
+            Analyze(batch, folder)
+            For Each page As TabPage In Member(Of TabControl)(batch, "TabControl2").TabPages
+                Dim setup As frmBatchOutput = CType(page.Controls(0), frmBatchOutput)
+                If setup.OutputType = Output.OutputTypeValue.Surface Then
+                    Member(Of ComboBox)(setup, "cmbSaveAction").SelectedItem = "DataOnly"
+                    Member(Of CheckBox)(setup, "chkFixedZScale").Checked = True
+                End If
+            Next
+            WithDialogs(Sub() Click(batch, "GenerateOutputToolStripMenuItem_Click"))
+            Assert.True(IO.File.Exists(IO.Path.Combine(folder, "part3_3D.dat")))
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub OpenPhaseFromTheTable_OpensItInAnImageWindow()
         Dim main As frmMain = Nothing
         Dim batch As frmBatchProcessing = Open(main)
