@@ -75,6 +75,16 @@ Public Class AnalysisRuleTests
     End Sub
 
     <Fact>
+    Public Sub GaugeResultsText_PutsTheResultAfterROCOnItsOwnLine()
+        Const R As Double = 100000
+        Dim cap As Displacement = Surface(40, 30, Function(x, y) Math.Sqrt(R * R - ((x - 20) * 10) ^ 2 - ((y - 15) * 10) ^ 2) - R)
+        Dim results As List(Of GaugeValue) = Utility.CalculateSurfaceGauges(cap, New List(Of String) From {"ROC", "Max"})
+        Dim lines() As String = Utility.GaugeResultsToString(results, Orientation.Vertical).Split(CChar(vbLf))
+        Assert.Equal(2, lines.Length)
+        Assert.StartsWith("Max = ", lines(1))
+    End Sub
+
+    <Fact>
     Public Sub SurfaceGauges_CoplanarityIgnoresTiltWhileMinAndMaxDoNot()
         Dim bump As Func(Of Double, Double, Double) = Function(x, y) Tilted(x, y) + If(x = 20 AndAlso y = 15, 2, 0)
         Dim d As Displacement = Surface(40, 30, bump)
