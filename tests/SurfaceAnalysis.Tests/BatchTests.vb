@@ -301,17 +301,21 @@ Public Class BatchTests
         Dim batch As frmBatchProcessing = Open(main)
         Dim rotation As ComboBox = Member(Of ComboBox)(batch, "cmbRotation")
         Dim smooth As CheckBox = Member(Of CheckBox)(batch, "chkSmoothPhase")
+        Dim zUnits As ComboBox = Member(Of ComboBox)(batch, "cmbZUnits")
         Dim preferred = UserConfiguration.Singleton.Rotation
         Try
             rotation.SelectedItem = "FourPoint"
             smooth.Checked = True
+            zUnits.SelectedItem = VelmeRel.Utility.units.length.micron.ToString
             Click(batch, "SaveSettingsToolStripMenuItem_Click")
             rotation.SelectedItem = "None"
             smooth.Checked = False
+            zUnits.SelectedItem = VelmeRel.Utility.units.length.mil.ToString
             UserConfiguration.Singleton.Load(Globals.Singleton.UserConfigurationFilename)
             Click(batch, "LoadSettingsToolStripMenuItem_Click")
             Assert.Equal("FourPoint", rotation.SelectedItem)
             Assert.True(smooth.Checked)
+            Assert.Equal(VelmeRel.Utility.units.length.micron.ToString, zUnits.SelectedItem)
             UserConfiguration.Singleton.Rotation = VelmeRel.Utility.Misc.AvailableRotation.LSF_High0
             Click(batch, "SetFromPreferencesToolStripMenuItem_Click")
             Assert.Equal("LSF High0", rotation.SelectedItem)
