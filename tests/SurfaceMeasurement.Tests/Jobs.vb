@@ -447,6 +447,8 @@ Public Class Jobs
         fill.PerformClick()
         Assert.Null(roi.Brush)
         Assert.NotNull(roi.Pen)
+        ' The window starts with the region filled; the next tests find it so again.
+        fill.PerformClick()
     End Sub
 
     <Fact>
