@@ -240,6 +240,7 @@ Public Class Form1Tests
     <Theory>
     <InlineData("RampFor", 50, 2, "50,125")>
     <InlineData("RampToWithRate", 85, 7, "9,85")>
+    <InlineData("RampToWithRate", 5, 5, "4,5")>
     <InlineData("RampToWithSteps", 100, 60, "60,100")>
     <InlineData("Soak", 60, 0, "60,25")>
     <InlineData("EndNext", 40, 50, "40,50")>
@@ -277,6 +278,16 @@ Public Class Form1Tests
             Click(form, "nudWorkspaceSize_Leave")
             Assert.Equal(270D, Nud(form, "nudWorkspaceSize").Value)
             Assert.Equal(270, Chart(form).ScrollMaxX)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WorkspaceSizePastMaximumStaysWithinIt()
+        Using form As Form1 = Open()
+            Click(form, "nudWorkspaceSize_Enter")
+            Nud(form, "nudWorkspaceSize").Value = 99999
+            Click(form, "nudWorkspaceSize_Leave")
+            Assert.Equal(99990D, Nud(form, "nudWorkspaceSize").Value)
         End Using
     End Sub
 
@@ -369,6 +380,23 @@ Public Class Form1Tests
                        End Sub)
             Assert.Equal(0, Curve(form, Form1.ProfileTool.BlowerOn).NPts)
             Assert.Equal({"10,45"}, Points(Curve(form, Form1.ProfileTool.Acquisition)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EditingAnActionOnASoakKeepsItsStep()
+        Using form As Form1 = Open()
+            AddSegment(form, "Soak", 30, 0)
+            AddActionAtStep(form, Form1.ProfileTool.BlowerOn, 10)
+            Run(form, "ZedGraphControl1_MouseDownEvent", Chart(form), MouseAt(form, MouseButtons.Right, 10, 25))
+            Member(Of ContextMenuStrip)(form, "ctxmnuPoint").Close()
+            WithDialog(Sub() Run(form, "tsmiPointEdit_Click", Member(Of ToolStripMenuItem)(form, "tsmiPointEdit"), EventArgs.Empty),
+                       Sub(dialog)
+                           ' Leaving the temperature box, as tabbing through it does.
+                           Run(dialog, "nudStepTemperature_Leave", Nud(dialog, "nudStepTemperature"), EventArgs.Empty)
+                           Member(Of Button)(dialog, "OK_Button").PerformClick()
+                       End Sub)
+            Assert.Equal({"10,25"}, Points(Curve(form, Form1.ProfileTool.BlowerOn)))
         End Using
     End Sub
 

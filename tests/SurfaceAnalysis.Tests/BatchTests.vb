@@ -196,6 +196,27 @@ Public Class BatchTests
     End Sub
 
     <Fact>
+    Public Sub GenerateOutput_SavesSurfaceDataOnlyWithAFixedScale()
+        Dim main As frmMain = Nothing
+        Dim batch As frmBatchProcessing = Open(main)
+        Try
+            Dim folder As String = PhaseFolder()
+            Analyze(batch, folder)
+            For Each page As TabPage In Member(Of TabControl)(batch, "TabControl2").TabPages
+                Dim setup As frmBatchOutput = CType(page.Controls(0), frmBatchOutput)
+                If setup.OutputType = Output.OutputTypeValue.Surface Then
+                    Member(Of ComboBox)(setup, "cmbSaveAction").SelectedItem = "DataOnly"
+                    Member(Of CheckBox)(setup, "chkFixedZScale").Checked = True
+                End If
+            Next
+            WithDialogs(Sub() Click(batch, "GenerateOutputToolStripMenuItem_Click"))
+            Assert.True(IO.File.Exists(IO.Path.Combine(folder, "part3_3D.dat")))
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub OpenPhaseFromTheTable_OpensItInAnImageWindow()
         Dim main As frmMain = Nothing
         Dim batch As frmBatchProcessing = Open(main)
@@ -280,17 +301,21 @@ Public Class BatchTests
         Dim batch As frmBatchProcessing = Open(main)
         Dim rotation As ComboBox = Member(Of ComboBox)(batch, "cmbRotation")
         Dim smooth As CheckBox = Member(Of CheckBox)(batch, "chkSmoothPhase")
+        Dim zUnits As ComboBox = Member(Of ComboBox)(batch, "cmbZUnits")
         Dim preferred = UserConfiguration.Singleton.Rotation
         Try
             rotation.SelectedItem = "FourPoint"
             smooth.Checked = True
+            zUnits.SelectedItem = VelmeRel.Utility.units.length.micron.ToString
             Click(batch, "SaveSettingsToolStripMenuItem_Click")
             rotation.SelectedItem = "None"
             smooth.Checked = False
+            zUnits.SelectedItem = VelmeRel.Utility.units.length.mil.ToString
             UserConfiguration.Singleton.Load(Globals.Singleton.UserConfigurationFilename)
             Click(batch, "LoadSettingsToolStripMenuItem_Click")
             Assert.Equal("FourPoint", rotation.SelectedItem)
             Assert.True(smooth.Checked)
+            Assert.Equal(VelmeRel.Utility.units.length.micron.ToString, zUnits.SelectedItem)
             UserConfiguration.Singleton.Rotation = VelmeRel.Utility.Misc.AvailableRotation.LSF_High0
             Click(batch, "SetFromPreferencesToolStripMenuItem_Click")
             Assert.Equal("LSF High0", rotation.SelectedItem)

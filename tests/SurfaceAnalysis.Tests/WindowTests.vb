@@ -407,6 +407,88 @@ Public Class WindowTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Undo_TakesTheNewestStepFirst()
+        Dim main As frmMain = Start()
+        Try
+            Dim image As frmImage = OpenSample(main)
+            Dim mask As MaskTool = Member(Of MaskTool)(image, "myMaskTool")
+            mask.AddMask(VelmeRel.Partitioning.RegionOfInterest.ShapeValue.Rectangular, New Rectangle(20, 20, 10, 10))
+            Dim crop As CropTool = Member(Of CropTool)(image, "myCropTool")
+            crop.InitializeSelection(New Rectangle(10, 5, 40, 30))
+            crop.ContextMenuStripItem.DropDownItems(1).PerformClick()
+            Click(image, "SmoothToolStripMenuItem_Click")
+            Dim undo As ToolStripMenuItem = Member(Of ToolStripMenuItem)(image, "UndoToolStripMenuItem")
+            undo.DropDownItems(0).PerformClick()
+            Assert.Equal(New Size(40, 30), PhaseOf(image).phase.size)
+            Assert.Equal(New PointF(10, 15), mask.Layer(0).Location)
+            Assert.Equal(0, crop.Layer.Count)
+            undo.DropDownItems(0).PerformClick()
+            Assert.Equal(New PointF(20, 20), mask.Layer(0).Location)
+            Assert.Equal(1, crop.Layer.Count)
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Rotate_LeavesOnlyThePhaseViewUntilUndone()
+        Dim main As frmMain = Start()
+        Try
+            Dim image As frmImage = OpenSample(main)
+            Dim view As ToolStripMenuItem = Member(Of ToolStripMenuItem)(image, "ViewToolStripMenuItem")
+            Dim intensity As ToolStripMenuItem = view.DropDownItems.OfType(Of ToolStripMenuItem).First(Function(i) i.Text = "Intensity 2")
+            Member(Of ToolStripMenuItem)(image, "Rotate90CWToolStripMenuItem").PerformClick()
+            intensity.PerformClick()
+            Assert.Equal(frmImage.ViewValue.Phase, image.View)
+            Member(Of ToolStripMenuItem)(image, "UndoToolStripMenuItem").DropDownItems(0).PerformClick()
+            intensity.PerformClick()
+            Assert.Equal(frmImage.ViewValue.Intensity, image.View)
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Close_CancellingTheSaveKeepsTheWindowOpen()
+        Dim main As frmMain = Start()
+        Try
+            OpenSample(main)
+            Member(Of ToolStripMenuItem)(main.MdiChildren.OfType(Of frmImage).Last, "DuplicateToolStripMenuItem").PerformClick()
+            Dim copy As frmImage = main.MdiChildren.OfType(Of frmImage).Last
+            Click(copy, "SmoothToolStripMenuItem_Click")
+            Dim captions As List(Of String) = WithDialogs(Sub() copy.Close(),
+                                                          Sub(f)
+                                                              If f.Text = "Close Window" Then
+                                                                  f.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Yes").PerformClick()
+                                                              Else
+                                                                  CType(f.CancelButton, Button).PerformClick()
+                                                              End If
+                                                          End Sub)
+            Assert.Equal({"Close Window", "Save Phase"}, captions)
+            Assert.False(copy.IsDisposed)
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ChordTool_PlotSetShowsAFailedAnalysis()
+        Dim main As frmMain = Start()
+        Try
+            Dim image As frmImage = OpenSample(main)
+            Dim mask As MaskTool = Member(Of MaskTool)(image, "myMaskTool")
+            mask.AddMask(VelmeRel.Partitioning.RegionOfInterest.ShapeValue.Rectangular, New Rectangle(0, 0, 80, 59))
+            mask.AddMask(VelmeRel.Partitioning.RegionOfInterest.ShapeValue.Rectangular, New Rectangle(1, 59, 79, 1))
+            Dim chords As ChordTool = Member(Of ChordTool)(image, "myChordTool")
+            Dim add As ToolStripMenuItem = CType(chords.ContextMenuStripItem.DropDownItems(0), ToolStripMenuItem)
+            add.DropDownItems.OfType(Of ToolStripMenuItem).First(Function(i) i.Text = "Custom").PerformClick()
+            Assert.Equal({"Error"}, WithDialogs(Sub() chords.ContextMenuStripItem.DropDownItems.OfType(Of ToolStripMenuItem).First(Function(i) i.Text = "Plot Set").PerformClick()))
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
     Private Shared Function PhaseBytes(ByVal image As frmImage) As Byte()
         Return CType(GetType(MatrixByte).GetField("data", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(PhaseOf(image).phase), Byte())
     End Function

@@ -129,6 +129,52 @@ Public Class ThermalProfilerTests
         Assert.True(charted.All(Function(n) n >= 3))
     End Sub
 
+    ''' <summary>Opening the profiler keeps the sample profile as the user edited it, and a step with two actions keeps its setpoint in its column.</summary>
+    <Fact>
+    Public Sub Opening_KeepsTheEditedSample_TwoActionStepKeepsItsColumns()
+        Program.Main()
+        Assert.True(Program.Pump(30000, Function() AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE))
+        Dim sample As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "Velmerel", "Thermal Profiler", "Profiles", "Sample.zenvetra_profile")
+        IO.Directory.CreateDirectory(Path.GetDirectoryName(sample))
+        Dim profile As New InputProfile(EditorProfile())
+        profile.InputZoneProfiles(0).Actions.Add(New InputProfileAction(2, InputProfileAction.ActionValue.BlowerOn))
+        profile.Save(sample)
+        Dim edited() As Byte = File.ReadAllBytes(sample)
+        UserConfiguration.Singleton.RecentProfile = New List(Of String) From {sample}
+        Program.WithDialogs(Sub()
+            Dim profiler As New frmThermalProfiler
+            Try
+                Assert.Equal(edited, File.ReadAllBytes(sample))
+                Dim row As ListViewItem = CType(Program.Field(profiler, "lstTable"), ListView).Items(2)
+                Assert.Equal({"", "45"}, {row.SubItems(3).Text, row.SubItems(4).Text})
+            Finally
+                Close(profiler)
+            End Try
+        End Sub)
+    End Sub
+
+    ''' <summary>A recent camera source file that is gone when chosen leaves both lists, the last one too.</summary>
+    <Fact>
+    Public Sub SimulationSettings_ChoosingTheLastRecentFileWhenGoneDropsIt()
+        Program.Main()
+        Dim gone As String = Path.Combine(Program.Temp, "gone.zenvetra_phase")
+        File.WriteAllText(gone, "")
+        Dim recent As List(Of String) = UserConfiguration.Singleton.RecentSimulatedCameraSourceFile
+        recent.Clear()
+        recent.Add(gone)
+        Dim frm As New frmSimulationSettings(False)
+        Try
+            frm.Show()
+            File.Delete(gone)
+            Dim box As ComboBox = CType(Program.Field(frm, "cmbCameraSourceFile"), ComboBox)
+            Program.WithDialogs(Sub() box.SelectedIndex = 0)
+            Assert.Empty(recent)
+            Assert.Equal(0, box.Items.Count)
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
 End Class
 
 <Collection("Program")>
