@@ -339,8 +339,6 @@ Partial Public Class frmCamera
 
                   zenvetra_sim.phase.reference_id = zenvetra_sim.phase.reference_id + zenvetra_sim.reference.id
 
-                  zenvetra_sim.reference = zenvetra_sim.reference
-
                   zenvetra_sim.disp.subtract(zenvetra_sim.reference)
 
                   Dim wrap_filter As New LSFRotate
