@@ -104,7 +104,7 @@ Public Class frmMotionControl
         mTimer.Interval = 250 'milliseconds
 
         mPositionUnit = VelmeRel.Utility.units.length.mil
-        lblPosition.Text = "Position (" & DirectCast(mPositionUnit, units.unit).plural_name.ToLower & ")"
+        lblPosition.Text = "Position (" & mPositionUnit.plural_name.ToLower & ")"
 
         AddHandler EventMgr.singleton().ENGINE_STATE_CHANGED, AddressOf Engine_ENGINE_STATE_CHANGED
         AddHandler EventMgr.singleton().FAILURE, AddressOf Engine_FAILURE
@@ -288,7 +288,7 @@ Public Class frmMotionControl
         End Get
         Set(ByVal value As VelmeRel.Utility.units.length)
             mPositionUnit = value
-            lblPosition.Text = "Position (" & DirectCast(mPositionUnit, units.unit).plural_name.ToLower & ")"
+            lblPosition.Text = "Position (" & mPositionUnit.plural_name.ToLower & ")"
             UpdateLabel()
         End Set
     End Property
