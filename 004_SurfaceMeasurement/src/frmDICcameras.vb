@@ -380,7 +380,7 @@ Public Class frmDICcameras
         MyBase.WndProc(m)
     End Sub
 
-    Private Sub frmCamera_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub frmDICcameras_Activated(sender As Object, e As EventArgs) Handles Me.Activated
 
         ' A maximized state is undone and both views are recentred, the same way as when
         ' shrink-to-fit is turned off.
