@@ -34,10 +34,10 @@ Partial Public Class frmThermalProfiler
         Dim myProperty As property_item
 
         myProperty = New property_item("Minimum", _
-                                       CStr(((CInt(myMinimumMaximumIndices.X) * _
+                                       (myMinimumMaximumIndices.X * _
                                                UserConfiguration.Singleton.TimePerProfileStep.val_as(units.time.second)).ToString("F0") & _
                                                ", " & _
-                                               myInputProfileSteps(CInt(myMinimumMaximumIndices.X)).Setpoints(0).val_as(units.temperature.celsius).ToString("F0"))))
+                                               myInputProfileSteps(myMinimumMaximumIndices.X).Setpoints(0).val_as(units.temperature.celsius).ToString("F0"))
 
         myProperty.gui_category = "Extrema"
         myProperty.gui_readonly = True
@@ -45,9 +45,9 @@ Partial Public Class frmThermalProfiler
         myInputProps.add(myProperty)
 
         myProperty = New property_item("Maximum", _
-                                       CStr(CSng(myMinimumMaximumIndices.Y * UserConfiguration.Singleton.TimePerProfileStep.val_as(units.time.second)).ToString("F0") & _
+                                       (myMinimumMaximumIndices.Y * UserConfiguration.Singleton.TimePerProfileStep.val_as(units.time.second)).ToString("F0") & _
                                                ", " & _
-                                               myInputProfileSteps(myMinimumMaximumIndices.Y).Setpoints(0).val_as(units.temperature.celsius).ToString("F0")))
+                                               myInputProfileSteps(myMinimumMaximumIndices.Y).Setpoints(0).val_as(units.temperature.celsius).ToString("F0"))
 
         myProperty.gui_category = "Extrema"
         myProperty.gui_readonly = True
@@ -77,9 +77,9 @@ Partial Public Class frmThermalProfiler
             For Each myIndex As Integer In myBlowerAndExhaustOnIndices
                 myInputProfileStep = myInputProfileSteps(myIndex)
                 myProperty = New property_item("BlowerAndExhaustOn " & j.ToString("D3"), _
-                                               CStr(CSng(myIndex * UserConfiguration.Singleton.TimePerProfileStep.val_as(units.time.second)).ToString("F0") & _
+                                               (myIndex * UserConfiguration.Singleton.TimePerProfileStep.val_as(units.time.second)).ToString("F0") & _
                                                ", " & _
-                                               myInputProfileStep.Setpoints(0).val_as(units.temperature.celsius).ToString("F0")))
+                                               myInputProfileStep.Setpoints(0).val_as(units.temperature.celsius).ToString("F0"))
                 myProperty.gui_category = "BlowerAndExhaustOn (" & myBlowerAndExhaustOnIndices.Count.ToString & ")"
                 myProperty.gui_readonly = True
                 myInputProps.add(myProperty)
@@ -103,9 +103,9 @@ Partial Public Class frmThermalProfiler
             For Each myIndex As Integer In myBlowerAndExhaustOffIndices
                 myInputProfileStep = myInputProfileSteps(myIndex)
                 myProperty = New property_item("BlowerAndExhaustOff " & j.ToString("D3"), _
-                                               CStr(CSng(myIndex * UserConfiguration.Singleton.TimePerProfileStep.val_as(units.time.second)).ToString("F0") & _
+                                               (myIndex * UserConfiguration.Singleton.TimePerProfileStep.val_as(units.time.second)).ToString("F0") & _
                                                ", " & _
-                                               myInputProfileStep.Setpoints(0).val_as(units.temperature.celsius).ToString("F0")))
+                                               myInputProfileStep.Setpoints(0).val_as(units.temperature.celsius).ToString("F0"))
                 myProperty.gui_category = "BlowerAndExhaustOff (" & myBlowerAndExhaustOffIndices.Count.ToString & ")"
                 myProperty.gui_readonly = True
                 myInputProps.add(myProperty)
@@ -151,9 +151,9 @@ Partial Public Class frmThermalProfiler
 
                     myInputProfileStep = myInputProfileSteps(myStepIndex)
                     myProperty = New property_item(myAction.ToString & " " & j.ToString("D3"), _
-                                                   CStr(CSng(myStepIndex * UserConfiguration.Singleton.TimePerProfileStep.val_as(units.time.second)).ToString("F0") & _
+                                                   (myStepIndex * UserConfiguration.Singleton.TimePerProfileStep.val_as(units.time.second)).ToString("F0") & _
                                                    ", " & _
-                                                   myInputProfileStep.Setpoints(0).val_as(units.temperature.celsius).ToString("F0")))
+                                                   myInputProfileStep.Setpoints(0).val_as(units.temperature.celsius).ToString("F0"))
                     ' The category text is built on every entry, and myBlowerIndexCount is set
                     ' before the first entry that is added, so all entries in a category carry the
                     ' same count.
@@ -176,9 +176,9 @@ Partial Public Class frmThermalProfiler
 
             'Summary ... extrema
             myProperty = New property_item("Minimum", _
-                                           CStr(CSng(myOutputProfile.MinimumSetpointTemperature(0).Time.val_as(units.time.second)).ToString("F0") & _
+                                           myOutputProfile.MinimumSetpointTemperature(0).Time.val_as(units.time.second).ToString("F0") & _
                                                    ", " & _
-                                                   myOutputProfile.MinimumSetpointTemperature(0).Temperature.val_as(units.temperature.celsius).ToString("F0")))
+                                                   myOutputProfile.MinimumSetpointTemperature(0).Temperature.val_as(units.temperature.celsius).ToString("F0"))
 
             myProperty.gui_category = "Setpoint"
             myProperty.gui_readonly = True
@@ -186,9 +186,9 @@ Partial Public Class frmThermalProfiler
             myOutputProps.add(myProperty)
 
             myProperty = New property_item("Maximum", _
-                                           CStr(CSng(myOutputProfile.MaximumSetpointTemperature(0).Time.val_as(units.time.second)).ToString("F0") & _
+                                           myOutputProfile.MaximumSetpointTemperature(0).Time.val_as(units.time.second).ToString("F0") & _
                                                    ", " & _
-                                                   myOutputProfile.MaximumSetpointTemperature(0).Temperature.val_as(units.temperature.celsius).ToString("F0")))
+                                                   myOutputProfile.MaximumSetpointTemperature(0).Temperature.val_as(units.temperature.celsius).ToString("F0"))
 
             myProperty.gui_category = "Setpoint"
             myProperty.gui_readonly = True
@@ -218,9 +218,9 @@ Partial Public Class frmThermalProfiler
                 j = 0
                 For Each myPoint As OutputProfilePoint In myOutputBlowerAndExhaustOnIndices
                     myProperty = New property_item("BlowerAndExhaustOn " & j.ToString("D3"), _
-                                                   CStr(CSng(myPoint.Time.val_as(units.time.second)).ToString("F0") & _
+                                                   myPoint.Time.val_as(units.time.second).ToString("F0") & _
                                                        ", " & _
-                                                       myPoint.Temperature.val_as(units.temperature.celsius).ToString("F0")))
+                                                       myPoint.Temperature.val_as(units.temperature.celsius).ToString("F0"))
                     myProperty.gui_category = "BlowerAndExhaustOn (" & myOutputBlowerAndExhaustOnIndices.Count.ToString & ")"
                     myProperty.gui_readonly = True
                     myOutputProps.add(myProperty)
@@ -243,9 +243,9 @@ Partial Public Class frmThermalProfiler
                 j = 0
                 For Each myPoint As OutputProfilePoint In myOutputBlowerAndExhaustOffIndices
                     myProperty = New property_item("BlowerAndExhaustOff " & j.ToString("D3"), _
-                                                   CStr(CSng(myPoint.Time.val_as(units.time.second)).ToString("F0") & _
+                                                   myPoint.Time.val_as(units.time.second).ToString("F0") & _
                                                        ", " & _
-                                                       myPoint.Temperature.val_as(units.temperature.celsius).ToString("F0")))
+                                                       myPoint.Temperature.val_as(units.temperature.celsius).ToString("F0"))
                     myProperty.gui_category = "BlowerAndExhaustOff (" & myOutputBlowerAndExhaustOffIndices.Count.ToString & ")"
                     myProperty.gui_readonly = True
                     myOutputProps.add(myProperty)
@@ -281,9 +281,9 @@ Partial Public Class frmThermalProfiler
                         End Select
 
                         myProperty = New property_item(myAction.ToString & " " & j.ToString("D3"), _
-                                                       CStr(CSng(myOutputProfilePoint.Time.val_as(units.time.second)).ToString("F0") & _
+                                                       myOutputProfilePoint.Time.val_as(units.time.second).ToString("F0") & _
                                                            ", " & _
-                                                           myOutputProfilePoint.Temperature.val_as(units.temperature.celsius).ToString("F0")))
+                                                           myOutputProfilePoint.Temperature.val_as(units.temperature.celsius).ToString("F0"))
                         myProperty.gui_category = myAction.ToString & " (" & (myOutputDictionary(myAction).Count - myBlowerIndexCount).ToString & ")"
                         myProperty.gui_readonly = True
                         myOutputProps.add(myProperty)
@@ -300,9 +300,9 @@ Partial Public Class frmThermalProfiler
                     ' "Minimum" and "Maximum" entries in the same set. The display name drops the
                     ' suffix.
                     myProperty = New property_item("Minimum" & i.ToString, _
-                                                   CStr(CSng(myOutputProfile.MinimumProcessTemperature(i).Time.val_as(units.time.second)).ToString("F0") & _
+                                                   myOutputProfile.MinimumProcessTemperature(i).Time.val_as(units.time.second).ToString("F0") & _
                                                            ", " & _
-                                                           myOutputProfile.MinimumProcessTemperature(i).Temperature.val_as(units.temperature.celsius).ToString("F0")))
+                                                           myOutputProfile.MinimumProcessTemperature(i).Temperature.val_as(units.temperature.celsius).ToString("F0"))
                     ' The category is one-based, so index 0 is shown as "Process 1".
                     myProperty.gui_category = "Process " & (i + 1).ToString
                     myProperty.gui_displayname = "Minimum"
@@ -310,9 +310,9 @@ Partial Public Class frmThermalProfiler
                     myOutputProps.add(myProperty)
 
                     myProperty = New property_item("Maximum" & i.ToString, _
-                                                   CStr(CSng(myOutputProfile.MaximumProcessTemperature(i).Time.val_as(units.time.second)).ToString("F0") & _
+                                                   myOutputProfile.MaximumProcessTemperature(i).Time.val_as(units.time.second).ToString("F0") & _
                                                            ", " & _
-                                                           myOutputProfile.MaximumProcessTemperature(i).Temperature.val_as(units.temperature.celsius).ToString("F0")))
+                                                           myOutputProfile.MaximumProcessTemperature(i).Temperature.val_as(units.temperature.celsius).ToString("F0"))
                     myProperty.gui_category = "Process " & (i + 1).ToString
                     myProperty.gui_displayname = "Maximum"
                     myProperty.gui_readonly = True
@@ -426,7 +426,7 @@ Partial Public Class frmThermalProfiler
         If myDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
             UserConfiguration.Singleton.ErrorBand = New VelmeRel.Utility.Single_w_temperature(myDialog.Value, units.temperature.celsius)
             UserConfiguration.Singleton.Save()
-            tsslErrorBand.Text = "Error Band: " & CStr(UserConfiguration.Singleton.ErrorBand.val) & " °C"
+            tsslErrorBand.Text = "Error Band: " & UserConfiguration.Singleton.ErrorBand.val & " °C"
             ' The engine receives the band on every OK, whether or not a profile is loaded and
             ' whether or not the value changed.
             ThermalProfiler.singleton.properties(ThermalProfiler.PropertyName.ERROR_BAND).set(UserConfiguration.Singleton.ErrorBand)
