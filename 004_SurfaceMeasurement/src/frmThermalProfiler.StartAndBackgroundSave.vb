@@ -605,11 +605,9 @@ Partial Public Class frmThermalProfiler
     End Sub
 
     Private Sub PauseResumeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PauseResumeToolStripMenuItem.Click
-        Dim buf As String = PauseResumeToolStripMenuItem.Text
-
         ' The caption selects the action. It must match the "Pause" and "Resume" texts set when
         ' the menu opens.
-        Select Case buf
+        Select Case PauseResumeToolStripMenuItem.Text
             Case "Pause"
                 VelmeRel.Engine.ThermalProfiler.singleton.pause()
                 PauseResumeToolStripMenuItem.Text = "Resume"
