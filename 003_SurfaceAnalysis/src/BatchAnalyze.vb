@@ -310,9 +310,7 @@ Public Class BatchAnalyze
     Dim GraphOutput As Boolean = True
 
     For Each Item In mOutputSetup
-      Dim oChordOutput As ChordOutput
       If Item.GetType.Name.ToLower = "chordoutput" Then
-        oChordOutput = Item
         If Item.SaveAction = Output.SaveActionValue.DataOnly Then
           isAnyOutput = isAnyOutput Or DataOnlyOutput
         Else
@@ -396,7 +394,6 @@ Public Class BatchAnalyze
                   v3DSurfaceGraph.View.Rotation = 30
                 End If
                 Dim myZenvetraDisps As New List(Of zenvetra_disp)
-                Dim newZenvetraDisp As New zenvetra_disp
                 myZenvetraDisps.Add(myZenvetraDisplacement(i))
                 v3DSurfaceGraph.Data = myZenvetraDisps
                 ' Only "3d" and "colorcontour" set a style; other names keep the previous style.
@@ -591,10 +588,6 @@ Public Class BatchAnalyze
                 ' every later range for that output name.
                 Dim LegendFile As String = IO.Path.Combine(DirectoryName, oChordOutput.Name & " Legend." & oChordOutput.GraphFileFormat.ToString.ToLower)
                 If Not File.Exists(LegendFile) Then
-                  Dim LegendEntries As New List(Of String)
-                  For idx As Integer = 0 To ChordData.Count - 1
-                    LegendEntries.Add(ChordData(idx).Tag.ToString)
-                  Next
                   frmZedGraph2DDisplay.SaveLegend(LegendFile, New Size(700, 43), ChordGraph.Graph.GraphPane.CurveList, ChordGraph.Graph.GraphPane.Legend)
                 End If
               End If
