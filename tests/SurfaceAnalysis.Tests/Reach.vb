@@ -54,10 +54,18 @@ Friend Module Reach
         Dim captions As New List(Of String)
         Dim failure As Exception = Nothing
         Dim retries As Integer = 0
+        Dim shown As Form = Nothing
+        Dim shownTicks As Integer = 0
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
                                    Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
                                    If dialog Is Nothing Then Return
+                                   ' Mono's file dialog makes thumbnails of the pictures in its folder on a thread that
+                                   ' waits for this one; pressed while that runs, the dialog deadlocks. It is answered
+                                   ' once it has been open for a second.
+                                   If dialog IsNot shown Then shown = dialog : shownTicks = 0
+                                   shownTicks += 1
+                                   If dialog.GetType().FullName.Contains("DialogForm") AndAlso shownTicks < 20 Then Return
                                    Try
                                        If answer IsNot Nothing Then answer(dialog)
                                    Catch ex As Exception
