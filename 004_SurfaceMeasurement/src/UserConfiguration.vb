@@ -512,12 +512,7 @@ Public Class UserConfiguration
             End If
             i += 1
         Next
-        propertyName = "RecentProfile" & i.ToString()
-        While mPropertySet.exists(propertyName)
-            mPropertySet.item(propertyName).set(String.Empty)
-            i += 1
-            propertyName = "RecentProfile" & i.ToString()
-        End While
+        ClearSlotsFrom("RecentProfile", i)
 
         i = 0
         For Each element In mRecentPrefixName
@@ -527,12 +522,7 @@ Public Class UserConfiguration
             End If
             i += 1
         Next
-        propertyName = "RecentPrefixName" & i.ToString()
-        While mPropertySet.exists(propertyName)
-            mPropertySet.item(propertyName).set(String.Empty)
-            i += 1
-            propertyName = "RecentPrefixName" & i.ToString()
-        End While
+        ClearSlotsFrom("RecentPrefixName", i)
 
         i = 0
         For Each element In mRecentSimulatedCameraSourceFile
@@ -542,12 +532,7 @@ Public Class UserConfiguration
             End If
             i += 1
         Next
-        propertyName = "RecentSimulatedCameraSourceFile" & i.ToString()
-        While mPropertySet.exists(propertyName)
-            mPropertySet.item(propertyName).set(String.Empty)
-            i += 1
-            propertyName = "RecentSimulatedCameraSourceFile" & i.ToString()
-        End While
+        ClearSlotsFrom("RecentSimulatedCameraSourceFile", i)
 
         i = 0
         For Each element In mRecentSimulatedProfilingCameraSourceFileFolder
@@ -557,12 +542,7 @@ Public Class UserConfiguration
             End If
             i += 1
         Next
-        propertyName = "RecentSimulatedProfilingCameraSourceFileFolder" & i.ToString()
-        While mPropertySet.exists(propertyName)
-            mPropertySet.item(propertyName).set(String.Empty)
-            i += 1
-            propertyName = "RecentSimulatedProfilingCameraSourceFileFolder" & i.ToString()
-        End While
+        ClearSlotsFrom("RecentSimulatedProfilingCameraSourceFileFolder", i)
 
         Dim files As New List(Of VelmeRel.Utility.property_set)
         files.Add(mPropertySet)
@@ -570,6 +550,14 @@ Public Class UserConfiguration
         ' This is set only after the write returns, so a failed write leaves Save() pointing at
         ' the earlier file.
         mPreviousFile = Filename
+    End Sub
+
+    ''' <summary>Empties the slots name & i and on that a longer list filled before, so Load doesn't read them back.</summary>
+    Private Sub ClearSlotsFrom(ByVal name As String, ByVal i As Integer)
+        While mPropertySet.exists(name & i.ToString())
+            mPropertySet.item(name & i.ToString()).set(String.Empty)
+            i += 1
+        End While
     End Sub
 
     #End Region
