@@ -116,6 +116,20 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub OpenKeepsTwoActionsOfOneStepThatAreNoPair()
+        Dim text As String = IO.Path.Combine(TempFolder, "pg_samestep.txt")
+        Dim file As String = IO.Path.Combine(TempFolder, "pg_samestep.zenvetra_profile")
+        IO.File.WriteAllLines(text, {"0" & vbTab & "25", "1" & vbTab & "30" & vbTab & "Acquisition" & vbTab & "BlowerOn", "2" & vbTab & "35"})
+        Using form As Form1 = Open()
+            Run(form, "ImportProfile", text)
+            Run(form, "SaveProfile", file)
+            Run(form, "LoadProfile", file)
+            Assert.Equal({"1,30"}, Points(Curve(form, Form1.ProfileTool.Acquisition)))
+            Assert.Equal({"1,30"}, Points(Curve(form, Form1.ProfileTool.BlowerOn)))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ImportReadsInputTextProfile()
         Dim file As String = IO.Path.Combine(TempFolder, "pg_import_in.txt")
         IO.File.WriteAllLines(file, {"0" & vbTab & "25", "1" & vbTab & "30" & vbTab & "Acquisition", "2" & vbTab & "35"})
