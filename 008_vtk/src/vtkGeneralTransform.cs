@@ -137,8 +137,8 @@ namespace vtk
         }
 
         /// <summary>
-        /// This overload accepts a raw 4x4 matrix and goes through the same native Concatenate
-        /// entry point as the transform overload.
+        /// This overload accepts a raw 4x4 matrix and passes it to the native Concatenate entry
+        /// point typed for a matrix.
         /// </summary>
         public unsafe void Concatenate(vtkMatrix4x4 matrix)
         {
@@ -150,7 +150,7 @@ namespace vtk
             if (ptr == null) {
                 throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
-            NativeMethods.vtkGeneralTransform_Concatenate(ptr, ptr1);
+            NativeMethods.vtkGeneralTransform_Concatenate(ptr, (global::vtkMatrix4x4*)ptr1);
         }
 
         /// <summary>

@@ -199,6 +199,7 @@ namespace vtk
         internal static unsafe void vtkCharArray_SetTupleValue(global::vtkCharArray* a0, int a1, sbyte* a2) { }
         internal static unsafe void vtkCharArray_SetValue(global::vtkCharArray* a0, int a1, sbyte a2) { }
         internal static unsafe sbyte* vtkCharArray_WritePointer(global::vtkCharArray* a0, int a1, int a2) { return (sbyte*)VtkStandIn.Ptr(); }
+        internal static unsafe void vtkGeneralTransform_Concatenate(void* a0, global::vtkMatrix4x4* a1) { }
         internal static unsafe void vtkGeneralTransform_Concatenate(void* a0, void* a1) { }
         internal static unsafe void* vtkGeneralTransform_Downcast(void* a0) { return VtkStandIn.Ptr(); }
         internal static unsafe void* vtkGeneralTransform_GetConcatenatedTransform(void* a0, int a1) { return VtkStandIn.Ptr(); }
