@@ -31,7 +31,7 @@ public class vtkInformationIntegerVectorKey : vtkInformationKey {
     // the native key failed.
     try
       {
-      IntPtr tmp14 = Module1.vtkInformationKey_New();
+      IntPtr tmp14 = Module1.vtkInformationIntegerVectorKey_InformationIntegerVectorKey_0();
       SetNativePointer(tmp14);
       success = true;
       }
