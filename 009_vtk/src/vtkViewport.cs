@@ -31,7 +31,7 @@ namespace vtk
         {
           throw new System.ApplicationException("Could not downcast pointer to native class.");
         }
-        IntPtr pannotherstringreturntemp = new IntPtr(Module1.vtkObjectBaseSKMeth((global::vtkObjectBase*)tempthis));
+        IntPtr pannotherstringreturntemp = new IntPtr(Module1.vtkObjectBaseGetClassName((global::vtkObjectBase*)tempthis));
         return Marshal.PtrToStringAnsi(pannotherstringreturntemp);
       }
     }
