@@ -31,7 +31,7 @@ public class vtkInformationIdTypeKey : vtkInformationKey {
     // the partly built wrapper before the exception propagates.
     try
       {
-      IntPtr tmp10 = Module1.vtkInformationKey_New();
+      IntPtr tmp10 = Module1.vtkInformationIdTypeKey_InformationIdTypeKey_0();
       SetNativePointer(tmp10);
       success = true;
       }

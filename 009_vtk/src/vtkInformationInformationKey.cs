@@ -33,7 +33,7 @@ public class vtkInformationInformationKey : vtkInformationKey {
     bool success = false;
     try
       {
-      IntPtr tmp29 = Module1.vtkInformationKey_New();
+      IntPtr tmp29 = Module1.vtkInformationInformationKey_InformationInformationKey_0();
       SetNativePointer(tmp29);
       success = true;
       }
