@@ -637,7 +637,7 @@ public unsafe int GetImageDateDay()
     return ret;
 }
 
-public static unsafe int GetDateAsLocale(string date, string locale)
+public static unsafe int GetDateAsLocale(string date, ref string locale)
 {
     // Both strings are copied into unmanaged ANSI buffers that this method allocates itself; a
     // null string becomes a zero pointer.
@@ -648,9 +648,9 @@ public static unsafe int GetDateAsLocale(string date, string locale)
     int __ret = Module1.vtkMedicalImageProperties_GetDateAsLocale(arg0, arg1);
     System.IntPtr datePtr = new System.IntPtr(arg0);
     System.Runtime.InteropServices.Marshal.FreeHGlobal(datePtr);
-    locale.Remove(0, locale.Length);
+    locale = locale.Remove(0, locale.Length);
     System.IntPtr localePtr = new System.IntPtr(arg1);
-    locale.Insert(0, System.Runtime.InteropServices.Marshal.PtrToStringAnsi(localePtr));
+    locale = locale.Insert(0, System.Runtime.InteropServices.Marshal.PtrToStringAnsi(localePtr));
     System.IntPtr localeFreePtr = new System.IntPtr(arg1);
     System.Runtime.InteropServices.Marshal.FreeHGlobal(localeFreePtr);
     return __ret;
