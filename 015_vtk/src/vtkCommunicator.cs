@@ -80,7 +80,7 @@ namespace vtk {
             return Module1.vtkCommunicatorCSSendDataObject(tempthis, tempdata, remoteHandle, tag);
         }
         
-        public unsafe int Receive(string data, int maxlength, int remoteHandle, int tag) {
+        public unsafe int Receive(ref string data, int maxlength, int remoteHandle, int tag) {
             // The receive buffer handed to the native side is an ANSI copy of data, padded to at
             // least maxlength characters, so it holds at least maxlength bytes plus the terminator.
             IntPtr tempunused = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(data.PadRight(Math.Max(0, maxlength)));
@@ -90,11 +90,11 @@ namespace vtk {
                 throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             int tempreturn = Module1.vtkCommunicatorCSReceive(tempthis, datađ_sbyte, maxlength, remoteHandle, tag);
-            data.Remove(0, data.Length);
+            data = data.Remove(0, data.Length);
             // The native buffer is read back as ANSI text, which stops at the first zero byte.
             // Bytes after a zero byte are not read.
             IntPtr redatađ_sbyte = new IntPtr(((void*)(datađ_sbyte)));
-            data.Insert(0, System.Runtime.InteropServices.Marshal.PtrToStringAnsi(redatađ_sbyte));
+            data = data.Insert(0, System.Runtime.InteropServices.Marshal.PtrToStringAnsi(redatađ_sbyte));
             // Freed last, after the read-back, because the read-back still uses the pointer.
             IntPtr freedatađ_sbyte = new IntPtr(((void*)(datađ_sbyte)));
             System.Runtime.InteropServices.Marshal.FreeHGlobal(freedatađ_sbyte);
@@ -171,7 +171,7 @@ namespace vtk {
         /// The ANSI copy of data is the buffer the native broadcast works on. It is read back
         /// before it is freed, and the read-back ends at the first zero byte.
         /// </summary>
-        public unsafe int Broadcast(string data, int length, int srcProcessId) {
+        public unsafe int Broadcast(ref string data, int length, int srcProcessId) {
             IntPtr tempunused = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(data.PadRight(Math.Max(0, length)));
             sbyte* datađ_sbyte = ((sbyte*)(tempunused.ToPointer()));
             void* tempthis = Module1.vtkCommunicatorCSSafeDownCast(m_instance.ToPointer());
@@ -179,9 +179,9 @@ namespace vtk {
                 throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             int tempreturn = Module1.vtkCommunicatorCSBroadcast(tempthis, datađ_sbyte, length, srcProcessId);
-            data.Remove(0, data.Length);
+            data = data.Remove(0, data.Length);
             IntPtr redatađ_sbyte = new IntPtr(((void*)(datađ_sbyte)));
-            data.Insert(0, System.Runtime.InteropServices.Marshal.PtrToStringAnsi(redatađ_sbyte));
+            data = data.Insert(0, System.Runtime.InteropServices.Marshal.PtrToStringAnsi(redatađ_sbyte));
             IntPtr freedatađ_sbyte = new IntPtr(((void*)(datađ_sbyte)));
             Marshal.FreeHGlobal(freedatađ_sbyte);
             return tempreturn;
@@ -211,7 +211,7 @@ namespace vtk {
         /// Each string gets its own unmanaged ANSI copy. The send copy is freed as soon as the
         /// native call returns. The receive copy is read back first and freed after that.
         /// </summary>
-        public unsafe int Gather(string sendBuffer, string recvBuffer, int length, int destProcessId) {
+        public unsafe int Gather(string sendBuffer, ref string recvBuffer, int length, int destProcessId) {
             IntPtr tempunusedi = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(sendBuffer);
             sbyte* sendBufferđ_sbyte = ((sbyte*)(tempunusedi.ToPointer()));
             IntPtr tempunused = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(recvBuffer);
@@ -226,9 +226,9 @@ namespace vtk {
             IntPtr freesendBufferđ_sbyte = new IntPtr(((void*)(sendBufferđ_sbyte)));
             Marshal.FreeHGlobal(freesendBufferđ_sbyte);
             // The read-back below ends at the first zero byte of the native receive buffer.
-            recvBuffer.Remove(0, recvBuffer.Length);
+            recvBuffer = recvBuffer.Remove(0, recvBuffer.Length);
             IntPtr redatađ_sbyte = new IntPtr(((void*)(recvBufferđ_sbyte)));
-            recvBuffer.Insert(0, System.Runtime.InteropServices.Marshal.PtrToStringAnsi(redatađ_sbyte));
+            recvBuffer = recvBuffer.Insert(0, System.Runtime.InteropServices.Marshal.PtrToStringAnsi(redatađ_sbyte));
             IntPtr freerecvBufferđ_sbyte = new IntPtr(((void*)(recvBufferđ_sbyte)));
             Marshal.FreeHGlobal(freerecvBufferđ_sbyte);
             return tempreturn;
@@ -257,7 +257,7 @@ namespace vtk {
         /// Follows the same steps as the string Gather. The send copy is freed first, and the
         /// receive copy is read back and then freed.
         /// </summary>
-        public unsafe int Scatter(string sendBuffer, string recvBuffer, int length, int srcProcessId) {
+        public unsafe int Scatter(string sendBuffer, ref string recvBuffer, int length, int srcProcessId) {
             IntPtr tempunusedi = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(sendBuffer);
             sbyte* sendBufferđ_sbyte = ((sbyte*)(tempunusedi.ToPointer()));
             IntPtr tempunused = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(recvBuffer);
@@ -269,9 +269,9 @@ namespace vtk {
             int tempreturn = Module1.vtkCommunicatorCSScatter(tempthis, sendBufferđ_sbyte, recvBufferđ_sbyte, length, srcProcessId);
             IntPtr freesendBufferđ_sbyte = new IntPtr(((void*)(sendBufferđ_sbyte)));
             Marshal.FreeHGlobal(freesendBufferđ_sbyte);
-            recvBuffer.Remove(0, recvBuffer.Length);
+            recvBuffer = recvBuffer.Remove(0, recvBuffer.Length);
             IntPtr redatađ_sbyte = new IntPtr(((void*)(recvBufferđ_sbyte)));
-            recvBuffer.Insert(0, System.Runtime.InteropServices.Marshal.PtrToStringAnsi(redatađ_sbyte));
+            recvBuffer = recvBuffer.Insert(0, System.Runtime.InteropServices.Marshal.PtrToStringAnsi(redatađ_sbyte));
             IntPtr freerecvBufferđ_sbyte = new IntPtr(((void*)(recvBufferđ_sbyte)));
             Marshal.FreeHGlobal(freerecvBufferđ_sbyte);
             return tempreturn;
@@ -299,7 +299,7 @@ namespace vtk {
         /// <summary>
         /// Same buffer handling as the string Gather, without a destination process id.
         /// </summary>
-        public unsafe int AllGather(string sendBuffer, string recvBuffer, int length) {
+        public unsafe int AllGather(string sendBuffer, ref string recvBuffer, int length) {
             IntPtr tempunusedi = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(sendBuffer);
             sbyte* sendBufferđ_sbyte = ((sbyte*)(tempunusedi.ToPointer()));
             IntPtr tempunused = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(recvBuffer);
@@ -311,9 +311,9 @@ namespace vtk {
             int tempreturn = Module1.vtkCommunicatorCSAllGather(tempthis, sendBufferđ_sbyte, recvBufferđ_sbyte, length);
             IntPtr freesendBufferđ_sbyte = new IntPtr(((void*)(sendBufferđ_sbyte)));
             Marshal.FreeHGlobal(freesendBufferđ_sbyte);
-            recvBuffer.Remove(0, recvBuffer.Length);
+            recvBuffer = recvBuffer.Remove(0, recvBuffer.Length);
             IntPtr redatađ_sbyte = new IntPtr(((void*)(recvBufferđ_sbyte)));
-            recvBuffer.Insert(0, System.Runtime.InteropServices.Marshal.PtrToStringAnsi(redatađ_sbyte));
+            recvBuffer = recvBuffer.Insert(0, System.Runtime.InteropServices.Marshal.PtrToStringAnsi(redatađ_sbyte));
             IntPtr freerecvBufferđ_sbyte = new IntPtr(((void*)(recvBufferđ_sbyte)));
             Marshal.FreeHGlobal(freerecvBufferđ_sbyte);
             return tempreturn;
@@ -343,7 +343,7 @@ namespace vtk {
         /// Same buffer handling as the string Gather. operation and destProcessId are passed
         /// through as given.
         /// </summary>
-        public unsafe int Reduce(string sendBuffer, string recvBuffer, int length, int operation, int destProcessId) {
+        public unsafe int Reduce(string sendBuffer, ref string recvBuffer, int length, int operation, int destProcessId) {
             IntPtr tempunusedi = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(sendBuffer);
             sbyte* sendBufferđ_sbyte = ((sbyte*)(tempunusedi.ToPointer()));
             IntPtr tempunused = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(recvBuffer);
@@ -355,9 +355,9 @@ namespace vtk {
             int tempreturn = Module1.vtkCommunicatorCSReduce(tempthis, sendBufferđ_sbyte, recvBufferđ_sbyte, length, operation, destProcessId);
             IntPtr freesendBufferđ_sbyte = new IntPtr(((void*)(sendBufferđ_sbyte)));
             Marshal.FreeHGlobal(freesendBufferđ_sbyte);
-            recvBuffer.Remove(0, recvBuffer.Length);
+            recvBuffer = recvBuffer.Remove(0, recvBuffer.Length);
             IntPtr redatađ_sbyte = new IntPtr(((void*)(recvBufferđ_sbyte)));
-            recvBuffer.Insert(0, System.Runtime.InteropServices.Marshal.PtrToStringAnsi(redatađ_sbyte));
+            recvBuffer = recvBuffer.Insert(0, System.Runtime.InteropServices.Marshal.PtrToStringAnsi(redatađ_sbyte));
             IntPtr freerecvBufferđ_sbyte = new IntPtr(((void*)(recvBufferđ_sbyte)));
             Marshal.FreeHGlobal(freerecvBufferđ_sbyte);
             return tempreturn;
@@ -385,7 +385,7 @@ namespace vtk {
         /// <summary>
         /// Same buffer handling as the string Reduce, without a destination process id.
         /// </summary>
-        public unsafe int AllReduce(string sendBuffer, string recvBuffer, int length, int operation) {
+        public unsafe int AllReduce(string sendBuffer, ref string recvBuffer, int length, int operation) {
             IntPtr tempunusedi = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(sendBuffer);
             sbyte* sendBufferđ_sbyte = ((sbyte*)(tempunusedi.ToPointer()));
             IntPtr tempunused = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(recvBuffer);
@@ -397,9 +397,9 @@ namespace vtk {
             int tempreturn = Module1.vtkCommunicatorCSAllReduce(tempthis, sendBufferđ_sbyte, recvBufferđ_sbyte, length, operation);
             IntPtr freesendBufferđ_sbyte = new IntPtr(((void*)(sendBufferđ_sbyte)));
             Marshal.FreeHGlobal(freesendBufferđ_sbyte);
-            recvBuffer.Remove(0, recvBuffer.Length);
+            recvBuffer = recvBuffer.Remove(0, recvBuffer.Length);
             IntPtr redatađ_sbyte = new IntPtr(((void*)(recvBufferđ_sbyte)));
-            recvBuffer.Insert(0, System.Runtime.InteropServices.Marshal.PtrToStringAnsi(redatađ_sbyte));
+            recvBuffer = recvBuffer.Insert(0, System.Runtime.InteropServices.Marshal.PtrToStringAnsi(redatađ_sbyte));
             IntPtr freerecvBufferđ_sbyte = new IntPtr(((void*)(recvBufferđ_sbyte)));
             Marshal.FreeHGlobal(freerecvBufferđ_sbyte);
             return tempreturn;
