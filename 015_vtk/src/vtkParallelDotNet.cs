@@ -201,7 +201,7 @@ namespace vtk
             }
         }
 
-        public int Gather(string data, string to, int length, int root)
+        public int Gather(string data, ref string to, int length, int root)
         {
             unsafe
             {
@@ -231,10 +231,10 @@ namespace vtk
                 // call.
                 System.Runtime.InteropServices.Marshal.FreeHGlobal(__local);
 
-                to.Remove(0, to.Length);
+                to = to.Remove(0, to.Length);
 
                 global::System.IntPtr __to_result = new global::System.IntPtr(native_to);
-                to.Insert(0, System.Runtime.InteropServices.Marshal.PtrToStringAnsi(__to_result));
+                to = to.Insert(0, System.Runtime.InteropServices.Marshal.PtrToStringAnsi(__to_result));
                 global::System.IntPtr native___native_to = new global::System.IntPtr(native_to);
                 // The second buffer is released the same way, after its read, so both allocations
                 // are freed on the normal return path.
@@ -243,7 +243,7 @@ namespace vtk
             }
         }
 
-        public int Broadcast(string data, int length, int root)
+        public int Broadcast(ref string data, int length, int root)
         {
             unsafe
             {
@@ -260,10 +260,10 @@ namespace vtk
                 // length and root are passed through unchanged, with no range check in this
                 // wrapper.
                 int __ret = Module1.uc(pThis, native_data, length, root);
-                data.Remove(0, data.Length);
+                data = data.Remove(0, data.Length);
 
                 global::System.IntPtr __native_data = new global::System.IntPtr(native_data);
-                data.Insert(0, System.Runtime.InteropServices.Marshal.PtrToStringAnsi(__native_data));
+                data = data.Insert(0, System.Runtime.InteropServices.Marshal.PtrToStringAnsi(__native_data));
                 global::System.IntPtr native__native_data = new global::System.IntPtr(native_data);
                 // Released after the read above, since PtrToStringAnsi needs the buffer still
                 // allocated. The native side must not keep the pointer.
