@@ -42,8 +42,8 @@ public class vtkProperty : vtkObject {
    }
    /// <summary>
    /// Casts in two stages: first to a native vtkObject, then to a property. Only a failure of the
-   /// first stage raises the exception. A null o throws NullReferenceException at GetNativePointer,
-   /// before any native call.
+   /// first stage raises the exception; a failure of the second returns null. A null o throws
+   /// NullReferenceException at GetNativePointer, before any native call.
    /// </summary>
    public static vtkProperty SafeDownCast(vtkObject o)
    {
@@ -54,6 +54,10 @@ public class vtkProperty : vtkObject {
          throw new ApplicationException("Could not downcast pointer to native class.");
       }
       IntPtr iPtr = vtkPropertySafeDownCast_19(cppPtr);
+      if (iPtr == IntPtr.Zero)
+      {
+         return null;
+      }
       vtkProperty retObj = new vtkProperty(iPtr, false);
       return retObj;
    }
