@@ -36,7 +36,7 @@ return __result_vtk; }
 ///    Reads requested amount of data from the input stream.  The actual
 /// amount read is returned.
 /// </summary>
-public unsafe uint Read(string data, uint length) {
+public unsafe uint Read(ref string data, uint length) {
 
   // data is copied into an unmanaged ANSI buffer, and the native read fills that buffer. Its size
   // follows data, padded to length characters when data is shorter.
@@ -46,13 +46,13 @@ public unsafe uint Read(string data, uint length) {
 sbyte* char_data = (sbyte*)intPtr_data.ToPointer(); uint __ret = vtkIODotNetPINVOKE.vtkInputStream_Read_1(ref m_instance, char_data, length);
 
 
-  data.Remove(0, data.Length);
+  data = data.Remove(0, data.Length);
 
 
  
   {
       IntPtr ip = new IntPtr(char_data);
-      data.Insert(0, Marshal.PtrToStringAnsi(ip));
+      data = data.Insert(0, Marshal.PtrToStringAnsi(ip));
   }
 
 
