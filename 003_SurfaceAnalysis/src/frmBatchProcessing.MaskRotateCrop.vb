@@ -131,6 +131,7 @@ Partial Public Class frmBatchProcessing
         If txtMaskToApply.Text = "" Then
             MessageBox.Show("Select a mask file.", "Batch Mask Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             BrowseForMaskFile()
+            If txtMaskToApply.Text = "" Then Exit Sub
         ElseIf Not System.IO.File.Exists(txtMaskToApply.Text) Then
             MessageBox.Show("The previously selected mask file no longer exists. Select another file.", "Batch Mask Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             txtMaskToApply.Clear()

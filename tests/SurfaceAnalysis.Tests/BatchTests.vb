@@ -256,6 +256,21 @@ Public Class BatchTests
     End Sub
 
     <Fact>
+    Public Sub BatchMask_WithNoMaskAndTheBrowserCancelled_DoesNotRun()
+        Dim main As frmMain = Nothing
+        Dim batch As frmBatchProcessing = Open(main)
+        Try
+            ShowTab(batch, "tabpageMask2")
+            SelectFolder(batch, "myBatchMask", PhaseFolder())
+            Member(Of CheckBox)(batch, "chkMaskTagTheFiles").Checked = True
+            Dim captions As List(Of String) = WithDialogs(Sub() Click(batch, "MaskToolStripMenuItem_Click"), Sub(f) Press(f, "Cancel"))
+            Assert.Equal({"Batch Mask Error", "Select Mask"}, captions)
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub BatchRotate_WritesTurnedFilesInTheRotatedSubfolder()
         Dim main As frmMain = Nothing
         Dim batch As frmBatchProcessing = Open(main)
