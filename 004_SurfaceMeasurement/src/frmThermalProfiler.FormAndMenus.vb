@@ -881,6 +881,8 @@ SaveImage:
                     ' item were chosen from the menu.
                     nextSelectedView.PerformClick()
                 End If
+            Case Else
+                Return MyBase.ProcessDialogKey(keyData)
         End Select
 
     End Function

@@ -153,6 +153,24 @@ Public Class ThermalProfilerTests
         End Sub)
     End Sub
 
+    ''' <summary>Tab in the profiler moves the focus on from the table.</summary>
+    <Fact>
+    Public Sub TabKey_MovesTheFocusOnFromTheTable()
+        Program.Main()
+        Assert.True(Program.Pump(30000, Function() AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE))
+        Program.WithDialogs(Sub()
+            Dim profiler As New frmThermalProfiler
+            Try
+                Dim table As Control = CType(Program.Field(profiler, "lstTable"), Control)
+                profiler.ActiveControl = table
+                Assert.True(CBool(Program.Invoke(profiler, "ProcessDialogKey", Keys.Tab)))
+                Assert.NotSame(table, profiler.ActiveControl)
+            Finally
+                Close(profiler)
+            End Try
+        End Sub)
+    End Sub
+
     ''' <summary>A recent camera source file that is gone when chosen leaves both lists, the last one too.</summary>
     <Fact>
     Public Sub SimulationSettings_ChoosingTheLastRecentFileWhenGoneDropsIt()
