@@ -498,9 +498,8 @@ Partial Public Class frmThermalProfiler
                 Select Case MessageBox.Show(myMessageBoxMessage, myMessageBoxTitle, myMessageBoxButtons, myMessageBoxIcon)
                     Case Windows.Forms.DialogResult.Retry
                         ' The retry keeps the rejected name and opens in its folder. Its result is
-                        ' not passed back.
-                        LaunchPhaseImageSaveDialog(myFilename, Path.GetDirectoryName(myFilename))
-                        Return String.Empty
+                        ' passed back.
+                        Return LaunchPhaseImageSaveDialog(myFilename, Path.GetDirectoryName(myFilename))
                     Case Windows.Forms.DialogResult.Cancel
                         Return String.Empty
                 End Select
@@ -592,8 +591,7 @@ SaveImage:
 
                 Select Case MessageBox.Show(myMessageBoxMessage, myMessageBoxTitle, myMessageBoxButtons, myMessageBoxIcon)
                     Case Windows.Forms.DialogResult.Retry
-                        LaunchDisplacementImageSaveDialog(myFilename, Path.GetDirectoryName(myFilename))
-                        Return String.Empty
+                        Return LaunchDisplacementImageSaveDialog(myFilename, Path.GetDirectoryName(myFilename))
                     Case Windows.Forms.DialogResult.Cancel
                         Return String.Empty
                 End Select

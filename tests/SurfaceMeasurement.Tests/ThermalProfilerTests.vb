@@ -171,6 +171,36 @@ Public Class ThermalProfilerTests
         End Sub)
     End Sub
 
+    ''' <summary>An image name with a wrong extension, retried with a right one, is the name the image is saved to.</summary>
+    <Fact>
+    Public Sub ImageSave_RetryAfterAWrongExtensionGivesTheRetriedName()
+        Program.Main()
+        Assert.True(Program.Pump(30000, Function() AnalysisEngine.singleton.state = AnalysisEngine.State_t.IDLE))
+        Dim folder As String = IO.Directory.CreateDirectory(Path.Combine(Program.Temp, "images")).FullName
+        Dim all As Func(Of Control, IEnumerable(Of Control)) = Nothing
+        all = Function(c) c.Controls.Cast(Of Control).SelectMany(Function(child) all(child).Concat({child}))
+        Dim names As New Queue(Of String)
+        Program.WithDialogs(Sub()
+            Dim profiler As New frmThermalProfiler
+            Try
+                For Each job As String In {"Phase", "Displacement"}
+                    names = New Queue(Of String)({"image.png", "image.bmp"})
+                    Assert.Equal(Path.Combine(folder, "image.bmp"), Program.Invoke(profiler, "Launch" & job & "ImageSaveDialog", "image", folder))
+                Next
+            Finally
+                Close(profiler)
+            End Try
+        End Sub, Sub(f)
+                     If f.Text.EndsWith("Error") Then
+                         f.DialogResult = DialogResult.Retry
+                         f.Close()
+                     ElseIf f.Text.StartsWith("Save") Then
+                         all(f).OfType(Of ComboBox).First(Function(c) c.Visible AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = names.Dequeue
+                         CType(f.AcceptButton, Button).PerformClick()
+                     End If
+                 End Sub)
+    End Sub
+
     ''' <summary>A recent camera source file that is gone when chosen leaves both lists, the last one too.</summary>
     <Fact>
     Public Sub SimulationSettings_ChoosingTheLastRecentFileWhenGoneDropsIt()
