@@ -24,7 +24,7 @@ public class vtkKdNode : vtkObject
         IntPtr ret;
         unsafe
         {
-            vtkKdNode* tmp = Module1.vtkKdNode_NewInstance(Module1.ToKdNode(m_instance));
+            global::vtkKdNode* tmp = Module1.vtkKdNode_NewInstance(Module1.ToKdNode(m_instance));
             ret = new System.IntPtr((void*) tmp);
         }
         return new vtkKdNode(ret, false);
@@ -36,7 +36,7 @@ public class vtkKdNode : vtkObject
         unsafe
         {
             // Null o throws on the cast or GetNativePointer call before reaching native code.
-            vtkKdNode* tmp = Module1.vtkKdNode_SafeDownCast((vtkObjectBase*)Module1.ToObjectBase(((vtkObjectBase)o).GetNativePointer()));
+            global::vtkKdNode* tmp = Module1.vtkKdNode_SafeDownCast((global::vtkObjectBase*)Module1.ToObjectBase(((vtkObjectBase)o).GetNativePointer()));
             ret = new System.IntPtr((void*) tmp);
         }
         // A failed native downcast still produces a wrapper around a null pointer.
@@ -66,8 +66,8 @@ public class vtkKdNode : vtkObject
     /// </summary>
     unsafe public void AddChildNodes(vtkKdNode left, vtkKdNode right)
     {
-        vtkKdNode* native_left = Module1.ToKdNode(((vtkObjectBase)left).GetNativePointer());
-        vtkKdNode* native_right = Module1.ToKdNode(((vtkObjectBase)right).GetNativePointer());
+        global::vtkKdNode* native_left = Module1.ToKdNode(((vtkObjectBase)left).GetNativePointer());
+        global::vtkKdNode* native_right = Module1.ToKdNode(((vtkObjectBase)right).GetNativePointer());
         Module1.vtkKdNode_AddChildNodes(Module1.ToKdNode(m_instance), native_left, native_right);
     }
 
@@ -78,19 +78,19 @@ public class vtkKdNode : vtkObject
 
     unsafe public void SetLeft(vtkKdNode left)
     {
-        vtkKdNode* native_left = Module1.ToKdNode(((vtkObjectBase)left).GetNativePointer());
+        global::vtkKdNode* native_left = Module1.ToKdNode(((vtkObjectBase)left).GetNativePointer());
         Module1.vtkKdNode_SetLeft(Module1.ToKdNode(m_instance), native_left);
     }
 
     unsafe public void SetRight(vtkKdNode right)
     {
-        vtkKdNode* native_right = Module1.ToKdNode(((vtkObjectBase)right).GetNativePointer());
+        global::vtkKdNode* native_right = Module1.ToKdNode(((vtkObjectBase)right).GetNativePointer());
         Module1.vtkKdNode_SetRight(Module1.ToKdNode(m_instance), native_right);
     }
 
     unsafe public void SetUp(vtkKdNode up)
     {
-        vtkKdNode* native_up = Module1.ToKdNode(((vtkObjectBase)up).GetNativePointer());
+        global::vtkKdNode* native_up = Module1.ToKdNode(((vtkObjectBase)up).GetNativePointer());
         Module1.vtkKdNode_SetUp(Module1.ToKdNode(m_instance), native_up);
     }
 
@@ -115,7 +115,7 @@ public class vtkKdNode : vtkObject
 
     unsafe public int IntersectsRegion(vtkPlanesIntersection pi, int useDataBounds)
     {
-        vtkPlanesIntersection* native_pi = Module1.ToPlanesIntersection(((vtkObjectBase)pi).GetNativePointer());
+        global::vtkPlanesIntersection* native_pi = Module1.ToPlanesIntersection(((vtkObjectBase)pi).GetNativePointer());
         int ret = Module1.vtkKdNode_IntersectsRegion(Module1.ToKdNode(m_instance), native_pi, useDataBounds);
         return ret;
     }
