@@ -260,7 +260,7 @@ namespace vtk {
         public unsafe int Scatter(string sendBuffer, ref string recvBuffer, int length, int srcProcessId) {
             IntPtr tempunusedi = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(sendBuffer);
             sbyte* sendBufferđ_sbyte = ((sbyte*)(tempunusedi.ToPointer()));
-            IntPtr tempunused = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(recvBuffer);
+            IntPtr tempunused = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(recvBuffer.PadRight(Math.Max(0, length)));
             sbyte* recvBufferđ_sbyte = ((sbyte*)(tempunused.ToPointer()));
             void* tempthis = Module1.vtkCommunicatorCSSafeDownCast(m_instance.ToPointer());
             if ((tempthis == null)) {
@@ -346,7 +346,7 @@ namespace vtk {
         public unsafe int Reduce(string sendBuffer, ref string recvBuffer, int length, int operation, int destProcessId) {
             IntPtr tempunusedi = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(sendBuffer);
             sbyte* sendBufferđ_sbyte = ((sbyte*)(tempunusedi.ToPointer()));
-            IntPtr tempunused = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(recvBuffer);
+            IntPtr tempunused = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(recvBuffer.PadRight(Math.Max(0, length)));
             sbyte* recvBufferđ_sbyte = ((sbyte*)(tempunused.ToPointer()));
             void* tempthis = Module1.vtkCommunicatorCSSafeDownCast(m_instance.ToPointer());
             if ((tempthis == null)) {
@@ -388,7 +388,7 @@ namespace vtk {
         public unsafe int AllReduce(string sendBuffer, ref string recvBuffer, int length, int operation) {
             IntPtr tempunusedi = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(sendBuffer);
             sbyte* sendBufferđ_sbyte = ((sbyte*)(tempunusedi.ToPointer()));
-            IntPtr tempunused = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(recvBuffer);
+            IntPtr tempunused = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(recvBuffer.PadRight(Math.Max(0, length)));
             sbyte* recvBufferđ_sbyte = ((sbyte*)(tempunused.ToPointer()));
             void* tempthis = Module1.vtkCommunicatorCSSafeDownCast(m_instance.ToPointer());
             if ((tempthis == null)) {
