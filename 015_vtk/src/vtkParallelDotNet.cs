@@ -205,12 +205,13 @@ namespace vtk
         {
             unsafe
             {
-                // Each string is copied into its own unmanaged ANSI buffer, sized to the string
-                // plus a terminator. The native call works only on these copies, and characters
-                // outside the current ANSI code page do not survive the copy.
+                // Each string is copied into its own unmanaged ANSI buffer plus a terminator, the
+                // receiving one padded to at least length characters. The native call works only
+                // on these copies, and characters outside the current ANSI code page do not
+                // survive the copy.
                 global::System.IntPtr native = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(data);
                 sbyte* native_data = (sbyte*)native.ToPointer();
-                global::System.IntPtr __native_to = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(to);
+                global::System.IntPtr __native_to = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(to.PadRight(Math.Max(0, length)));
                 sbyte* native_to = (sbyte*)__native_to.ToPointer();
                 global::System.IntPtr __this = m_instance;
                 global::vtkSubGroup* pThis = Module1.tx((global::vtkObjectBase*)__this.ToPointer());
@@ -218,8 +219,10 @@ namespace vtk
                 if (pThis == null)
                     throw new ApplicationException("Could not downcast pointer to native class.");
 
-                // length and root reach the native call unchanged. Nothing here compares length
-                // with the size of either buffer.
+                // length and root reach the native call unchanged. The receive copy holds one
+                // member's length characters. With several members the root receives length from
+                // each, and this wrapper does not know how many there are, so the string passed
+                // as to must already be that long.
                 int __ret = Module1.ub(pThis, native_data, native_to, length, root);
                 data.Remove(0, data.Length);
 
