@@ -214,14 +214,16 @@ namespace vtk {
         public unsafe int Gather(string sendBuffer, ref string recvBuffer, int length, int destProcessId) {
             IntPtr tempunusedi = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(sendBuffer);
             sbyte* sendBufferđ_sbyte = ((sbyte*)(tempunusedi.ToPointer()));
-            IntPtr tempunused = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(recvBuffer);
+            IntPtr tempunused = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(recvBuffer.PadRight(Math.Max(0, length)));
             sbyte* recvBufferđ_sbyte = ((sbyte*)(tempunused.ToPointer()));
             void* tempthis = Module1.vtkCommunicatorCSSafeDownCast(m_instance.ToPointer());
             if ((tempthis == null)) {
                 throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
-            // length is passed unchanged. The receive copy's size is recvBuffer's length plus a
-            // terminator, whatever length says.
+            // length is passed unchanged. The receive copy is padded to length characters, what
+            // one process sends. With several processes the native gather writes length from
+            // each, and this wrapper does not know how many there are, so recvBuffer must already
+            // be that long.
             int tempreturn = Module1.vtkCommunicatorCSGather(tempthis, sendBufferđ_sbyte, recvBufferđ_sbyte, length, destProcessId);
             IntPtr freesendBufferđ_sbyte = new IntPtr(((void*)(sendBufferđ_sbyte)));
             Marshal.FreeHGlobal(freesendBufferđ_sbyte);
@@ -302,7 +304,7 @@ namespace vtk {
         public unsafe int AllGather(string sendBuffer, ref string recvBuffer, int length) {
             IntPtr tempunusedi = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(sendBuffer);
             sbyte* sendBufferđ_sbyte = ((sbyte*)(tempunusedi.ToPointer()));
-            IntPtr tempunused = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(recvBuffer);
+            IntPtr tempunused = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(recvBuffer.PadRight(Math.Max(0, length)));
             sbyte* recvBufferđ_sbyte = ((sbyte*)(tempunused.ToPointer()));
             void* tempthis = Module1.vtkCommunicatorCSSafeDownCast(m_instance.ToPointer());
             if ((tempthis == null)) {
