@@ -210,25 +210,22 @@ namespace vtk {
             sbyte* sPtr0;
             global::vtkCharArray* ptr0;
             IntPtr intPtr0;
-            IntPtr intPtr1;
             sPtr0 = ((sbyte*) ((Marshal.StringToHGlobalAnsi(arg0).ToPointer())));
             ptr0 = NativeMethods.vtkCharArray_SafeDownCast((global::vtkObjectBase*) (m_instance.ToPointer()));
             if ((IntPtr.Zero == ((IntPtr) (ptr0)))) {
                 throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
+            // The array keeps the ANSI copy as its storage, so it is not freed here.
             NativeMethods.vtkCharArray_SetArray(ptr0, sPtr0, size, save, deleteMethod);
             arg0.Remove(0, arg0.Length);
             intPtr0 = ((IntPtr) (((void*) (sPtr0))));
             arg0.Insert(0, Marshal.PtrToStringAnsi(intPtr0));
-            intPtr1 = ((IntPtr) (((void*) (sPtr0))));
-            Marshal.FreeHGlobal(intPtr1);
         }
         
         public unsafe void SetArray(string arg0, int size, int save) {
             sbyte* sPtr0;
             global::vtkCharArray* ptr0;
             IntPtr intPtr0;
-            IntPtr intPtr1;
             sPtr0 = ((sbyte*) ((Marshal.StringToHGlobalAnsi(arg0).ToPointer())));
             ptr0 = NativeMethods.vtkCharArray_SafeDownCast((global::vtkObjectBase*) (m_instance.ToPointer()));
             if ((IntPtr.Zero == ((IntPtr) (ptr0)))) {
@@ -238,8 +235,6 @@ namespace vtk {
             arg0.Remove(0, arg0.Length);
             intPtr0 = ((IntPtr) (((void*) (sPtr0))));
             arg0.Insert(0, Marshal.PtrToStringAnsi(intPtr0));
-            intPtr1 = ((IntPtr) (((void*) (sPtr0))));
-            Marshal.FreeHGlobal(intPtr1);
         }
 
         /// <summary>
