@@ -58,7 +58,7 @@ namespace vtk {
             return new global::vtk.vtkCharArray(intPtr0, false);
         }
         
-        public unsafe void GetTupleValue(int i, string tuple) {
+        public unsafe void GetTupleValue(int i, ref string tuple) {
             sbyte* sPtr0;
             global::vtkCharArray* ptr0;
             IntPtr intPtr1;
@@ -71,9 +71,9 @@ namespace vtk {
                 throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             NativeMethods.vtkCharArray_GetTupleValue(ptr0, i, sPtr0);
-            tuple.Remove(0, tuple.Length);
+            tuple = tuple.Remove(0, tuple.Length);
             intPtr0 = ((IntPtr) (((void*) (sPtr0))));
-            tuple.Insert(0, Marshal.PtrToStringAnsi(intPtr0));
+            tuple = tuple.Insert(0, Marshal.PtrToStringAnsi(intPtr0));
             intPtr1 = ((IntPtr) (((void*) (sPtr0))));
             // The unmanaged copy is freed only after its last read through PtrToStringAnsi.
             // Freeing it earlier would read released memory.
