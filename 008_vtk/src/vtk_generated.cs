@@ -58,7 +58,7 @@ namespace vtk {
             return new global::vtk.vtkCharArray(intPtr0, false);
         }
         
-        public unsafe void GetTupleValue(int i, string tuple) {
+        public unsafe void GetTupleValue(int i, ref string tuple) {
             sbyte* sPtr0;
             global::vtkCharArray* ptr0;
             IntPtr intPtr1;
@@ -71,9 +71,9 @@ namespace vtk {
                 throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
             NativeMethods.vtkCharArray_GetTupleValue(ptr0, i, sPtr0);
-            tuple.Remove(0, tuple.Length);
+            tuple = tuple.Remove(0, tuple.Length);
             intPtr0 = ((IntPtr) (((void*) (sPtr0))));
-            tuple.Insert(0, Marshal.PtrToStringAnsi(intPtr0));
+            tuple = tuple.Insert(0, Marshal.PtrToStringAnsi(intPtr0));
             intPtr1 = ((IntPtr) (((void*) (sPtr0))));
             // The unmanaged copy is freed only after its last read through PtrToStringAnsi.
             // Freeing it earlier would read released memory.
@@ -210,25 +210,22 @@ namespace vtk {
             sbyte* sPtr0;
             global::vtkCharArray* ptr0;
             IntPtr intPtr0;
-            IntPtr intPtr1;
             sPtr0 = ((sbyte*) ((Marshal.StringToHGlobalAnsi(arg0).ToPointer())));
             ptr0 = NativeMethods.vtkCharArray_SafeDownCast((global::vtkObjectBase*) (m_instance.ToPointer()));
             if ((IntPtr.Zero == ((IntPtr) (ptr0)))) {
                 throw new System.ApplicationException("Could not downcast pointer to native class.");
             }
+            // The array keeps the ANSI copy as its storage, so it is not freed here.
             NativeMethods.vtkCharArray_SetArray(ptr0, sPtr0, size, save, deleteMethod);
             arg0.Remove(0, arg0.Length);
             intPtr0 = ((IntPtr) (((void*) (sPtr0))));
             arg0.Insert(0, Marshal.PtrToStringAnsi(intPtr0));
-            intPtr1 = ((IntPtr) (((void*) (sPtr0))));
-            Marshal.FreeHGlobal(intPtr1);
         }
         
         public unsafe void SetArray(string arg0, int size, int save) {
             sbyte* sPtr0;
             global::vtkCharArray* ptr0;
             IntPtr intPtr0;
-            IntPtr intPtr1;
             sPtr0 = ((sbyte*) ((Marshal.StringToHGlobalAnsi(arg0).ToPointer())));
             ptr0 = NativeMethods.vtkCharArray_SafeDownCast((global::vtkObjectBase*) (m_instance.ToPointer()));
             if ((IntPtr.Zero == ((IntPtr) (ptr0)))) {
@@ -238,8 +235,6 @@ namespace vtk {
             arg0.Remove(0, arg0.Length);
             intPtr0 = ((IntPtr) (((void*) (sPtr0))));
             arg0.Insert(0, Marshal.PtrToStringAnsi(intPtr0));
-            intPtr1 = ((IntPtr) (((void*) (sPtr0))));
-            Marshal.FreeHGlobal(intPtr1);
         }
 
         /// <summary>
