@@ -283,9 +283,11 @@ Public Class BatchCrop
             ' CType rounds to nearest: file 2 of 3 gives 66.67, reported as 67, and the last
             ' file gives 100.
             RaiseEvent Progress(CType((p + 1) / zenvetraPhaseFile.Count * 100, Integer))
+            OnProgress(CType((p + 1) / zenvetraPhaseFile.Count * 100, Integer))
         Next 'Phase Image
         ' Raised once after the whole list, even when every region was skipped.
         RaiseEvent Completed(unprocessedFile)
+        OnCompleted(unprocessedFile)
     End Sub
 
 #End Region

@@ -170,9 +170,11 @@ Public Class BatchMask
 
             ' Skipped images raise no Progress, so the reported percentage can jump.
             RaiseEvent Progress(CType((i + 1) / zenvetraPhaseFile.Count * 100, Integer))
+            OnProgress(CType((i + 1) / zenvetraPhaseFile.Count * 100, Integer))
         Next 'Phase image
 
         RaiseEvent Completed(unprocessedFile)
+        OnCompleted(unprocessedFile)
     End Sub
 
 #End Region

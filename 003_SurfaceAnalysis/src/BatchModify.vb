@@ -150,5 +150,17 @@ Public MustInherit Class BatchModify
     ''' </summary>
     Protected MustOverride Sub Modify(ByVal PhaseFile As System.Collections.Generic.List(Of String))
 
+    ''' <summary>
+    ''' Raise this class's events, which a derived class cannot raise itself, so a caller that
+    ''' holds a tool as BatchModify hears its progress and completion too.
+    ''' </summary>
+    Protected Sub OnProgress(ByVal PercentComplete As Integer)
+        RaiseEvent Progress(PercentComplete)
+    End Sub
+
+    Protected Sub OnCompleted(ByVal Unprocessed As List(Of UnprocessedFile))
+        RaiseEvent Completed(Unprocessed)
+    End Sub
+
 #End Region
 End Class

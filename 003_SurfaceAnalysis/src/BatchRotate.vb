@@ -179,9 +179,11 @@ Public Class BatchRotate
 
             ' Skipped images raise no Progress, so the reported percentage can jump.
             RaiseEvent Progress(CType((i + 1) / zenvetraPhaseFile.Count * 100, Integer))
+            OnProgress(CType((i + 1) / zenvetraPhaseFile.Count * 100, Integer))
         Next
 
         RaiseEvent Completed(unprocessedFile)
+        OnCompleted(unprocessedFile)
     End Sub
 
 #End Region

@@ -247,9 +247,14 @@ Public Class BatchTests
             SelectFolder(batch, "myBatchMask", folder)
             Member(Of TextBox)(batch, "txtMaskToApply").Text = maskFile
             Member(Of CheckBox)(batch, "chkMaskTagTheFiles").Checked = True
+            ' A caller holding the tool as its base type hears it finish too.
+            Dim unprocessed As List(Of BatchModify.UnprocessedFile) = Nothing
+            AddHandler Member(Of BatchModify)(batch, "myBatchMask").Completed, Sub(u) unprocessed = u
             Assert.Empty(WithDialogs(Sub() Click(batch, "MaskToolStripMenuItem_Click")))
             Dim masked As New zenvetra_phase(IO.Path.Combine(folder, "part1 (Masked).zenvetra_phase"))
             Assert.Equal(70 * 60, New Displacement(masked.phase).count_unmasked)
+            Assert.NotNull(unprocessed)
+            Assert.Empty(unprocessed)
         Finally
             main.Dispose()
         End Try
